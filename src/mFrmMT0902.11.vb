@@ -222,19 +222,19 @@ Partial Public Class mFrmMT0902
         If CLng(txtレジ番号From.Text) > CLng(txtレジ番号To.Text) Then
             With gobjCommDB
                 If .FncGET_MSG(16, 16) = True Then
-                    mcntFPstrMsg = .mstrMsg_1
+                    CntFP.mcntFPstrMsg = .mstrMsg_1
                 End If
                 ' The warning text comes from message 16,16. Focus goes back to To and the error
                 ' is flagged, so the next LostFocus is skipped.
-                Call cntsubFP_Disp(5)
+                Call CntFP.cntsubFP_Disp(5)
                 txtレジ番号To.Focus()
                 mblnERR_On = True
             End With
         Else
             ' Clearing the message and showing it again removes an earlier range warning once From
             ' no longer exceeds To.
-            mcntFPstrMsg = ""
-            Call cntsubFP_Disp(5)
+            CntFP.mcntFPstrMsg = ""
+            Call CntFP.cntsubFP_Disp(5)
         End If
 
         mblnChk_Cancel = False
@@ -438,15 +438,15 @@ Partial Public Class mFrmMT0902
         If CLng(txt仕入From.Text) > CLng(txt仕入To.Text) Then
             With gobjCommDB
                 If .FncGET_MSG(16, 16) = True Then
-                    mcntFPstrMsg = .mstrMsg_1
+                    CntFP.mcntFPstrMsg = .mstrMsg_1
                 End If
-                Call cntsubFP_Disp(5)
+                Call CntFP.cntsubFP_Disp(5)
                 txt仕入To.Focus()
                 mblnERR_On = True
             End With
         Else
-            mcntFPstrMsg = ""
-            Call cntsubFP_Disp(5)
+            CntFP.mcntFPstrMsg = ""
+            Call CntFP.cntsubFP_Disp(5)
         End If
 
         mblnChk_Cancel = False
@@ -608,17 +608,17 @@ Partial Public Class mFrmMT0902
 
                 With gobjCommDB
                     If .FncGET_MSG(16, 16) = True Then
-                        mcntFPstrMsg = .mstrMsg_1
+                        CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
 
-                    Call cntsubFP_Disp(5)
+                    Call CntFP.cntsubFP_Disp(5)
                     txt伝票日付To.Focus()
                     mblnERR_On = True
 
                 End With
             Else
-                mcntFPstrMsg = ""
-                Call cntsubFP_Disp(5)
+                CntFP.mcntFPstrMsg = ""
+                Call CntFP.cntsubFP_Disp(5)
             End If
         End If
 

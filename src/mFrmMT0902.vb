@@ -93,6 +93,54 @@ Partial Public Class mFrmMT0902
     Private Const C_ダミー1 As Integer = 28
     Private Const C_ダミー2 As Integer = 29
     Private Const C_ダミー3 As Integer = 30
+    ' 項目のテキストボックスのタグ（From = 項目×2－1、To = 項目×2）
+    Private Const C_種別 As Integer = 20
+    Private Const C_日付_From As Integer = 1
+    Private Const C_日付_To As Integer = 2
+    Private Const C_時間_From As Integer = 3
+    Private Const C_時間_To As Integer = 4
+    Private Const C_メーカー_From As Integer = 15
+    Private Const C_メーカー_To As Integer = 16
+    Private Const C_クラス_From As Integer = 17
+    Private Const C_クラス_To As Integer = 18
+    Private Const C_商品_From As Integer = 19
+    Private Const C_商品_To As Integer = 20
+    Private Const C_顧客_From As Integer = 23
+    Private Const C_顧客_To As Integer = 24
+    Private Const C_酒級_From As Integer = 27
+    Private Const C_酒級_To As Integer = 28
+    Private Const C_レジ番号_From As Integer = 29
+    Private Const C_レジ番号_To As Integer = 30
+    Private Const C_区分_From As Integer = 35
+    Private Const C_区分_To As Integer = 36
+    Private Const C_振替区分_From As Integer = 37
+    Private Const C_振替区分_To As Integer = 38
+    Private Const C_種別_From As Integer = 39
+    Private Const C_種別_To As Integer = 40
+    Private Const C_特売_From As Integer = 41
+    Private Const C_特売_To As Integer = 42
+    Private Const C_委託_From As Integer = 43
+    Private Const C_委託_To As Integer = 44
+    Private Const C_移動先店舗_From As Integer = 45
+    Private Const C_移動先店舗_To As Integer = 46
+    Private Const C_年月_From As Integer = 47
+    Private Const C_年月_To As Integer = 48
+    Private Const C_伝票日付_From As Integer = 49
+    Private Const C_伝票日付_To As Integer = 50
+    Private Const C_入荷日付_From As Integer = 51
+    Private Const C_入荷日付_To As Integer = 52
+    Private Const C_発注日付_From As Integer = 53
+    Private Const C_発注日付_To As Integer = 54
+    Private Const C_ダミー1_From As Integer = 55
+    Private Const C_ダミー1_To As Integer = 56
+    Private Const C_ダミー2_From As Integer = 57
+    Private Const C_ダミー2_To As Integer = 58
+    Private Const C_ダミー3_From As Integer = 59
+    Private Const C_ダミー3_To As Integer = 60
+
+    ' コンボボックス・カレンダーの項目からの下げ幅、ラジオボタンのグループ数
+    Private Const C_CalendarY_Space As Integer = 6
+    Private Const C_RBNGROUPCOUNT As Integer = 2
 
 
     ' 集計区分の定数定義追加

@@ -167,6 +167,11 @@ Partial Public Class mFrmMT0902
                     Me.CntFP.cntsubFP_Disp(5)
                 End If
             End If
+        ElseIf e = F担当 Then
+            Call subHome_Key_Down(0)                        '担当者変更
+        ElseIf e = F設定 Then
+            Dim frm設定 As New FrmMT0902_設定
+            Call frm設定.ShowDialog()                       '設定画面
         End If
 
 		e = 0
