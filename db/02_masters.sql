@@ -32,3 +32,14 @@ INSERT INTO TANTO VALUES (1, 1, '山田　太郎', 0, 9), (1, 2, '鈴木　花�
 INSERT INTO KMF VALUES (1, 1001, 900001, '佐藤商店'), (1, 1002, 900002, '田中工務店'), (1, 1003, NULL, '高橋食堂');
 INSERT INTO SNAME VALUES (1, 2, 1, '現金'), (1, 2, 2, '振込'), (1, 2, 3, '小切手'), (1, 2, 4, '手形'), (1, 1, 1, '別名称');
 INSERT INTO SYSTM VALUES (1, 4, 20);
+INSERT INTO DBNRI VALUES (1, 1, '食品'), (1, 2, '日用品');
+INSERT INTO BUNRI VALUES (1, 11, '加工食品'), (1, 21, '洗剤');
+INSERT INTO BUMON VALUES (1, 1, '営業部'), (1, 2, '管理部');
+INSERT INTO SIIRE VALUES (1, 101, '山田商事'), (1, 102, '東和物産');
+INSERT INTO MAKER VALUES (1, 501, '大和食品'), (1, 502, '日本化成');
+INSERT INTO CLASS VALUES (1, 1, '一般'), (1, 2, '特選');
+INSERT INTO REGMF VALUES (1, 1, 1, '本店１番レジ'), (1, 1, 2, '本店２番レジ'), (1, 2, 1, '駅前店１番レジ');
+INSERT INTO TOKNM VALUES (1, 1, 1, '本店夏の特売'), (1, 2, 1, '駅前店週末特売');
+INSERT INTO BAINM VALUES (1, 1, 1, '本店月初値下げ'), (1, 2, 1, '駅前店月初値下げ');
+INSERT INTO MIXMT VALUES (1, 1, 1, '本店２個でお得'), (1, 2, 1, '駅前店３個でお得');
+INSERT INTO SYOHN VALUES (1, 1, 4901234567890, '本店のお茶'), (1, 2, 4901234567890, '駅前店のお茶');
