@@ -14,7 +14,7 @@ Namespace 共通処理
         Public Const C_MSG16_16 As Integer = 16
 
         Public Const C_Copy_可 As Integer = 1           'From→To 複写する
-        Public Const C_ToTxt_使用不 As Integer = 1      'To テキスト使用しない（表示のみ）
+        Public Const C_ToTxt_使用不 As Integer = 1      '項目名のクリックで参照しない
 
         Public Const C_FocusSet As Integer = 1          'ホーム押下でフォーカス設定中
         Public Const C_FocusReset As Integer = 0
