@@ -164,7 +164,7 @@ Public Class ControlTest
     End Sub
 
     <Fact>
-    Public Sub キーのマウス操作はMouse_Trueの後にフォーカスを移しDownとMouse_Falseを上げる()
+    Public Sub キーのマウス操作はMouse_True_Down_Mouse_Falseを上げ入力ボックスのフォーカスを取らない()
         Dim lstEvent As New List(Of String)
         AddHandler mcntFP.cntFkey_Mouse, Sub(blnDown, intI)
                                              lstEvent.Add("Mouse" & blnDown & intI)
@@ -181,8 +181,8 @@ Public Class ControlTest
         Dim e As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
         GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(btnKey, {e})
         GetType(Control).GetMethod("OnMouseUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(btnKey, {e})
-        Assert.Equal(New String() {"MouseTrue3", "LostFalse", "Down3", "MouseFalse3"}, lstEvent.ToArray())
-        Assert.False(mtxtBox.Focused)
+        Assert.Equal(New String() {"MouseTrue3", "Down3", "MouseFalse3"}, lstEvent.ToArray())
+        Assert.True(mtxtBox.Focused)
     End Sub
 
 End Class

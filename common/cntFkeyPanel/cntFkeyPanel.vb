@@ -26,7 +26,7 @@ Namespace cntFkeyPanel
         Private mpgbBar As New ProgressBar
 
         '----------------------------------------------------------------------------
-        '機能      :キーを押してもフォーカスを移さないボタン（フォーカスはマウス処理の中で移す）
+        '機能      :キーを押してもフォーカスを移さないボタン
         '----------------------------------------------------------------------------
         Private Class cntFkeyButton
             Inherits Button
@@ -115,13 +115,12 @@ Namespace cntFkeyPanel
         End Sub
 
         '----------------------------------------------------------------------------
-        '機能      :キーを押した。先に画面へ知らせ（入力ボックスの検査を止められるように）、それからフォーカスを移す
+        '機能      :キーを押した（キーはフォーカスを取らない。入力ボックスはそのまま）
         '----------------------------------------------------------------------------
         Private Sub subKey_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
             If e.Button <> MouseButtons.Left Then Exit Sub
             Dim btnKey As Button = CType(sender, Button)
             RaiseEvent cntFkey_Mouse(True, CInt(btnKey.Tag))
-            btnKey.Focus()
         End Sub
 
         '----------------------------------------------------------------------------
