@@ -44,7 +44,6 @@ Partial Class FrmMT0902_設定
         Me.ClientSize = New System.Drawing.Size(800, 573)
         Me.Controls.Add(Me.CntHP)
         Me.Controls.Add(Me.CntFP)
-        Me.Enabled = False
         Me.KeyPreview = True
         Me.Name = "FrmMT0707_設定"
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide

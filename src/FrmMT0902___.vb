@@ -78,8 +78,6 @@ Public Class FrmMT0902_設定
         If gobjPassWord.mintPassWord <> gintIniSuperPassWord Then
             MsgBox("パスワードが違います。処理を終了します。")
             Me.Close()
-        Else
-            Me.Enabled = True
         End If
     End Sub
 

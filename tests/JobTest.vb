@@ -106,6 +106,7 @@ Public Class JobTest
             Finally
                 tmr.Stop()
                 sub画面の後始末()
+                subモジュール初期化()                    '他のテストのためにモジュールを起動前の状態へ
             End Try
         End Using
         Assert.True(mstrErr Is Nothing, mstrErr)
@@ -243,11 +244,15 @@ Public Class JobTest
         sub画面で(Of mFrmMT0902)(Sub(f) str名称 = f.CntHP.mcntHP_NAME(9))
         sub画面ボタン(13)                                  'F13 担当者
         sub一覧から選ぶ("鈴木　花子")
+        subパスワード("1111")                              '違うパスワード → メッセージ、一覧へ
+        subメッセージを閉じる()
+        sub一覧から選ぶ("鈴木　花子")
         subパスワード("1234")
         sub画面で(Of mFrmMT0902)(Sub(f) str名称 = str名称 & "/" & f.CntHP.mcntHP_NAME(8) & f.CntHP.mcntHP_NAME(9))
         sub画面キー(Keys.F1)
         sub実行()
         Assert.Equal("山田　太郎/00002鈴木　花子", str名称)
+        Assert.Equal({"パスワードが違います。"}, mlstMsg.ToArray())
         Assert.Contains("<Xml担当者>00002</Xml担当者>", File.ReadAllText(Path.Combine(Application.StartupPath, "INI", "初期設定.xml")))
     End Sub
 
@@ -311,6 +316,105 @@ Public Class JobTest
         Assert.StartsWith("店舗,店舗名称,伝票日付", strLines(2))
         Assert.True(strLines.Length > 3)
         Assert.All(strLines.Skip(3), Sub(l) Assert.Matches("^\d+,.+,\d{8},\d+,\d+,.+,\d+,\d,.+,\d+,.*,$", l))
+    End Sub
+
+    ''' <summary>画面の部品にキーを送る（フォームのキープレビューを経て部品へ届く）</summary>
+    Private Sub sub部品キー(ByVal strName As String, ByVal key As Keys)
+        sub画面で(Of mFrmMT0902)(
+            Sub(f)
+                Dim ctl As Control = fnc部品(f, strName)
+                Dim msg As Message = Message.Create(ctl.Handle, &H100, New IntPtr(CInt(key)), IntPtr.Zero)
+                ctl.PreProcessMessage(msg)
+                Dim objArg() As Object = {msg}
+                GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctl, objArg)
+            End Sub)
+    End Sub
+
+    ''' <summary>画面の部品のイベントを起こす（ダブルクリック、コンボの選択など）</summary>
+    Private Sub sub部品イベント(ByVal strName As String, ByVal strOn As String)
+        sub画面で(Of mFrmMT0902)(
+            Sub(f)
+                Dim ctl As Control = fnc部品(f, strName)
+                ctl.GetType().GetMethod(strOn, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctl, {EventArgs.Empty})
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 参照_Homeで店舗一覧_ダブルクリックでカレンダー_コンボで担当者()
+        Dim str店舗 As String = Nothing, blnCalendar As Boolean, str担当 As String = Nothing
+        sub画面で(Of mFrmMT0902)(Sub(f) fnc部品(f, "txt店舗From").Focus())
+        sub部品キー("txt店舗From", Keys.Home)
+        sub一覧から選ぶ("駅前店")
+        sub画面で(Of mFrmMT0902)(Sub(f) str店舗 = fnc部品(f, "txt店舗From").Text & fnc部品(f, "lbl店舗NmFrom").Text)
+        sub画面で(Of mFrmMT0902)(Sub(f) fnc部品(f, "txt伝票日付From").Focus())
+        sub部品イベント("txt伝票日付From", "OnDoubleClick")
+        sub画面で(Of mFrmMT0902)(Sub(f) blnCalendar = fnc部品(f, "mclMCalenderFrom").Visible)
+        sub画面で(Of mFrmMT0902)(Sub(f) CType(fnc部品(f, "cbo担当From"), ComboBox).SelectedIndex = 1)
+        sub部品イベント("cbo担当From", "OnSelectionChangeCommitted")
+        sub画面で(Of mFrmMT0902)(Sub(f) str担当 = fnc部品(f, "txt担当From").Text & fnc部品(f, "lbl担当NmFrom").Text)
+        sub画面キー(Keys.F1)
+        sub実行()
+        Assert.Equal("2駅前店", str店舗)
+        Assert.True(blnCalendar)
+        Assert.Equal("2鈴木　花子", str担当)
+    End Sub
+
+    <Fact>
+    Public Sub 即印字_F6で印刷_入力エラー中はメッセージ17()
+        Dim strSpool As String = Path.Combine(Application.StartupPath, "spool")
+        If Directory.Exists(strSpool) Then Directory.Delete(strSpool, True)
+        Dim strMsg As String = Nothing
+        sub伝票日付_2026年()
+        sub画面キー(Keys.F6)
+        sub画面で(Of mFrmMT0902)(Sub(f) strMsg = f.CntFP.mcntFPstrMsg)
+        sub入力("txt店舗From", "2", "txt店舗To")
+        sub入力("txt店舗To", "1", "txt伝票日付From")            '範囲エラーのまま
+        sub画面キー(Keys.F6)
+        sub画面で(Of mFrmMT0902)(Sub(f) strMsg = strMsg & "/" & f.CntFP.mcntFPstrMsg)
+        sub入力("txt店舗To", "2", "txt伝票日付From")
+        sub画面キー(Keys.F1)
+        sub実行()
+        Assert.Equal("印刷しました。/入力エラーがあります。訂正してください。", strMsg)
+        Assert.Single(Directory.GetFiles(strSpool, "PRN1_*.png"))
+    End Sub
+
+    <Fact>
+    Public Sub PDF_F7で保存先を選びPDFを書き出す()
+        Dim strFile As String = Path.Combine(Path.GetTempPath(), "MT0902_job_" & Guid.NewGuid().ToString("N") & ".pdf")
+        sub伝票日付_2026年()
+        sub画面キー(Keys.F7)
+        sub保存ダイアログ(strFile)
+        sub画面キー(Keys.F1)
+        sub実行()
+        Dim bytPdf() As Byte = File.ReadAllBytes(strFile)
+        File.Delete(strFile)
+        Assert.Equal("%PDF", System.Text.Encoding.ASCII.GetString(bytPdf, 0, 4))
+    End Sub
+
+    <Fact>
+    Public Sub 中止_F3で条件が初期値に戻る()
+        Dim strBefore As String = Nothing, strAfter As String = Nothing
+        sub入力("txt顧客From", "1001", "txt顧客To")
+        sub画面で(Of mFrmMT0902)(Sub(f) strBefore = fnc部品(f, "txt顧客From").Text)
+        sub画面キー(Keys.F3)
+        sub画面で(Of mFrmMT0902)(Sub(f) strAfter = fnc部品(f, "txt顧客From").Text & "-" & fnc部品(f, "txt顧客To").Text)
+        sub画面キー(Keys.F1)
+        sub実行()
+        Assert.Equal("1001", strBefore)
+        Assert.Equal("0-9999999999999", strAfter)
+    End Sub
+
+    <Fact>
+    Public Sub 設定_F17は違うパスワードで閉じ_正しいパスワードでF1まで使える()
+        sub画面ボタン(17)
+        subパスワード("1111")
+        subメッセージを閉じる()
+        sub画面ボタン(17)
+        subパスワード("9999")
+        sub画面で(Of FrmMT0902_設定)(Sub(f) subキー(f, Keys.F1))
+        sub画面キー(Keys.F1)
+        sub実行()
+        Assert.Equal({"パスワードが違います。処理を終了します。"}, mlstMsg.ToArray())
     End Sub
 
 End Class

@@ -34,6 +34,7 @@ Namespace frmMASTER_GET
         Friend WithEvents lblCond1 As Label
         Friend WithEvents lblCond2 As Label
         Friend WithEvents lvwMaster As ListView
+        Private mctl呼出元 As Control               '呼び出し元の入力項目
 
         Public Sub New()
             MyBase.New()
@@ -104,7 +105,15 @@ Namespace frmMASTER_GET
 
         '表示のたびに条件行と一覧を作り直す
         Private Sub mfrmMASTER_GET_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.VisibleChanged
-            If Visible = False Then Exit Sub
+            If Visible = False Then
+                '閉じたら呼び出し元の入力項目へフォーカスを戻す
+                If mctl呼出元 IsNot Nothing AndAlso mctl呼出元.CanFocus Then mctl呼出元.Focus()
+                Exit Sub
+            End If
+            mctl呼出元 = Nothing
+            For Each frm As Form In Application.OpenForms
+                If frm IsNot Me AndAlso frm.Visible Then mctl呼出元 = frm.ActiveControl
+            Next
             mblnOutFlag = False
             mlngOutCD = 0
             mstrOutNM = ""
