@@ -340,15 +340,22 @@ Public Class JobTest
     End Sub
 
     <Fact>
-    Public Sub 参照_Homeで店舗一覧_ダブルクリックでカレンダー_コンボで担当者()
-        Dim str店舗 As String = Nothing, blnCalendar As Boolean, str担当 As String = Nothing
+    Public Sub 参照_Homeで店舗一覧_ダブルクリックでカレンダーから日付_コンボで担当者()
+        Dim str店舗 As String = Nothing, blnCalendar As Boolean, str日付 As String = Nothing, str担当 As String = Nothing
         sub画面で(Of mFrmMT0902)(Sub(f) fnc部品(f, "txt店舗From").Focus())
         sub部品キー("txt店舗From", Keys.Home)
         sub一覧から選ぶ("駅前店")
         sub画面で(Of mFrmMT0902)(Sub(f) str店舗 = fnc部品(f, "txt店舗From").Text & fnc部品(f, "lbl店舗NmFrom").Text)
         sub画面で(Of mFrmMT0902)(Sub(f) fnc部品(f, "txt伝票日付From").Focus())
         sub部品イベント("txt伝票日付From", "OnDoubleClick")
-        sub画面で(Of mFrmMT0902)(Sub(f) blnCalendar = fnc部品(f, "mclMCalenderFrom").Visible)
+        sub画面で(Of mFrmMT0902)(
+            Sub(f)
+                Dim mcl As MonthCalendar = CType(fnc部品(f, "mclMCalenderFrom"), MonthCalendar)
+                blnCalendar = mcl.Visible
+                mcl.SetDate(#1/15/2026#)
+                GetType(MonthCalendar).GetMethod("OnDateSelected", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(mcl, {New DateRangeEventArgs(#1/15/2026#, #1/15/2026#)})
+            End Sub)
+        sub画面で(Of mFrmMT0902)(Sub(f) str日付 = fnc部品(f, "txt伝票日付From").Text)
         sub画面で(Of mFrmMT0902)(Sub(f) CType(fnc部品(f, "cbo担当From"), ComboBox).SelectedIndex = 1)
         sub部品イベント("cbo担当From", "OnSelectionChangeCommitted")
         sub画面で(Of mFrmMT0902)(Sub(f) str担当 = fnc部品(f, "txt担当From").Text & fnc部品(f, "lbl担当NmFrom").Text)
@@ -356,6 +363,7 @@ Public Class JobTest
         sub実行()
         Assert.Equal("2駅前店", str店舗)
         Assert.True(blnCalendar)
+        Assert.Equal("2026/01/15", str日付)
         Assert.Equal("2鈴木　花子", str担当)
     End Sub
 

@@ -6,4 +6,4 @@ bash tools/setup.sh
 bash db/load.sh
 dotnet build src/MT0902.vbproj -nologo -v q
 cd src/bin/Debug/net48
-MONO_IOMAP=all exec mono MT0902.exe "$@"
+LANG=ja_JP.UTF-8 MONO_IOMAP=all exec mono MT0902.exe "$@"
