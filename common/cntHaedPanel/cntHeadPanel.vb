@@ -45,7 +45,7 @@ Namespace cntHaedPanel
         End Sub
 
         '----------------------------------------------------------------------------
-        '機能      :配置　１段目 タイトル、２段目 システム名（左）・バージョン（右）、３段目 店舗・端末・担当者
+        '機能      :配置　１段目 タイトル、２段目 システム名（左）・バージョン（右）、３段目 店舗・端末・担当者（右）
         '----------------------------------------------------------------------------
         Protected Overrides Sub OnLayout(ByVal e As LayoutEventArgs)
             MyBase.OnLayout(e)
@@ -54,10 +54,11 @@ Namespace cntHaedPanel
             mlblName(0).SetBounds(0, 0, Width, intRow + 4)
             mlblName(1).Location = New Point(8, intRow + 6)
             mlblName(2).Location = New Point(Width - mlblName(2).Width - 8, intRow + 6)
-            Dim intX As Integer = 8
-            For intI As Integer = 3 To 9
+            '３段目は右寄せ（左下は画面側の処理区分の欄）
+            Dim intX As Integer = Width - 8
+            For intI As Integer = 9 To 3 Step -1
+                intX -= mlblName(intI).Width + If(intI = 4 OrElse intI = 6, 24, 4)
                 mlblName(intI).Location = New Point(intX, intRow * 2 + 6)
-                intX += mlblName(intI).Width + If(intI = 4 OrElse intI = 6, 24, 4)
             Next
         End Sub
 
