@@ -18,8 +18,8 @@ Public Class JobTest
     Private mstrErr As String
     Private mdtLimit As Date
     Private mctl操作 As New Control                  '操作をメッセージで送る先
-    Private mlstMsg As New List(Of String)
-    Private mlst開いた画面 As New HashSet(Of Form)          '表示されたメッセージボックスの文言
+    Private mlstMsg As New List(Of String)          '表示されたメッセージボックスの文言
+    Private mlst開いた画面 As New HashSet(Of Form)
 
     '----------------------------------------------------------------------------
     '機能      :手順を登録（待ち条件が整ったら操作する）
@@ -32,10 +32,6 @@ Public Class JobTest
     Private Function fnc最前面() As Form
         If Application.OpenForms.Count = 0 Then Return Nothing
         Return Application.OpenForms(Application.OpenForms.Count - 1)
-    End Function
-
-    Private Function fnc画面() As mFrmMT0902
-        Return Application.OpenForms.OfType(Of mFrmMT0902)().FirstOrDefault()
     End Function
 
     ''' <summary>型 T のフォームが最前面に開いたら操作する</summary>
@@ -159,11 +155,7 @@ Public Class JobTest
             End Sub))
     End Sub
 
-    ''' <summary>
-    ''' プログラム起動前の状態に戻す：終了時に Nothing にされるモジュールの部品と表を作り直し、
-    ''' 設定ファイルを元の内容に戻す
-    ''' </summary>
-    Private Shared mstrIni As String
+    Private Shared mstrIni As String                '設定ファイルの元の内容
 
     ''' <summary>テストごとに設定ファイルを元の内容に戻す</summary>
     Public Sub New()
@@ -172,9 +164,8 @@ Public Class JobTest
         File.WriteAllText(strIni, mstrIni)
     End Sub
 
+    ''' <summary>プログラム起動前の状態に戻す：終了時に Nothing にされるモジュールの部品と表を作り直す</summary>
     Private Sub subモジュール初期化()
-        Dim strIni As String = Path.Combine(Application.StartupPath, "INI", "初期設定.xml")
-        If mstrIni Is Nothing Then mstrIni = File.ReadAllText(strIni)
         For Each fi As FieldInfo In GetType(ModMT0902_Main).GetFields(BindingFlags.Public Or BindingFlags.Static)
             Dim t As Type = fi.FieldType
             If t.IsClass AndAlso t IsNot GetType(String) AndAlso Not t.IsArray AndAlso t.GetConstructor(Type.EmptyTypes) IsNot Nothing Then
@@ -186,6 +177,7 @@ Public Class JobTest
     <Fact>
     Public Sub 起動_見出し_F1で終了と設定の書き戻し()
         Dim strHead() As String = Nothing
+        sub設定("Xml担当Level", "0")                        '担当者のレベル（9）が書き戻される
         sub画面で(Of mFrmMT0902)(Sub(f) strHead = CType(f.CntHP.mcntHP_NAME.Clone(), String()))
         sub画面キー(Keys.F1)
         sub実行()
@@ -197,10 +189,10 @@ Public Class JobTest
         Assert.Contains("<Xml担当Level>9</Xml担当Level>", strIni)
     End Sub
 
-    ''' <summary>設定ファイルの担当者を書き換える（起動前）</summary>
-    Private Sub sub設定担当者(ByVal str担当者 As String)
+    ''' <summary>設定ファイルの項目を書き換える（起動前）</summary>
+    Private Sub sub設定(ByVal strTag As String, ByVal strValue As String)
         Dim strIni As String = Path.Combine(Application.StartupPath, "INI", "初期設定.xml")
-        File.WriteAllText(strIni, mstrIni.Replace("<Xml担当者>00001</Xml担当者>", "<Xml担当者>" & str担当者 & "</Xml担当者>"))
+        File.WriteAllText(strIni, Text.RegularExpressions.Regex.Replace(mstrIni, "<" & strTag & ">[^<]*</", "<" & strTag & ">" & strValue & "</"))
     End Sub
 
     ''' <summary>マスター一覧で名称が strNM の行を選び Enter</summary>
@@ -239,7 +231,7 @@ Public Class JobTest
     <Fact>
     Public Sub 担当者_未登録は一覧から選び_F13でパスワード付きの担当者へ変更()
         Dim str名称 As String = Nothing
-        sub設定担当者("00099")
+        sub設定("Xml担当者", "00099")
         sub一覧から選ぶ("山田　太郎")                    '未登録 → 担当者一覧
         sub画面で(Of mFrmMT0902)(Sub(f) str名称 = f.CntHP.mcntHP_NAME(9))
         sub画面ボタン(13)                                  'F13 担当者
@@ -257,10 +249,12 @@ Public Class JobTest
     End Sub
 
     <Fact>
-    Public Sub 条件入力_名称表示_範囲エラー_空は初期値()
+    Public Sub 条件入力_Enterで写す_名称表示_範囲エラー_空は初期値()
         Dim strNm As String = Nothing, strMsg As String = Nothing, strFrom As String = Nothing
-        sub入力("txt店舗From", "2", "txt店舗To")
-        sub画面で(Of mFrmMT0902)(Sub(f) strNm = fnc部品(f, "lbl店舗NmFrom").Text)
+        sub画面で(Of mFrmMT0902)(Sub(f) fnc部品(f, "txt店舗From").Focus())
+        sub画面で(Of mFrmMT0902)(Sub(f) fnc部品(f, "txt店舗From").Text = "2")
+        sub部品キー("txt店舗From", Keys.Enter)                'Enter で To へ写して次へ
+        sub画面で(Of mFrmMT0902)(Sub(f) strNm = fnc部品(f, "lbl店舗NmFrom").Text & "/" & fnc部品(f, "txt店舗To").Text)
         sub入力("txt店舗To", "1", "txt伝票日付From")
         sub画面で(Of mFrmMT0902)(Sub(f) strMsg = f.CntFP.mcntFPstrMsg & "/" & f.ActiveControl.Name)
         sub入力("txt店舗To", "2", "txt伝票日付From")
@@ -268,7 +262,7 @@ Public Class JobTest
         sub画面で(Of mFrmMT0902)(Sub(f) strFrom = fnc部品(f, "txt顧客From").Text & "/" & f.ActiveControl.Name)
         sub画面キー(Keys.F1)
         sub実行()
-        Assert.Equal("駅前店", strNm)
+        Assert.Equal("駅前店/2", strNm)
         Assert.Equal("開始が終了より大きくなっています。/txt店舗To", strMsg)
         Assert.Equal("0/txt顧客From", strFrom)
     End Sub
