@@ -163,7 +163,7 @@ Namespace clsCommDB
                         mintCSV_Write_Status = 2
                         Return False
                     End If
-                    mstrCSV_Write_File_Name = psbFile_Name_Chk(dlg.FileName)
+                    mstrCSV_Write_File_Name = fncFile_Name_Chk(dlg.FileName)
                 End Using
                 mstrCSV_Write_Path = Path.GetDirectoryName(mstrCSV_Write_File_Name)
                 mintCSV_Write_Status = 0
@@ -175,7 +175,7 @@ Namespace clsCommDB
         End Function
 
         ''' <summary>拡張子（mstrCSV_Write_Filter_Chk）が無ければ付ける</summary>
-        Private Function psbFile_Name_Chk(ByVal strFile As String) As String
+        Private Function fncFile_Name_Chk(ByVal strFile As String) As String
             If mstrCSV_Write_Filter_Chk <> "" AndAlso
                Not strFile.EndsWith(mstrCSV_Write_Filter_Chk, StringComparison.OrdinalIgnoreCase) Then
                 strFile = strFile & mstrCSV_Write_Filter_Chk
