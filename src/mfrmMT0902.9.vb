@@ -267,7 +267,7 @@ Partial Public Class mFrmMT0902
                     ' mstrCd and mstrNm must be set before SelectNextControl. Moving focus fires
                     ' the current box's LostFocus, which copies them while mintHomeFlag is 1.
                     If .mblnOutFlag Then							'mblnOutFlag＝1（OK）の場合
-                        mintHomeFlag = 1
+                        If intTag <> 0 Then mintHomeFlag = 1                  '見出しの担当者（タグ０）は入力ボックスへ写さない
 
 
                         ' Every pattern ends in a single 0, so none pads or cuts: 7 gives "7", 0

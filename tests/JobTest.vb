@@ -230,20 +230,29 @@ Public Class JobTest
 
     <Fact>
     Public Sub 担当者_未登録は一覧から選び_F13でパスワード付きの担当者へ変更()
-        Dim str名称 As String = Nothing
+        Dim str名称 As String = Nothing, str条件() As String = Nothing
         sub設定("Xml担当者", "00099")
         sub一覧から選ぶ("山田　太郎")                    '未登録 → 担当者一覧
-        sub画面で(Of mFrmMT0902)(Sub(f) str名称 = f.CntHP.mcntHP_NAME(9))
+        sub画面で(Of mFrmMT0902)(Sub(f) str名称 = f.CntHP.mcntHP_NAME(9) & "/" & fnc部品(f, "lbl店舗NmFrom").Text)
+        sub入力("txt顧客From", "1002", "txt顧客To")         '顧客 To にフォーカスを置いたまま担当者を替える
         sub画面ボタン(13)                                  'F13 担当者
         sub一覧から選ぶ("鈴木　花子")
         subパスワード("1111")                              '違うパスワード → メッセージ、一覧へ
         subメッセージを閉じる()
         sub一覧から選ぶ("鈴木　花子")
         subパスワード("1234")
-        sub画面で(Of mFrmMT0902)(Sub(f) str名称 = str名称 & "/" & f.CntHP.mcntHP_NAME(8) & f.CntHP.mcntHP_NAME(9))
+        sub画面で(Of mFrmMT0902)(
+            Sub(f)
+                str名称 = str名称 & "/" & f.CntHP.mcntHP_NAME(8) & f.CntHP.mcntHP_NAME(9)
+                str条件 = f.Controls.Cast(Of Control)().Where(Function(c) c.Visible AndAlso (TypeOf c Is NnsTextBox.NnsTextBox OrElse c.Name Like "lbl*Nm*")).Select(Function(c) c.Text).ToArray()
+            End Sub)
         sub画面キー(Keys.F1)
         sub実行()
-        Assert.Equal("山田　太郎/00002鈴木　花子", str名称)
+        Assert.Equal("山田　太郎//00002鈴木　花子", str名称)
+        Assert.NotEmpty(str条件)
+        Assert.DoesNotContain("2", str条件)                 '選んだ担当者のコードも名称も条件の欄に入らない
+        Assert.DoesNotContain("00002", str条件)
+        Assert.DoesNotContain("鈴木　花子", str条件)
         Assert.Equal({"パスワードが違います。"}, mlstMsg.ToArray())
         Assert.Contains("<Xml担当者>00002</Xml担当者>", File.ReadAllText(Path.Combine(Application.StartupPath, "INI", "初期設定.xml")))
     End Sub
