@@ -40,6 +40,3 @@ INSERT INTO MAKER VALUES (1, 501, '大和食品'), (1, 502, '日本化成');
 INSERT INTO CLASS VALUES (1, 1, '一般'), (1, 2, '特選');
 INSERT INTO REGMF VALUES (1, 1, 1, '本店１番レジ'), (1, 1, 2, '本店２番レジ'), (1, 2, 1, '駅前店１番レジ');
 INSERT INTO TOKNM VALUES (1, 1, 1, '本店夏の特売'), (1, 2, 1, '駅前店週末特売');
-INSERT INTO BAINM VALUES (1, 1, 1, '本店月初値下げ'), (1, 2, 1, '駅前店月初値下げ');
-INSERT INTO MIXMT VALUES (1, 1, 1, '本店２個でお得'), (1, 2, 1, '駅前店３個でお得');
-INSERT INTO SYOHN VALUES (1, 1, 4901234567890, '本店のお茶'), (1, 2, 4901234567890, '駅前店のお茶');

@@ -1,13 +1,10 @@
--- 売上（モニター明細の表 34）：伝票（１行１伝票）と伝票明細。プログラムが読む・絞る列だけ。
+-- 売上（モニター明細の表 34）：伝票（１行１伝票）。プログラムが読む・絞る列だけ。
 -- KUBN 伝票区分（30 入金、10 売上）、DKUBN 入金区分（SNAME MAIN 2）、DDATE 伝票日付 yyyymmdd、DATA1 金額
 DROP TABLE IF EXISTS URIAGE_M, URIAGE_T;
 
 CREATE TABLE URIAGE_T (TENPO integer NOT NULL, DENP integer NOT NULL, DDATE integer NOT NULL, KYAKU bigint NOT NULL,
                        TANTO integer NOT NULL, KUBN integer NOT NULL, DKUBN integer NOT NULL, DATA1 bigint NOT NULL,
                        MEMO1 varchar(40), PRIMARY KEY (TENPO, DENP));
--- 伝票明細：GYO 行番号、DATA1 行の金額
-CREATE TABLE URIAGE_M (TENPO integer NOT NULL, DENP integer NOT NULL, GYO integer NOT NULL, DATA1 bigint NOT NULL,
-                       PRIMARY KEY (TENPO, DENP, GYO), FOREIGN KEY (TENPO, DENP) REFERENCES URIAGE_T);
 
 -- サンプルデータ：入金伝票（KUBN 30）と、入金でない伝票（KUBN 10 売上）
 INSERT INTO URIAGE_T VALUES
@@ -19,6 +16,3 @@ INSERT INTO URIAGE_T VALUES
   (2, 201, 20260110, 1002, 2, 30, 1, 15000, NULL),
   (2, 202, 20260301, 1003, 1, 30, 2, 70000, '３月分'),
   (2, 203, 20260131, 1003, 2, 10, 0, 4500, '売上');
-INSERT INTO URIAGE_M VALUES
-  (1, 101, 1, 50000), (1, 102, 1, 100000), (1, 102, 2, 20000), (1, 103, 1, 30000), (1, 104, 1, 200000),
-  (1, 105, 1, 5000), (1, 105, 2, 3000), (2, 201, 1, 15000), (2, 202, 1, 70000), (2, 203, 1, 4500);

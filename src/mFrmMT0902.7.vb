@@ -136,13 +136,13 @@ Partial Public Class mFrmMT0902
       CntFP.mcntFPcolBColor(8) = gcolBＣＳＶ
       CntFP.mcntFPcolFColor(8) = gcolFＣＳＶ
 
-      CntFP.mcntFPintF_FUNC(13) = True
+      CntFP.mcntFPintF_FUNC(13) = False
       CntFP.mcntFPstrL_NAME(13) = "F1 "
       CntFP.mcntFPstrB_NAME(13) = "担当者"
       CntFP.mcntFPcolBColor(13) = Color.LightGray
       CntFP.mcntFPcolFColor(13) = Color.Black
 
-      CntFP.mcntFPintF_FUNC(17) = True
+      CntFP.mcntFPintF_FUNC(17) = False
       CntFP.mcntFPstrL_NAME(17) = "F5 "
       CntFP.mcntFPstrB_NAME(17) = "設定"
       CntFP.mcntFPcolBColor(17) = Color.LightGray

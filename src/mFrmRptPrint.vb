@@ -73,7 +73,6 @@ Public Class mFrmRptPrint
         Dim ky(0) As Object
         Dim ky2(1) As Object
         Dim str未登録 As String = ""
-        Dim strDate As String
         Dim intRead As Integer
         '
         For Each strCol As String In New String() {"TENPO", "TENPO_NM", "DDATE", "DENP", "KYAKU", "KYAKU_NM",
@@ -108,11 +107,7 @@ Public Class mFrmRptPrint
                 rowRpt("TENPO_NM") = rowTenpo("NM").ToString
             End If
             '
-            strDate = row("DDATE").ToString                                     '伝票日付
-            If strDate.Length = 8 Then
-                strDate = strDate.Substring(0, 4) & "/" & strDate.Substring(4, 2) & "/" & strDate.Substring(6, 2)
-            End If
-            rowRpt("DDATE") = strDate
+            rowRpt("DDATE") = Format(CType(row("DDATE"), Integer), "0000/00/00")  '伝票日付
             rowRpt("DENP") = row("DENP").ToString                               '伝票番号
             rowRpt("KYAKU") = row("KYAKU").ToString                             '得意先コード
             '

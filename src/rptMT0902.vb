@@ -37,6 +37,7 @@ Public Class rptMT0902
     Public Sub sub帳票_Set(ByVal dtb As DataTable)
         Dim i As Integer
         Dim objText As ReportTextBox
+        Dim objLabel As ReportLabel
         Dim strCaption() As String
         '
         DataSource = dtb
@@ -48,8 +49,8 @@ Public Class rptMT0902
                 .mstrHeaderNm10, .mstrHeaderNm11}
         End With
         PageHeader.Controls.Clear()
-        fncLabel_Add(PageHeader, gHeaderTitle, 0, 0, PageWidth - Margin * 2, 30, StringAlignment.Center).Font =
-            New Font("IPAGothic", 14, FontStyle.Bold)
+        objLabel = fncLabel_Add(PageHeader, gHeaderTitle, 0, 0, PageWidth - Margin * 2, 30, StringAlignment.Center)
+        objLabel.Font = New Font("IPAGothic", 14, FontStyle.Bold)
         fncLabel_Add(PageHeader, gstrPGMID, 0, 0, 200, 30, StringAlignment.Near)
         fncLabel_Add(PageHeader, "作成日時　" & Now.ToString("yyyy/MM/dd HH:mm"), PageWidth - Margin * 2 - 250, 0, 250, 30,
                      StringAlignment.Far)
@@ -79,45 +80,39 @@ Public Class rptMT0902
 
     '-----------------------------------------------------------------------------------
     '機能      :金種（入金区分）別の入金金額合計と総合計をレポートフッターに置く
-    '           :金種は入金区分コードの順。金額の無い（NULL）伝票は合計に入れない。
+    '           :金種は入金区分コードの順
     '-----------------------------------------------------------------------------------
     Private Sub sub金種別合計_Set(ByVal dtb As DataTable)
+        Dim buf As DataView
+        Dim dtb金種 As DataTable
         Dim row As DataRow
-        Dim dic合計 As New SortedDictionary(Of Integer, Decimal)
-        Dim dic名称 As New Dictionary(Of Integer, String)
+        Dim dec合計 As Decimal
         Dim dec総合計 As Decimal = 0
-        Dim intKubn As Integer
         Dim intTop As Integer
-        '
-        For Each row In dtb.Rows
-            intKubn = CType(row("DKUBN"), Integer)
-            If dic合計.ContainsKey(intKubn) = False Then
-                dic合計(intKubn) = 0
-                dic名称(intKubn) = row("DKUBN_NM").ToString
-            End If
-            If IsDBNull(row("DATA1")) = False Then
-                dic合計(intKubn) = dic合計(intKubn) + CType(row("DATA1"), Decimal)
-                dec総合計 = dec総合計 + CType(row("DATA1"), Decimal)
-            End If
-        Next
         '
         ReportFooter.Controls.Clear()
         subLine_Add(ReportFooter, 0, 4, PageWidth - Margin * 2)
         fncLabel_Add(ReportFooter, "【金種別合計】", mintColLeft(5), 10, mintColWidth(5), C_行高, StringAlignment.Near)
         intTop = 10
-        For Each intKubn In dic合計.Keys
-            fncLabel_Add(ReportFooter, intKubn.ToString, mintColLeft(C_列_入金区分), intTop, mintColWidth(C_列_入金区分),
+        '
+        buf = New DataView(dtb)
+        buf.Sort = "DKUBN"
+        dtb金種 = buf.ToTable(True, "DKUBN", "DKUBN_NM")                  '金種ごとに１行
+        For Each row In dtb金種.Rows
+            dec合計 = CType(dtb.Compute("SUM(DATA1)", "DKUBN = " & row("DKUBN").ToString), Decimal)
+            dec総合計 = dec総合計 + dec合計
+            fncLabel_Add(ReportFooter, row("DKUBN").ToString, mintColLeft(C_列_入金区分), intTop, mintColWidth(C_列_入金区分),
                          C_行高, StringAlignment.Far)
-            fncLabel_Add(ReportFooter, dic名称(intKubn), mintColLeft(C_列_入金区分名称), intTop,
+            fncLabel_Add(ReportFooter, row("DKUBN_NM").ToString, mintColLeft(C_列_入金区分名称), intTop,
                          mintColWidth(C_列_入金区分名称), C_行高, StringAlignment.Near)
-            fncLabel_Add(ReportFooter, dic合計(intKubn).ToString(C_金額書式), mintColLeft(C_列_入金金額), intTop,
+            fncLabel_Add(ReportFooter, Format(dec合計, C_金額書式), mintColLeft(C_列_入金金額), intTop,
                          mintColWidth(C_列_入金金額), C_行高, StringAlignment.Far)
             intTop = intTop + C_行高
         Next
         subLine_Add(ReportFooter, mintColLeft(C_列_入金区分), intTop + 2,
                     mintColLeft(C_列_入金金額) + mintColWidth(C_列_入金金額) - mintColLeft(C_列_入金区分))
         fncLabel_Add(ReportFooter, "【合計】", mintColLeft(5), intTop + 4, mintColWidth(5), C_行高, StringAlignment.Near)
-        fncLabel_Add(ReportFooter, dec総合計.ToString(C_金額書式), mintColLeft(C_列_入金金額), intTop + 4,
+        fncLabel_Add(ReportFooter, Format(dec総合計, C_金額書式), mintColLeft(C_列_入金金額), intTop + 4,
                      mintColWidth(C_列_入金金額), C_行高, StringAlignment.Far)
         ReportFooter.Height = intTop + 4 + C_行高
     End Sub

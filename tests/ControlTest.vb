@@ -9,9 +9,9 @@ Public Class ControlTest
     Private mfrmTest As New Form
     Private mtxtBox As New TestBox
     Private mtxtNext As New TextBox
-    Private mcntFP As New TestPanel
+    Private mcntFP As New cntFkeyPanel.cntFkeyPanel
 
-    ''' <summary>キー入力と Shift を外から与えられるようにした試験用の部品</summary>
+    ''' <summary>キー入力を外から与えられるようにした試験用の部品</summary>
     Private Class TestBox
         Inherits NnsTextBox.NnsTextBox
         Public Function fncType(ByVal strKeys As String) As String
@@ -21,14 +21,6 @@ Public Class ControlTest
                 If Not e.Handled Then SelectedText = chrKey
             Next
             Return Text
-        End Function
-    End Class
-
-    Private Class TestPanel
-        Inherits cntFkeyPanel.cntFkeyPanel
-        Public mblnShift As Boolean
-        Protected Overrides Function fncShift_On() As Boolean
-            Return mblnShift
         End Function
     End Class
 
@@ -55,7 +47,7 @@ Public Class ControlTest
     End Function
 
     <Fact>
-    Public Sub 数値は範囲と小数桁とマイナスを検査しNnsFormatで表示する()
+    Public Sub 数値は範囲と数字を検査しNnsFormatで表示する()
         mtxtBox.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.NUMBER
         mtxtBox.NnsMinValue = 0
         mtxtBox.NnsMaxValue = 99999
@@ -64,19 +56,7 @@ Public Class ControlTest
         Assert.Equal("123", mtxtBox.Text)
         Assert.True(fncLeave("100000"))
         Assert.True(fncLeave("-1"))
-        Assert.True(fncLeave("1.5"))
         Assert.True(fncLeave("12a"))
-        mtxtBox.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.数値
-        mtxtBox.Nnsﾏｲﾅｽ = True
-        mtxtBox.NnsDecimal = 1
-        mtxtBox.NnsMinValue = -10
-        mtxtBox.NnsFormat = "#,##0.0"
-        Assert.False(fncLeave("-2.5"))
-        Assert.Equal("-2.5", mtxtBox.Text)
-        Assert.True(fncLeave("-10.5"))
-        Assert.True(fncLeave("1.25"))
-        Assert.False(fncLeave("1,234"))
-        Assert.Equal("1,234.0", mtxtBox.Text)
     End Sub
 
     <Fact>
@@ -128,10 +108,7 @@ Public Class ControlTest
         Assert.False(blnSeen)
         Assert.True(mtxtNext.Focused)
         Assert.Equal("", mcntFP.mcntFPstrMsg)
-        '空なら NnsDefault を入れる。NnsExitCheck が False の間は検査しない
-        mtxtBox.NnsDefault = "5"
-        Assert.False(fncLeave(""))
-        Assert.Equal("5", mtxtBox.Text)
+        'NnsExitCheck が False の間は検査しない
         mtxtBox.NnsExitCheck = False
         Assert.False(fncLeave("10"))
         Assert.True(mtxtNext.Focused)
@@ -150,17 +127,13 @@ Public Class ControlTest
     End Sub
 
     <Fact>
-    Public Sub 使用可のキーだけが番号を上げShiftで13から24になる()
+    Public Sub 使用可のキーだけが番号を上げる()
         Dim lstDown As New List(Of Integer)
         AddHandler mcntFP.cntFkey_Down, Sub(e) lstDown.Add(e)
         mcntFP.mcntFPintF_FUNC(5) = True
-        mcntFP.mcntFPintF_FUNC(13) = True
         mcntFP.cntFkey_Down_Chk(3)
         mcntFP.cntFkey_Down_Chk(5)
-        mcntFP.mblnShift = True
-        mcntFP.cntFkey_Down_Chk(1)
-        mcntFP.cntFkey_Down_Chk(5)
-        Assert.Equal(New Integer() {5, 13}, lstDown.ToArray())
+        Assert.Equal(New Integer() {5}, lstDown.ToArray())
     End Sub
 
     <Fact>

@@ -1,5 +1,4 @@
 Imports System.Collections.Generic
-Imports System.Data.OracleClient
 Imports System.Linq
 
 ''' <summary>パスワード入力・マスター検索の画面と会計カレンダー</summary>
@@ -35,12 +34,6 @@ Public Class DialogTest
         End Using
     End Sub
 
-    Private Sub psbExec(ByVal cnn As OracleConnection, ByVal strSQL As String)
-        Using cmd As New OracleCommand(strSQL, cnn)
-            cmd.ExecuteNonQuery()
-        End Using
-    End Sub
-
     <Fact>
     Public Sub パスワード_入力とキャンセル_表示のたびに空()
         Dim frm As New TestPassWord
@@ -65,71 +58,61 @@ Public Class DialogTest
     <Fact>
     Public Sub マスター検索_店舗ごとでないマスター_選択とキャンセル()
         Dim objDB As clsCommDB.mclsCommDB = fncOpen()
-        Try
-            psbExec(objDB.mcnnMate, "INSERT INTO TENPO VALUES (97, 2, 'テスト支店'), (97, 1, 'テスト本店'), (98, 3, '他社')")
-            Dim frm As New TestMasterGet
-            frm.mcnnMate = objDB.mcnnMate
-            frm.mintInMaster = 3
-            frm.mintInKaisya = 97
-            Dim lvw As ListView = frm.Controls.OfType(Of ListView)().First()
-            Dim lstCD As New List(Of String)
-            psbShow(frm, Sub()
-                             For Each lvi As ListViewItem In lvw.Items
-                                 lstCD.Add(lvi.Text & ":" & lvi.SubItems(1).Text)
-                             Next
-                             lvw.Items(1).Selected = True
-                             frm.subKey(Keys.Enter)
-                         End Sub)
-            Assert.Equal({"1:テスト本店", "2:テスト支店"}, lstCD.ToArray())
-            Assert.True(frm.mblnOutFlag)
-            Assert.Equal(2L, frm.mlngOutCD)
-            Assert.Equal("テスト支店", frm.mstrOutNM)
+        Dim frm As New TestMasterGet
+        frm.mcnnMate = objDB.mcnnMate
+        frm.mintInMaster = 3
+        frm.mintInKaisya = 1                                    'サンプルデータ：会社 2 の店舗は出ない
+        Dim lvw As ListView = frm.Controls.OfType(Of ListView)().First()
+        Dim lstCD As New List(Of String)
+        psbShow(frm, Sub()
+                         For Each lvi As ListViewItem In lvw.Items
+                             lstCD.Add(lvi.Text & ":" & lvi.SubItems(1).Text)
+                         Next
+                         lvw.Items(1).Selected = True
+                         frm.subKey(Keys.Enter)
+                     End Sub)
+        Assert.Equal({"1:本店", "2:駅前店"}, lstCD.ToArray())
+        Assert.True(frm.mblnOutFlag)
+        Assert.Equal(2L, frm.mlngOutCD)
+        Assert.Equal("駅前店", frm.mstrOutNM)
 
-            psbShow(frm, Sub() frm.subKey(Keys.Escape))
-            Assert.False(frm.mblnOutFlag)
-            Assert.NotNull(frm.mobjCmn)
-            frm.Dispose()
-        Finally
-            psbExec(objDB.mcnnMate, "DELETE FROM TENPO WHERE KAISYA IN (97, 98)")
-            objDB.mcnnMate.Close()
-        End Try
+        psbShow(frm, Sub() frm.subKey(Keys.Escape))
+        Assert.False(frm.mblnOutFlag)
+        Assert.NotNull(frm.mobjCmn)
+        frm.Dispose()
+        objDB.mcnnMate.Close()
     End Sub
 
     <Fact>
     Public Sub マスター検索_店舗ごとのマスターは店舗で絞る_条件行()
         Dim objDB As clsCommDB.mclsCommDB = fncOpen()
-        Try
-            psbExec(objDB.mcnnMate, "INSERT INTO REGMF VALUES (97, 1, 1, 'レジ１'), (97, 1, 2, 'レジ２'), (97, 2, 3, '他店レジ')")
-            Dim frm As New TestMasterGet
-            frm.mcnnMate = objDB.mcnnMate
-            frm.mintInMaster = 4
-            frm.mintInKaisya = 97
-            frm.mlngInCond1_From = 1
-            frm.mlngInCond1_To = 1
-            frm.mblnInCond1_Flag = True
-            frm.mstrInCond1_Name = "店舗"
-            Dim lvw As ListView = frm.Controls.OfType(Of ListView)().First()
-            Dim lstCD As New List(Of String)
-            Dim lstCond As New List(Of String)
-            psbShow(frm, Sub()
-                             For Each lvi As ListViewItem In lvw.Items
-                                 lstCD.Add(lvi.Text)
-                             Next
-                             For Each lbl As Label In frm.Controls.OfType(Of Label)()
-                                 If lbl.Visible Then lstCond.Add(lbl.Text)
-                             Next
-                             frm.subKey(Keys.Enter)
-                         End Sub)
-            Assert.Equal({"1", "2"}, lstCD.ToArray())
-            Assert.Equal({"店舗：1 ～ 1"}, lstCond.ToArray())
-            Assert.True(frm.mblnOutFlag)
-            Assert.Equal(1L, frm.mlngOutCD)
-            Assert.Equal("レジ１", frm.mstrOutNM)
-            frm.Dispose()
-        Finally
-            psbExec(objDB.mcnnMate, "DELETE FROM REGMF WHERE KAISYA = 97")
-            objDB.mcnnMate.Close()
-        End Try
+        Dim frm As New TestMasterGet
+        frm.mcnnMate = objDB.mcnnMate
+        frm.mintInMaster = 4                                    'サンプルデータ：店舗 1 のレジ 1・2、店舗 2 のレジ 1
+        frm.mintInKaisya = 1
+        frm.mlngInCond1_From = 1
+        frm.mlngInCond1_To = 1
+        frm.mblnInCond1_Flag = True
+        frm.mstrInCond1_Name = "店舗"
+        Dim lvw As ListView = frm.Controls.OfType(Of ListView)().First()
+        Dim lstCD As New List(Of String)
+        Dim lstCond As New List(Of String)
+        psbShow(frm, Sub()
+                         For Each lvi As ListViewItem In lvw.Items
+                             lstCD.Add(lvi.Text & ":" & lvi.SubItems(1).Text)
+                         Next
+                         For Each lbl As Label In frm.Controls.OfType(Of Label)()
+                             If lbl.Visible Then lstCond.Add(lbl.Text)
+                         Next
+                         frm.subKey(Keys.Enter)
+                     End Sub)
+        Assert.Equal({"1:本店１番レジ", "2:本店２番レジ"}, lstCD.ToArray())
+        Assert.Equal({"店舗：1 ～ 1"}, lstCond.ToArray())
+        Assert.True(frm.mblnOutFlag)
+        Assert.Equal(1L, frm.mlngOutCD)
+        Assert.Equal("本店１番レジ", frm.mstrOutNM)
+        frm.Dispose()
+        objDB.mcnnMate.Close()
     End Sub
 
     Private Function fnc範囲(ByVal int締日 As Integer, ByVal intStart As Integer, ByVal intEnd As Integer) As String

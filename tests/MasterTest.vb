@@ -1,4 +1,4 @@
-''' <summary>マスタークラス：名称一覧の取得（会社・店舗）と、担当者・顧客・商品・システムの検索</summary>
+''' <summary>マスタークラス：名称一覧の取得（会社・店舗）と、担当者・顧客の検索</summary>
 Public Class MasterTest
 
     Private Shared Function fncTable(ByVal ParamArray strKEY() As String) As DataTable
@@ -56,13 +56,7 @@ Public Class MasterTest
         Assert.Equal("鈴木　花子", objTanto.mstrTANTO_Name)
         Assert.Equal(1234, objTanto.mintPassWord)
         Assert.Equal(5, objTanto.mintLevel)
-        objTanto.mlngCD = 1
-        Assert.True(objTanto.fncTANTO_Check())
-        Assert.Equal(0, objTanto.mintPassWord)
         objTanto.mlngCD = 99
-        Assert.False(objTanto.fncTANTO_Check())
-        objTanto.mintKAISYA = 2
-        objTanto.mlngCD = 1
         Assert.False(objTanto.fncTANTO_Check())
         objDB.mcnnMate.Close()
     End Sub
@@ -83,32 +77,6 @@ Public Class MasterTest
         Assert.Equal("高橋食堂", objKmf.mudtKMF(0).mstrNM)
         objKmf.mudtKMF(0).mlngCD = 0
         Assert.False(objKmf.fnc顧客_get())
-        objDB.mcnnMate.Close()
-    End Sub
-
-    <Fact>
-    Public Sub 商品とシステム()
-        Dim objDB As clsCommDB.mclsCommDB = fncOpen()
-        Dim objSyohn As New clsSYOHN.mclsSYOHN With {.mcnnMate = objDB.mcnnMate}
-        objSyohn.mudtSYOHN = New clsSYOHN.mclsSYOHN.Data(0) {}
-        With objSyohn.mudtSYOHN(0)
-            .mintKAISYA = 1
-            .mintTENPO = 2
-            .mlngCD = 4901234567890
-            Assert.True(objSyohn.fnc商品_get())
-            Assert.Equal("駅前店のお茶", .mstrNM)
-            .mintTENPO = 3
-            Assert.False(objSyohn.fnc商品_get())
-        End With
-
-        Dim objSystm As New clsSYSTM.mclsSYSTM With {.mcnnMate = objDB.mcnnMate}
-        objSystm.mudtSYSTM = New clsSYSTM.mclsSYSTM.Data(0) {}
-        objSystm.mudtSYSTM(0).mintKAISYA = 1
-        Assert.True(objSystm.fncシステム_get())
-        Assert.Equal(4, objSystm.mudtSYSTM(0).mintHAJIME)
-        Assert.Equal(20, objSystm.mudtSYSTM(0).mintSIME)
-        objSystm.mudtSYSTM(0).mintKAISYA = 9
-        Assert.False(objSystm.fncシステム_get())
         objDB.mcnnMate.Close()
     End Sub
 

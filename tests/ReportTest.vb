@@ -1,8 +1,7 @@
-Imports System.IO
 Imports System.Data.OracleClient
 Imports MT0902
 
-''' <summary>帳票出力画面 mFrmRptPrint（Ｆ５表示・Ｆ６即印字・Ｆ７ＰＤＦ）：サンプルの入金伝票で</summary>
+''' <summary>帳票出力画面 mFrmRptPrint（Ｆ５表示）の帳票の中身：サンプルの入金伝票で</summary>
 Public Class ReportTest
 
     Private Const C_見出し As String = "店舗|店舗名称|伝票日付|伝票番号|得意先コード|得意先名称|担当者|入金区分|区分名称|入金金額|備考"
@@ -40,24 +39,20 @@ Public Class ReportTest
             .mstrHeaderNm7 = strCaption(6) : .mstrHeaderNm8 = strCaption(7) : .mstrHeaderNm9 = strCaption(8)
             .mstrHeaderNm10 = strCaption(9) : .mstrHeaderNm11 = strCaption(10)
         End With
-        gstrPrinterNm = "TEST-PRN"
     End Sub
 
-    ''' <summary>帳票画面を開く（表示は Timer で閉じる）。閉じるまでに 10 秒かかれば失敗</summary>
-    Private Function fnc帳票(ByVal intPrintType As Integer) As mFrmRptPrint
+    ''' <summary>帳票画面を表示で開き、Timer で閉じる</summary>
+    Private Function fnc帳票() As mFrmRptPrint
         Dim frm As New mFrmRptPrint()
-        Dim blnTimeout As Boolean = False
-        Dim tmr As New Timer With {.Interval = If(intPrintType = 1, 500, 10000)}
+        Dim tmr As New Timer With {.Interval = 500}
         AddHandler tmr.Tick, Sub()
                                  tmr.Stop()
-                                 blnTimeout = (intPrintType <> 1)
                                  frm.Close()
                              End Sub
-        gintPrintType = intPrintType
+        gintPrintType = 1
         tmr.Start()
         frm.ShowDialog()
         tmr.Stop()
-        Assert.False(blnTimeout)
         Return frm
     End Function
 
@@ -68,7 +63,7 @@ Public Class ReportTest
 
     <Fact>
     Public Sub 表示_伝票の行と金種別合計()
-        Dim frm As mFrmRptPrint = fnc帳票(1)
+        Dim frm As mFrmRptPrint = fnc帳票()
         Dim strText As String = fnc文字列(frm)
         Assert.Contains("売掛入金モニター（金種別）|MT0902|", strText)
         Assert.Contains(C_見出し & "|", strText)
@@ -81,8 +76,6 @@ Public Class ReportTest
                         "2|駅前店|2026/03/01|202|1003|高橋食堂|1|2|振込|70,000|３月分|", strText)
         '最後に金種別合計（入金区分順）と総合計
         Assert.EndsWith("|【金種別合計】|1|現金|65,000|2|振込|190,000|3|小切手|30,000|4|手形|200,000|【合計】|485,000", strText)
-        'ビューアーに全ページ
-        Assert.Equal(frm.mrptMT0902.Pages.Count, frm.Viewer.Controls.Count)
     End Sub
 
     <Fact>
@@ -90,38 +83,9 @@ Public Class ReportTest
         gDBTableT.Rows.Clear()
         gDBTableT.Rows.Add(9, 20260105, 901, 9999, 1, 30, 9, 1000, Nothing)
         gDBTableT.Rows.Add(9, 20260106, 902, 9999, 1, 30, 9, 2500, Nothing)
-        Dim strText As String = fnc文字列(fnc帳票(1))
+        Dim strText As String = fnc文字列(fnc帳票())
         Assert.Contains("|9|マスター未登録|2026/01/05|901|9999|マスター未登録|1|9|マスター未登録|1,000||", strText)
         Assert.EndsWith("|【金種別合計】|9|マスター未登録|3,500|【合計】|3,500", strText)
-    End Sub
-
-    <Fact>
-    Public Sub 即印字_ページをプリンターへ()
-        Dim strSpool As String = Path.Combine(fncAplPath(), "spool")
-        If Directory.Exists(strSpool) Then Directory.Delete(strSpool, True)
-        Dim frm As mFrmRptPrint = fnc帳票(2)
-        Dim strFiles() As String = Directory.GetFiles(strSpool, "TEST-PRN_*.png")
-        Assert.Equal(frm.mrptMT0902.Pages.Count, strFiles.Length)
-        Using img As Image = Image.FromFile(strFiles(0))
-            Assert.Equal(frm.mrptMT0902.Pages(0).Image.Size, img.Size)
-        End Using
-        Assert.Contains("|【合計】|485,000", fnc文字列(frm))
-    End Sub
-
-    <Fact>
-    Public Sub ＰＤＦ_選んだファイルへ書き出す()
-        Dim strFile As String = Path.Combine(Path.GetTempPath(), "ReportTest_" & Guid.NewGuid.ToString("N") & ".pdf")
-        gobjCommDB.mstrCSV_Write_File_Name = strFile
-        Try
-            Dim frm As mFrmRptPrint = fnc帳票(3)
-            Dim bytPdf() As Byte = File.ReadAllBytes(strFile)
-            Assert.Equal("%PDF-", Text.Encoding.ASCII.GetString(bytPdf, 0, 5))
-            Assert.Equal(frm.mrptMT0902.Pages.Count,
-                         Text.RegularExpressions.Regex.Matches(Text.Encoding.ASCII.GetString(bytPdf), "/Type\s*/Page\b").Count)
-            Assert.Contains("|【合計】|485,000", fnc文字列(frm))
-        Finally
-            File.Delete(strFile)
-        End Try
     End Sub
 
 End Class

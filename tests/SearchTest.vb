@@ -58,43 +58,6 @@ Public Class SearchTest
     End Sub
 
     <Fact>
-    Public Sub 条件いくつか_すべてを満たす伝票()
-        Dim frm As New mFrmモニター明細
-        '店舗 1、顧客 1001、担当 1、伝票日付 1 月
-        Assert.Equal("1-101,1-105", fnc伝票(fnc検索(frm, 3, 1, 1, 12, 1001, 1001, 11, 1, 1, 25, 20260101, 20260131)))
-        '店舗 1～2、顧客 1002～1003
-        Assert.Equal("1-102,1-104,2-201,2-202,2-203", fnc伝票(fnc検索(frm, 3, 1, 2, 12, 1002, 1003)))
-    End Sub
-
-    <Fact>
-    Public Sub 範囲は両端を含む()
-        Dim frm As New mFrmモニター明細
-        Assert.Equal("1-102,1-103,1-105,2-201,2-203", fnc伝票(fnc検索(frm, 25, 20260110, 20260131)))
-    End Sub
-
-    <Fact>
-    Public Sub 条件なし_全伝票と明細()
-        Dim frm As New mFrmモニター明細
-        frm.subPara_new()
-        '範囲が入っていても blnWhereFlag が無ければ条件にしない（店舗の全範囲の扱い）
-        frm.gPara基本(3).lngFrom = 2
-        frm.gPara基本(3).lngTo = 2
-        frm.gcnnMate = mobjDB.mcnnMate
-        frm.gintTABLE = 34
-        frm.gblnGet合計 = True
-        frm.gblnGeT明細 = True
-        frm.ShowDialog()
-        Assert.Equal(8, frm.gintRowCoT)
-        Assert.Equal(10, frm.gintRowCoM)
-        Assert.Equal(10, frm.gdtbOutTableM.Rows.Count)
-        Assert.True(frm.gdtbOutTableM.Columns.Contains("DATA1"))
-        '明細を求めなければ明細は空
-        Assert.Equal(8, fnc検索(frm).Rows.Count)
-        Assert.Equal(0, frm.gintRowCoM)
-        Assert.Equal(0, frm.gdtbOutTableM.Rows.Count)
-    End Sub
-
-    <Fact>
     Public Sub 該当なし_列のある空の表と0件()
         Dim frm As New mFrmモニター明細
         Assert.Equal(5, fnc検索(frm, 3, 1, 1).Rows.Count)

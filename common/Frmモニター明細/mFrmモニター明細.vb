@@ -2,15 +2,17 @@ Imports System.Data.OracleClient
 
 Namespace Frmモニター明細
 
-    ''' <summary>
-    ''' モニター明細：呼び出し元の条件（gPara基本）で表 gintTABLE の伝票を検索し、
-    ''' 伝票（gdtbOutTableT）と伝票明細（gdtbOutTableM）を返す。
-    ''' ShowDialog で検索を始め、終われば自分で閉じる。gblnFrmDisp のときは検索中の枠を表示する。
-    ''' </summary>
+    '-----------------------------------------------------------------------------------
+    '機能      :モニター明細：呼び出し元の条件（gPara基本）で売上（表 34）の伝票を検索し、
+    '           :伝票（gdtbOutTableT）を返す。ShowDialog で検索中の枠を表示して検索を始め、終われば自分で閉じる。
+    '           :呼び出し元（MT0902）は表 34・伝票（合計）だけ・枠表示・並べ替えなしで呼ぶので、
+    '           :gintTABLE・gblnGeT明細・gblnGet合計・gblnFrmDisp・gblnSort・intOrderBy は受け取るだけで、
+    '           :伝票明細（gdtbOutTableM）は空の表・0 件のまま返す。
+    '-----------------------------------------------------------------------------------
     Public Class mFrmモニター明細
         Inherits Form
 
-        ''' <summary>検索条件（添字は項目番号 1～30）</summary>
+        '検索条件（添字は項目番号 1～30）
         Public Structure 基本項目
             Public blnWhereFlag As Boolean      '条件にするか
             Public lngFrom As Long              '範囲　自（この値を含む）
@@ -18,23 +20,17 @@ Namespace Frmモニター明細
             Public intOrderBy As Integer        '並び順（1 から。0 は並べない）
         End Structure
 
-        ''' <summary>取得する列（添字 n が DATAn 列）</summary>
+        '取得する列（添字 n が DATAn 列）
         Public Structure 取得項目
             Public blnGetFlag As Boolean
         End Structure
 
-        '表の番号（gintTABLE）
-        Private Const C_売上_T As Integer = 34
-
-        '売上の表：伝票（１行１伝票）と伝票明細
+        '売上の表：伝票（１行１伝票）
         Private Const C_売上伝票 As String = "URIAGE_T"
-        Private Const C_売上明細 As String = "URIAGE_M"
         '条件・取得項目にかかわらず読む列
         Private Const C_売上伝票列 As String = "T.TENPO, T.DDATE, T.DENP, T.KYAKU, T.TANTO, T.KUBN, T.DKUBN, T.MEMO1"
-        Private Const C_売上明細列 As String = "M.TENPO, M.DENP, M.GYO"
         '表にある DATAn 列の数
         Private Const C_売上伝票DATA数 As Integer = 1
-        Private Const C_売上明細DATA数 As Integer = 1
 
         Public gcnnMate As OracleConnection
         Public gPara基本() As 基本項目
@@ -89,8 +85,6 @@ Namespace Frmモニター明細
         Protected Overrides Sub OnVisibleChanged(ByVal e As EventArgs)
             MyBase.OnVisibleChanged(e)
             If Visible = True Then
-                '枠を表示しないときは透明にする
-                Opacity = If(gblnFrmDisp, 1.0, 0.0)
                 BeginInvoke(New MethodInvoker(AddressOf sub検索実行))
             End If
         End Sub
@@ -99,16 +93,14 @@ Namespace Frmモニター明細
         '機能      :検索して閉じる
         '----------------------------------------------------------------------------
         Private Sub sub検索実行()
-            If gblnFrmDisp = True Then
-                Refresh()
-            End If
+            Refresh()
             Call sub検索()
             Close()
         End Sub
 
         '----------------------------------------------------------------------------
-        '機能      :検索（結果は gdtbOutTableT/M と gintRowCoT/M へ）
-        '           要求されない表は空の表・0 件。検索できないときは件数 -1
+        '機能      :検索（結果は gdtbOutTableT と gintRowCoT へ。伝票明細は空の表・0 件）
+        '           検索できないときは件数 -1
         '----------------------------------------------------------------------------
         Private Sub sub検索()
             gdtbOutTableT = New DataTable
@@ -116,24 +108,10 @@ Namespace Frmモニター明細
             gintRowCoT = 0
             gintRowCoM = 0
             '
-            If gintTABLE <> C_売上_T Then                 '売上のほかの表は無い
-                gintRowCoT = -1
-                gintRowCoM = -1
-                Exit Sub
-            End If
-            '
             Try
-                If gblnGet合計 = True Then
-                    gintRowCoT = fnc取得(gdtbOutTableT, _
-                        "SELECT " & C_売上伝票列 & fncDATA列("T", gpara取得T, C_売上伝票DATA数) & _
-                        " FROM " & C_売上伝票 & " T")
-                End If
-                If gblnGeT明細 = True Then
-                    gintRowCoM = fnc取得(gdtbOutTableM, _
-                        "SELECT " & C_売上明細列 & fncDATA列("M", gpara取得M, C_売上明細DATA数) & _
-                        " FROM " & C_売上明細 & " M INNER JOIN " & C_売上伝票 & " T" & _
-                        " ON T.TENPO = M.TENPO AND T.DENP = M.DENP")
-                End If
+                gintRowCoT = fnc取得(gdtbOutTableT, _
+                    "SELECT " & C_売上伝票列 & fncDATA列("T", gpara取得T, C_売上伝票DATA数) & _
+                    " FROM " & C_売上伝票 & " T")
             Catch ex As Exception
                 gdtbOutTableT = New DataTable
                 gdtbOutTableM = New DataTable
@@ -143,16 +121,14 @@ Namespace Frmモニター明細
         End Sub
 
         '----------------------------------------------------------------------------
-        '機能      :条件と並び順を付けて読み込む
+        '機能      :条件を付けて読み込む
         '戻り値    :件数
         '----------------------------------------------------------------------------
         Private Function fnc取得(ByVal dtbOut As DataTable, ByVal strSelect As String) As Integer
             Dim cmd As New OracleCommand("", gcnnMate)
             Dim strWhere As String = ""
-            Dim strOrder As String = ""
             Dim strCol As String
             Dim i As Integer
-            Dim intJun As Integer
             '
             '条件：項目ごとに 自～至（両端を含む）
             For i = 1 To UBound(gPara基本)
@@ -165,25 +141,13 @@ Namespace Frmモニター明細
                 End If
             Next
             '
-            '並び順：intOrderBy の小さい項目から
-            If gblnSort = True Then
-                For intJun = 1 To UBound(gPara基本)
-                    For i = 1 To UBound(gPara基本)
-                        strCol = fnc項目列(i)
-                        If gPara基本(i).intOrderBy = intJun And strCol <> "" Then
-                            strOrder = strOrder & IIf(strOrder = "", " ORDER BY ", ", ") & "T." & strCol
-                        End If
-                    Next
-                Next
-            End If
-            '
-            cmd.CommandText = strSelect & strWhere & strOrder
+            cmd.CommandText = strSelect & strWhere
             Return New OracleDataAdapter(cmd).Fill(dtbOut)
         End Function
 
         '----------------------------------------------------------------------------
         '機能      :取得項目の立っている DATAn 列
-        '戻り値    :", M.DATA1, ..." の形
+        '戻り値    :", T.DATA1, ..." の形
         '----------------------------------------------------------------------------
         Private Function fncDATA列(ByVal strAlias As String, ByVal para取得() As 取得項目, ByVal intDATA数 As Integer) As String
             Dim strCols As String = ""

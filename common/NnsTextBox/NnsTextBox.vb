@@ -1,22 +1,20 @@
 Imports System.Text
-Imports System.Text.RegularExpressions
 
 Namespace NnsTextBox
 
-    ''' <summary>
-    ''' 条件入力ボックス。
-    ''' 入力できる文字を NnsCharMode / NnsOnlyChar で絞り、フォーカスを失う時（NnsExitCheck = True の間）に
-    ''' NnsMode に従って値を検査する。誤りは NnsMsg をファンクションキーパネルのメッセージ行に出し、
-    ''' NnsErrValue を立ててフォーカスを戻す。正しい値は NnsErrValue を下ろして NnsFormat で表示し直す。
-    ''' 検査は LostFocus イベントを画面へ上げる前に行うので、画面の LostFocus 処理は検査後の NnsErrValue を読む。
-    ''' </summary>
+    '-----------------------------------------------------------------------------------
+    '機能      :条件入力ボックス
+    '           :入力できる文字を NnsCharMode / NnsOnlyChar で絞り、フォーカスを失う時（NnsExitCheck = True の間）に
+    '           :NnsMode に従って値を検査する。誤りは NnsMsg をファンクションキーパネルのメッセージ行に出し、
+    '           :NnsErrValue を立ててフォーカスを戻す。正しい値は NnsErrValue を下ろして NnsFormat で表示し直す。
+    '           :検査は LostFocus イベントを画面へ上げる前に行うので、画面の LostFocus 処理は検査後の NnsErrValue を読む。
+    '           :NnsDecimal・NnsDefault・Nnsﾏｲﾅｽ は画面が設定するだけ（どのボックスも 0・""・False）で、検査には使わない。
+    '-----------------------------------------------------------------------------------
     Public Class NnsTextBox
         Inherits TextBox
 
-        ''' <summary>
-        ''' 入力の種類。英語名と日本語名は同じ種類の別名（数値 = NUMBER = UseRange、日付 = YYYYMMDD = DATE_YYYY_MM_DD、
-        ''' 年月 = YYYYMM、時間 = TIME_HM）。STR は文字列（NnsMaxByte バイトまで）。
-        ''' </summary>
+        '入力の種類。英語名と日本語名は同じ種類の別名（数値 = NUMBER = UseRange、日付 = YYYYMMDD = DATE_YYYY_MM_DD、
+        '年月 = YYYYMM、時間 = TIME_HM）。STR は文字列（NnsMaxByte バイトまで）。
         Public Enum USE_MODE
             STR = 0
             数値 = 1
@@ -31,10 +29,8 @@ Namespace NnsTextBox
             TIME_HM = 4
         End Enum
 
-        ''' <summary>
-        ''' 入力できる文字。None・全角:制限なし、num:数字（NnsDecimal があれば "."、Nnsﾏｲﾅｽ なら "-" も）、
-        ''' 半角固定:半角文字（Shift_JIS で１バイト）、半角英数字:半角の英数字と記号（ASCII）。
-        ''' </summary>
+        '入力できる文字。None・全角:制限なし、num:半角の数字、
+        '半角固定:半角文字（Shift_JIS で１バイト）、半角英数字:半角の英数字と記号（ASCII）。
         Public Enum CHAR_MODE
             None = 0
             num = 1
@@ -68,13 +64,16 @@ Namespace NnsTextBox
         '機能      :フォーカス喪失。値を検査してから LostFocus を画面へ上げ、誤りならフォーカスを戻す
         '----------------------------------------------------------------------------
         Protected Overrides Sub OnLostFocus(ByVal e As EventArgs)
-            Dim blnChk As Boolean = NnsExitCheck AndAlso mobjFocusBack Is Nothing
-            If blnChk Then
+            Dim blnChk As Boolean
+            '
+            blnChk = False
+            If NnsExitCheck = True And mobjFocusBack Is Nothing Then
+                blnChk = True
                 NnsErrValue = Not fncCheck()
-                subMsg_Disp()
+                Call subMsg_Disp()
             End If
             MyBase.OnLostFocus(e)
-            If blnChk AndAlso NnsErrValue AndAlso CanFocus Then
+            If blnChk = True And NnsErrValue = True And CanFocus = True Then
                 mobjFocusBack = Me
                 Try
                     Focus()
@@ -89,7 +88,9 @@ Namespace NnsTextBox
         '----------------------------------------------------------------------------
         Protected Overrides Sub OnGotFocus(ByVal e As EventArgs)
             MyBase.OnGotFocus(e)
-            If NnsSelAll Then SelectAll()
+            If NnsSelAll = True Then
+                SelectAll()
+            End If
         End Sub
 
         '----------------------------------------------------------------------------
@@ -97,10 +98,12 @@ Namespace NnsTextBox
         '----------------------------------------------------------------------------
         Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
             MyBase.OnKeyDown(e)
-            If NnsNextFocus AndAlso e.KeyCode = Keys.Enter AndAlso Not e.Handled Then
+            If NnsNextFocus = True And e.KeyCode = Keys.Enter And e.Handled = False Then
                 e.Handled = True
                 e.SuppressKeyPress = True
-                If Parent IsNot Nothing Then Parent.SelectNextControl(Me, True, True, True, True)
+                If Not Parent Is Nothing Then
+                    Parent.SelectNextControl(Me, True, True, True, True)
+                End If
             End If
         End Sub
 
@@ -108,7 +111,7 @@ Namespace NnsTextBox
         '機能      :入力できない文字を捨てる（NnsOnlyChar、NnsCharMode）
         '----------------------------------------------------------------------------
         Protected Overrides Sub OnKeyPress(ByVal e As KeyPressEventArgs)
-            If Not Char.IsControl(e.KeyChar) AndAlso Not fncChar_OK(e.KeyChar) Then
+            If Char.IsControl(e.KeyChar) = False And fncChar_OK(e.KeyChar) = False Then
                 e.Handled = True
                 Exit Sub
             End If
@@ -121,80 +124,120 @@ Namespace NnsTextBox
         '----------------------------------------------------------------------------
         Private Function fncChar_OK(ByVal chrKey As Char) As Boolean
             If NnsOnlyChar <> "" Then
-                Return Array.IndexOf(NnsOnlyChar.Split(","c), chrKey.ToString()) >= 0
+                Return Array.IndexOf(Split(NnsOnlyChar, ","), CStr(chrKey)) >= 0
             End If
             Select Case NnsCharMode
                 Case CHAR_MODE.num
-                    Return Char.IsDigit(chrKey) AndAlso AscW(chrKey) < 128 _
-                        OrElse (chrKey = "-"c AndAlso Nnsﾏｲﾅｽ) OrElse (chrKey = "."c AndAlso NnsDecimal > 0)
+                    Return fnc数字(CStr(chrKey))
                 Case CHAR_MODE.半角固定
-                    Return mencSJIS.GetByteCount(chrKey.ToString()) = 1
+                    Return mencSJIS.GetByteCount(CStr(chrKey)) = 1
                 Case CHAR_MODE.半角英数字
-                    Return AscW(chrKey) >= 33 AndAlso AscW(chrKey) <= 126
+                    Return AscW(chrKey) >= 33 And AscW(chrKey) <= 126
                 Case Else
                     Return True
             End Select
         End Function
 
         '----------------------------------------------------------------------------
-        '機能      :値の検査。空なら NnsDefault を入れる。正しければ NnsFormat で表示し直す
+        '機能      :値の検査。正しければ NnsFormat で表示し直す
         '戻り値    :True - 正しい / False - 誤り
         '----------------------------------------------------------------------------
         Private Function fncCheck() As Boolean
-            If Text = "" Then Text = NnsDefault
-            Dim strText As String = Text.Trim()
-            If strText = "" Then Return True
-
+            Dim strText As String
+            Dim strPart() As String
             Dim decValue As Decimal
+            '
+            strText = Trim(Text)
+            If strText = "" Then
+                Return True
+            End If
+            '
             Select Case NnsMode
                 Case USE_MODE.STR
-                    Return NnsMaxByte <= 0 OrElse mencSJIS.GetByteCount(Text) <= NnsMaxByte
+                    If NnsMaxByte > 0 And mencSJIS.GetByteCount(Text) > NnsMaxByte Then
+                        Return False
+                    End If
+                    Return True
                 Case USE_MODE.数値
-                    strText = strText.Replace(",", "")
-                    Dim strDec As String = If(NnsDecimal > 0, "(\.[0-9]{1," & NnsDecimal & "})?", "")
-                    If Not Regex.IsMatch(strText, "^" & If(Nnsﾏｲﾅｽ, "-?", "") & "[0-9]+" & strDec & "$") Then Return False
-                    If Not Decimal.TryParse(strText, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, decValue) Then Return False
-                    If decValue < NnsMinValue OrElse decValue > NnsMaxValue Then Return False
+                    strText = Replace(strText, ",", "")
+                    If fnc数字(strText) = False Then
+                        Return False
+                    End If
+                    decValue = CDec(strText)
+                    If decValue < NnsMinValue Or decValue > NnsMaxValue Then
+                        Return False
+                    End If
                 Case USE_MODE.日付
                     '８桁（yyyymmdd）か、スラッシュ区切り（yyyy/mm/dd）の実在する日付
-                    Dim strPart() As String = fncSplit(strText, "^[0-9]{8}$", "^[0-9]{4}/[0-9]{1,2}/[0-9]{1,2}$", 4, 2, 2)
-                    If strPart Is Nothing Then Return False
-                    Dim intY As Integer = CInt(strPart(0)), intM As Integer = CInt(strPart(1)), intD As Integer = CInt(strPart(2))
-                    If intY < 1 OrElse intM < 1 OrElse intM > 12 OrElse intD < 1 OrElse intD > Date.DaysInMonth(intY, intM) Then Return False
-                    decValue = intY * 10000 + intM * 100 + intD
+                    If InStr(strText, "/") = 0 And Len(strText) = 8 Then
+                        strText = Mid(strText, 1, 4) & "/" & Mid(strText, 5, 2) & "/" & Mid(strText, 7, 2)
+                    End If
+                    strPart = Split(strText, "/")
+                    If UBound(strPart) <> 2 Then
+                        Return False
+                    End If
+                    If fnc数字(strPart(0) & strPart(1) & strPart(2)) = False Or Len(strPart(0)) <> 4 Or Len(strPart(1)) > 2 Or Len(strPart(2)) > 2 Then
+                        Return False
+                    End If
+                    If IsDate(strText) = False Then
+                        Return False
+                    End If
+                    decValue = CDec(strPart(0)) * 10000 + CDec(strPart(1)) * 100 + CDec(strPart(2))
                 Case USE_MODE.年月
                     '６桁（yyyymm）か yyyy/mm
-                    Dim strPart() As String = fncSplit(strText, "^[0-9]{6}$", "^[0-9]{4}/[0-9]{1,2}$", 4, 2)
-                    If strPart Is Nothing Then Return False
-                    Dim intY As Integer = CInt(strPart(0)), intM As Integer = CInt(strPart(1))
-                    If intY < 1 OrElse intM < 1 OrElse intM > 12 Then Return False
-                    decValue = intY * 100 + intM
+                    If InStr(strText, "/") = 0 And Len(strText) = 6 Then
+                        strText = Mid(strText, 1, 4) & "/" & Mid(strText, 5, 2)
+                    End If
+                    strPart = Split(strText, "/")
+                    If UBound(strPart) <> 1 Then
+                        Return False
+                    End If
+                    If fnc数字(strPart(0) & strPart(1)) = False Or Len(strPart(0)) <> 4 Or Len(strPart(1)) > 2 Then
+                        Return False
+                    End If
+                    If IsDate(strText & "/01") = False Then
+                        Return False
+                    End If
+                    decValue = CDec(strPart(0)) * 100 + CDec(strPart(1))
                 Case USE_MODE.時間
                     'hhmm（時は１桁も可）か hh:mm
-                    Dim objMatch As Match = Regex.Match(strText, "^([0-9]{1,2}):?([0-9]{2})$")
-                    If Not objMatch.Success Then Return False
-                    Dim intH As Integer = CInt(objMatch.Groups(1).Value), intMi As Integer = CInt(objMatch.Groups(2).Value)
-                    If intH > 23 OrElse intMi > 59 Then Return False
-                    decValue = intH * 100 + intMi
+                    If InStr(strText, ":") = 0 And Len(strText) >= 3 Then
+                        strText = Mid(strText, 1, Len(strText) - 2) & ":" & Mid(strText, Len(strText) - 1, 2)
+                    End If
+                    strPart = Split(strText, ":")
+                    If UBound(strPart) <> 1 Then
+                        Return False
+                    End If
+                    If fnc数字(strPart(0) & strPart(1)) = False Or Len(strPart(0)) > 2 Or Len(strPart(1)) <> 2 Then
+                        Return False
+                    End If
+                    If CInt(strPart(0)) > 23 Or CInt(strPart(1)) > 59 Then
+                        Return False
+                    End If
+                    decValue = CDec(strPart(0)) * 100 + CDec(strPart(1))
             End Select
-            If NnsFormat <> "" Then Text = Format(decValue, NnsFormat)
+            If NnsFormat <> "" Then
+                Text = Format(decValue, NnsFormat)
+            End If
             Return True
         End Function
 
         '----------------------------------------------------------------------------
-        '機能      :日付・年月を年・月・日に分ける（桁だけの形は intLen の桁数で切る）
-        '戻り値    :分けた文字列の配列 / Nothing - どちらの形でもない
+        '機能      :半角の数字だけでできているか
+        '戻り値    :True - 数字だけ / False - 空か、数字でない文字がある
         '----------------------------------------------------------------------------
-        Private Shared Function fncSplit(ByVal strText As String, ByVal strDigits As String, ByVal strSlash As String, ByVal ParamArray intLen() As Integer) As String()
-            If Regex.IsMatch(strText, strSlash) Then Return strText.Split("/"c)
-            If Not Regex.IsMatch(strText, strDigits) Then Return Nothing
-            Dim strPart(intLen.Length - 1) As String
-            Dim intPos As Integer = 0
-            For intI As Integer = 0 To intLen.Length - 1
-                strPart(intI) = strText.Substring(intPos, intLen(intI))
-                intPos += intLen(intI)
+        Private Shared Function fnc数字(ByVal strText As String) As Boolean
+            Dim intI As Integer
+            '
+            If strText = "" Then
+                Return False
+            End If
+            For intI = 1 To Len(strText)
+                If InStr("0123456789", Mid(strText, intI, 1)) = 0 Then
+                    Return False
+                End If
             Next
-            Return strPart
+            Return True
         End Function
 
         '----------------------------------------------------------------------------
@@ -202,8 +245,11 @@ Namespace NnsTextBox
         '----------------------------------------------------------------------------
         Private Sub subMsg_Disp()
             Dim objFP As cntFkeyPanel.cntFkeyPanel = fncFkeyPanel(FindForm())
-            If objFP Is Nothing Then Exit Sub
-            If NnsErrValue Then
+            '
+            If objFP Is Nothing Then
+                Exit Sub
+            End If
+            If NnsErrValue = True Then
                 objFP.mcntFPstrMsg = NnsMsg
             ElseIf objFP.mcntFPstrMsg = NnsMsg Then
                 objFP.mcntFPstrMsg = ""
@@ -218,11 +264,20 @@ Namespace NnsTextBox
         '戻り値    :見つかったパネル / Nothing
         '----------------------------------------------------------------------------
         Private Shared Function fncFkeyPanel(ByVal objCtl As Control) As cntFkeyPanel.cntFkeyPanel
-            If objCtl Is Nothing Then Return Nothing
-            For Each objChild As Control In objCtl.Controls
-                If TypeOf objChild Is cntFkeyPanel.cntFkeyPanel Then Return CType(objChild, cntFkeyPanel.cntFkeyPanel)
-                Dim objFP As cntFkeyPanel.cntFkeyPanel = fncFkeyPanel(objChild)
-                If objFP IsNot Nothing Then Return objFP
+            Dim objChild As Control
+            Dim objFP As cntFkeyPanel.cntFkeyPanel
+            '
+            If objCtl Is Nothing Then
+                Return Nothing
+            End If
+            For Each objChild In objCtl.Controls
+                If TypeOf objChild Is cntFkeyPanel.cntFkeyPanel Then
+                    Return CType(objChild, cntFkeyPanel.cntFkeyPanel)
+                End If
+                objFP = fncFkeyPanel(objChild)
+                If Not objFP Is Nothing Then
+                    Return objFP
+                End If
             Next
             Return Nothing
         End Function

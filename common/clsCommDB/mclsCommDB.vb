@@ -5,9 +5,9 @@ Imports System.Data.OracleClient
 
 Namespace clsCommDB
 
-    ''' <summary>
-    ''' 初期設定（INI\初期設定.xml）の内容。項目はすべて文字列で持つ。
-    ''' </summary>
+    '-----------------------------------------------------------------------------------
+    '機能      :初期設定（INI\初期設定.xml）の内容。項目はすべて文字列で持つ
+    '-----------------------------------------------------------------------------------
     Public Class cls初期設定
         Public Xml会社 As String
         Public Xml店舗 As String
@@ -39,9 +39,9 @@ Namespace clsCommDB
         Public Xml下代表示 As String
     End Class
 
-    ''' <summary>
-    ''' 共通処理：初期設定の読み書き、データベース接続、システム日付、メッセージ、ＣＳＶ書出し
-    ''' </summary>
+    '-----------------------------------------------------------------------------------
+    '機能      :共通処理：初期設定の読み書き、データベース接続、システム日付、メッセージ、ＣＳＶ書出し
+    '-----------------------------------------------------------------------------------
     Public Class mclsCommDB
 
         Public Const C_初期設定ファイル As String = "\INI\初期設定.xml"
@@ -138,7 +138,9 @@ Namespace clsCommDB
                     cmd.Parameters.AddWithValue(":NO1", intNo1)
                     cmd.Parameters.AddWithValue(":NO2", intNo2)
                     Dim objMsg As Object = cmd.ExecuteScalar()
-                    If objMsg Is Nothing OrElse IsDBNull(objMsg) Then Return False
+                    If objMsg Is Nothing Then
+                        Return False
+                    End If
                     mstrMsg_1 = objMsg.ToString()
                 End Using
                 Return True
@@ -174,10 +176,12 @@ Namespace clsCommDB
             End Try
         End Function
 
-        ''' <summary>拡張子（mstrCSV_Write_Filter_Chk）が無ければ付ける</summary>
+        '----------------------------------------------------------------------------
+        '機能      :拡張子（mstrCSV_Write_Filter_Chk）が無ければ付ける
+        '戻り値    :拡張子の付いたファイル名
+        '----------------------------------------------------------------------------
         Private Function fncFile_Name_Chk(ByVal strFile As String) As String
-            If mstrCSV_Write_Filter_Chk <> "" AndAlso
-               Not strFile.EndsWith(mstrCSV_Write_Filter_Chk, StringComparison.OrdinalIgnoreCase) Then
+            If UCase(Right(strFile, Len(mstrCSV_Write_Filter_Chk))) <> UCase(mstrCSV_Write_Filter_Chk) Then
                 strFile = strFile & mstrCSV_Write_Filter_Chk
             End If
             Return strFile

@@ -1,3 +1,5 @@
+Imports System.Data.OracleClient
+
 Namespace clsKMF
 
     ''' <summary>
@@ -17,18 +19,20 @@ Namespace clsKMF
         Public mudtKMF() As Data = New Data(0) {}
 
         '----------------------------------------------------------------------------
-        '機能      :会社（mintKaisya）とカードコードで顧客を探し、mudtKMF(0) へ入れる
+        '機能      :会社（mintKaisya）とカードコードで顧客を探し、顧客コードを mudtKMF(0).mlngCD へ入れる
         '戻り値    :True - 顧客あり / False - 顧客なし
         '----------------------------------------------------------------------------
         Public Function fncGetByCCD(ByVal lngCd As Long) As Boolean
-            Dim row As DataRow = pfcSQL_Row("SELECT KAISYA, CD, NM FROM KMF WHERE KAISYA = :KAISYA AND CCD = :CCD",
-                                            ":KAISYA", mintKaisya, ":CCD", lngCd)
+            Dim cmd As New OracleCommand("SELECT CD FROM KMF WHERE KAISYA = :KAISYA AND CCD = :CCD", mcnnMate)
+            Dim row As DataRow
+            '
+            cmd.Parameters.AddWithValue(":KAISYA", mintKaisya)
+            cmd.Parameters.AddWithValue(":CCD", lngCd)
+            row = pfcSQL_Row(cmd)
             If row Is Nothing Then
                 Return False
             End If
-            mudtKMF(0).mintKAISYA = CInt(row("KAISYA"))
             mudtKMF(0).mlngCD = CLng(row("CD"))
-            mudtKMF(0).mstrNM = CStr(row("NM"))
             Return True
         End Function
 
@@ -37,8 +41,12 @@ Namespace clsKMF
         '戻り値    :True - 顧客あり / False - 顧客なし
         '----------------------------------------------------------------------------
         Public Function fnc顧客_get() As Boolean
-            Dim row As DataRow = pfcSQL_Row("SELECT NM FROM KMF WHERE KAISYA = :KAISYA AND CD = :CD",
-                                            ":KAISYA", mudtKMF(0).mintKAISYA, ":CD", mudtKMF(0).mlngCD)
+            Dim cmd As New OracleCommand("SELECT NM FROM KMF WHERE KAISYA = :KAISYA AND CD = :CD", mcnnMate)
+            Dim row As DataRow
+            '
+            cmd.Parameters.AddWithValue(":KAISYA", mudtKMF(0).mintKAISYA)
+            cmd.Parameters.AddWithValue(":CD", mudtKMF(0).mlngCD)
+            row = pfcSQL_Row(cmd)
             If row Is Nothing Then
                 Return False
             End If

@@ -2,9 +2,9 @@ Imports System.Data.OracleClient
 
 Namespace clsMASTER
 
-    ''' <summary>
-    ''' マスタークラス共通：接続と共通処理、SQL（:NAME パラメータ）の実行
-    ''' </summary>
+    '-----------------------------------------------------------------------------------
+    '機能      :マスタークラス共通：接続と共通処理、SQL（:NAME パラメータ）の実行
+    '-----------------------------------------------------------------------------------
     Public MustInherit Class mclsMASTER
 
         Public mcnnMate As OracleConnection                         'データベース接続（メインから受け取る）
@@ -12,25 +12,21 @@ Namespace clsMASTER
 
         '----------------------------------------------------------------------------
         '機能      :SQL を実行し、結果の行を呼出し側のデータテーブルへ入れる
-        '引数      :dtb - 列を作ってあるデータテーブル / strSQL / objPrm - 名前, 値, 名前, 値 ...
+        '引数      :dtb - 列を作ってあるデータテーブル / cmd - SQL と :NAME パラメータを入れたコマンド
         '戻り値    :True - 1 行以上 / False - 0 行
         '----------------------------------------------------------------------------
-        Protected Function pfcSQL_Fill(ByVal dtb As DataTable, ByVal strSQL As String, ByVal ParamArray objPrm() As Object) As Boolean
-            Using cmd As New OracleCommand(strSQL, mcnnMate)
-                For i As Integer = 0 To objPrm.Length - 2 Step 2
-                    cmd.Parameters.AddWithValue(CStr(objPrm(i)), objPrm(i + 1))
-                Next
-                Return New OracleDataAdapter(cmd).Fill(dtb) > 0
-            End Using
+        Protected Function pfcSQL_Fill(ByVal dtb As DataTable, ByVal cmd As OracleCommand) As Boolean
+            Return New OracleDataAdapter(cmd).Fill(dtb) > 0
         End Function
 
         '----------------------------------------------------------------------------
         '機能      :SQL を実行し、先頭の行を返す
         '戻り値    :先頭の行 / Nothing - 該当なし
         '----------------------------------------------------------------------------
-        Protected Function pfcSQL_Row(ByVal strSQL As String, ByVal ParamArray objPrm() As Object) As DataRow
+        Protected Function pfcSQL_Row(ByVal cmd As OracleCommand) As DataRow
             Dim dtb As New DataTable
-            If pfcSQL_Fill(dtb, strSQL, objPrm) = False Then
+            '
+            If pfcSQL_Fill(dtb, cmd) = False Then
                 Return Nothing
             End If
             Return dtb.Rows(0)
@@ -38,9 +34,9 @@ Namespace clsMASTER
 
     End Class
 
-    ''' <summary>
-    ''' 会社ごとのコード・名称マスター（表 KAISYA, CD, NM）
-    ''' </summary>
+    '-----------------------------------------------------------------------------------
+    '機能      :会社ごとのコード・名称マスター（表 KAISYA, CD, NM）
+    '-----------------------------------------------------------------------------------
     Public MustInherit Class mclsMASTER_NM
         Inherits mclsMASTER
 
@@ -56,15 +52,17 @@ Namespace clsMASTER
         '戻り値    :True - 1 件以上 / False - 0 件
         '----------------------------------------------------------------------------
         Public Overridable Function fncSQL_DataTable_Index_Get(ByVal dtb As DataTable) As Boolean
-            Return pfcSQL_Fill(dtb, "SELECT CD, NM FROM " & mstrTABLE & " WHERE KAISYA = :KAISYA ORDER BY CD",
-                               ":KAISYA", mintKAISYA)
+            Dim cmd As New OracleCommand("SELECT CD, NM FROM " & mstrTABLE & " WHERE KAISYA = :KAISYA ORDER BY CD", mcnnMate)
+            '
+            cmd.Parameters.AddWithValue(":KAISYA", mintKAISYA)
+            Return pfcSQL_Fill(dtb, cmd)
         End Function
 
     End Class
 
-    ''' <summary>
-    ''' 店舗ごとのコード・名称マスター（表 KAISYA, TENPO, CD, NM）
-    ''' </summary>
+    '-----------------------------------------------------------------------------------
+    '機能      :店舗ごとのコード・名称マスター（表 KAISYA, TENPO, CD, NM）
+    '-----------------------------------------------------------------------------------
     Public MustInherit Class mclsMASTER_TENPO
         Inherits mclsMASTER_NM
 
@@ -79,13 +77,18 @@ Namespace clsMASTER
         '戻り値    :True - 1 件以上 / False - 0 件
         '----------------------------------------------------------------------------
         Public Overrides Function fncSQL_DataTable_Index_Get(ByVal dtb As DataTable) As Boolean
+            Dim cmd As OracleCommand
+            '
             If mintTENPO = 0 Then
-                Return pfcSQL_Fill(dtb, "SELECT TENPO, CD, NM FROM " & mstrTABLE &
-                                   " WHERE KAISYA = :KAISYA ORDER BY TENPO, CD", ":KAISYA", mintKAISYA)
+                cmd = New OracleCommand("SELECT TENPO, CD, NM FROM " & mstrTABLE &
+                                        " WHERE KAISYA = :KAISYA ORDER BY TENPO, CD", mcnnMate)
+            Else
+                cmd = New OracleCommand("SELECT TENPO, CD, NM FROM " & mstrTABLE &
+                                        " WHERE KAISYA = :KAISYA AND TENPO = :TENPO ORDER BY TENPO, CD", mcnnMate)
+                cmd.Parameters.AddWithValue(":TENPO", mintTENPO)
             End If
-            Return pfcSQL_Fill(dtb, "SELECT TENPO, CD, NM FROM " & mstrTABLE &
-                               " WHERE KAISYA = :KAISYA AND TENPO = :TENPO ORDER BY TENPO, CD",
-                               ":KAISYA", mintKAISYA, ":TENPO", mintTENPO)
+            cmd.Parameters.AddWithValue(":KAISYA", mintKAISYA)
+            Return pfcSQL_Fill(dtb, cmd)
         End Function
 
     End Class

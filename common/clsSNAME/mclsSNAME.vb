@@ -1,3 +1,5 @@
+Imports System.Data.OracleClient
+
 Namespace clsSNAME
 
     ''' <summary>
@@ -15,8 +17,10 @@ Namespace clsSNAME
         '戻り値    :True - 1 件以上 / False - 0 件
         '----------------------------------------------------------------------------
         Public Overrides Function fncSQL_DataTable_Index_Get(ByVal dtb As DataTable) As Boolean
-            Return pfcSQL_Fill(dtb, "SELECT MAIN, SUB, NM FROM SNAME WHERE KAISYA = :KAISYA ORDER BY MAIN, SUB",
-                               ":KAISYA", mintKAISYA)
+            Dim cmd As New OracleCommand("SELECT MAIN, SUB, NM FROM SNAME WHERE KAISYA = :KAISYA ORDER BY MAIN, SUB", mcnnMate)
+            '
+            cmd.Parameters.AddWithValue(":KAISYA", mintKAISYA)
+            Return pfcSQL_Fill(dtb, cmd)
         End Function
 
     End Class

@@ -1,3 +1,5 @@
+Imports System.Data.OracleClient
+
 Namespace clsSYOHN
 
     ''' <summary>
@@ -21,9 +23,13 @@ Namespace clsSYOHN
         '戻り値    :True - 商品あり / False - 商品なし
         '----------------------------------------------------------------------------
         Public Function fnc商品_get() As Boolean
-            Dim row As DataRow = pfcSQL_Row("SELECT NM FROM SYOHN WHERE KAISYA = :KAISYA AND TENPO = :TENPO AND CD = :CD",
-                                            ":KAISYA", mudtSYOHN(0).mintKAISYA, ":TENPO", mudtSYOHN(0).mintTENPO,
-                                            ":CD", mudtSYOHN(0).mlngCD)
+            Dim cmd As New OracleCommand("SELECT NM FROM SYOHN WHERE KAISYA = :KAISYA AND TENPO = :TENPO AND CD = :CD", mcnnMate)
+            Dim row As DataRow
+            '
+            cmd.Parameters.AddWithValue(":KAISYA", mudtSYOHN(0).mintKAISYA)
+            cmd.Parameters.AddWithValue(":TENPO", mudtSYOHN(0).mintTENPO)
+            cmd.Parameters.AddWithValue(":CD", mudtSYOHN(0).mlngCD)
+            row = pfcSQL_Row(cmd)
             If row Is Nothing Then
                 Return False
             End If

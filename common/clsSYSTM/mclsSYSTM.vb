@@ -1,3 +1,5 @@
+Imports System.Data.OracleClient
+
 Namespace clsSYSTM
 
     ''' <summary>
@@ -20,8 +22,11 @@ Namespace clsSYSTM
         '戻り値    :True - あり / False - なし
         '----------------------------------------------------------------------------
         Public Function fncシステム_get() As Boolean
-            Dim row As DataRow = pfcSQL_Row("SELECT HAJIME, SIME FROM SYSTM WHERE KAISYA = :KAISYA",
-                                            ":KAISYA", mudtSYSTM(0).mintKAISYA)
+            Dim cmd As New OracleCommand("SELECT HAJIME, SIME FROM SYSTM WHERE KAISYA = :KAISYA", mcnnMate)
+            Dim row As DataRow
+            '
+            cmd.Parameters.AddWithValue(":KAISYA", mudtSYSTM(0).mintKAISYA)
+            row = pfcSQL_Row(cmd)
             If row Is Nothing Then
                 Return False
             End If

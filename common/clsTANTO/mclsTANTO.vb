@@ -1,3 +1,5 @@
+Imports System.Data.OracleClient
+
 Namespace clsTANTO
 
     ''' <summary>
@@ -20,8 +22,12 @@ Namespace clsTANTO
         '戻り値    :True - 担当者あり / False - 担当者なし
         '----------------------------------------------------------------------------
         Public Function fncTANTO_Check() As Boolean
-            Dim row As DataRow = pfcSQL_Row("SELECT NM, PASSWORD, LVL FROM TANTO WHERE KAISYA = :KAISYA AND CD = :CD",
-                                            ":KAISYA", mintKAISYA, ":CD", mlngCD)
+            Dim cmd As New OracleCommand("SELECT NM, PASSWORD, LVL FROM TANTO WHERE KAISYA = :KAISYA AND CD = :CD", mcnnMate)
+            Dim row As DataRow
+            '
+            cmd.Parameters.AddWithValue(":KAISYA", mintKAISYA)
+            cmd.Parameters.AddWithValue(":CD", mlngCD)
+            row = pfcSQL_Row(cmd)
             If row Is Nothing Then
                 Return False
             End If

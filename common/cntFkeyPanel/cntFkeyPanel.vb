@@ -90,8 +90,8 @@ Namespace cntFkeyPanel
                 Case 5
                     mlblMsg.Text = mcntFPstrMsg
                 Case 6
-                    mpgbBar.Maximum = Math.Max(mcntFPintPbar(0), 0)
-                    mpgbBar.Value = Math.Min(Math.Max(mcntFPintPbar(1), 0), mpgbBar.Maximum)
+                    mpgbBar.Maximum = mcntFPintPbar(0)
+                    mpgbBar.Value = mcntFPintPbar(1)
             End Select
         End Sub
 
@@ -99,19 +99,20 @@ Namespace cntFkeyPanel
         '機能      :キーボードのファンクションキー。Shift を押していれば 1～12 を 13～24 にして、使用可なら cntFkey_Down
         '----------------------------------------------------------------------------
         Public Sub cntFkey_Down_Chk(ByVal intKey As Integer)
-            If intKey >= 1 AndAlso intKey <= 12 AndAlso fncShift_On() Then intKey += 12
-            subFkey_Down(intKey)
+            If intKey >= 1 And intKey <= 12 Then
+                If (Control.ModifierKeys And Keys.Shift) = Keys.Shift Then
+                    intKey = intKey + 12
+                End If
+            End If
+            Call subFkey_Down(intKey)
         End Sub
 
-        '----------------------------------------------------------------------------
-        '機能      :Shift キーが押されているか
-        '----------------------------------------------------------------------------
-        Protected Overridable Function fncShift_On() As Boolean
-            Return (Control.ModifierKeys And Keys.Shift) = Keys.Shift
-        End Function
-
         Private Sub subFkey_Down(ByVal intKey As Integer)
-            If intKey >= 1 AndAlso intKey <= 24 AndAlso mcntFPintF_FUNC(intKey) Then RaiseEvent cntFkey_Down(intKey)
+            If intKey >= 1 And intKey <= 24 Then
+                If mcntFPintF_FUNC(intKey) = True Then
+                    RaiseEvent cntFkey_Down(intKey)
+                End If
+            End If
         End Sub
 
         '----------------------------------------------------------------------------

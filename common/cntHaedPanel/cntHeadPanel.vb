@@ -1,9 +1,9 @@
 Namespace cntHaedPanel
 
-    ''' <summary>
-    ''' ヘッダーパネル。mcntHP_NAME の 0:タイトル 1:システム名 2:バージョン 3～8:店舗・端末・担当者の見出しと値 9:担当者名
-    ''' を mcntHP_Disp で表示する。
-    ''' </summary>
+    '-----------------------------------------------------------------------------------
+    '機能      :ヘッダーパネル。mcntHP_NAME の 0:タイトル 1:システム名 2:バージョン 3～8:店舗・端末・担当者の見出しと値
+    '           :9:担当者名 を mcntHP_Disp で表示する
+    '-----------------------------------------------------------------------------------
     Public Class cntHeadPanel
         Inherits UserControl
 
@@ -49,15 +49,27 @@ Namespace cntHaedPanel
         '----------------------------------------------------------------------------
         Protected Overrides Sub OnLayout(ByVal e As LayoutEventArgs)
             MyBase.OnLayout(e)
-            If mlblName(9) Is Nothing Then Exit Sub
-            Dim intRow As Integer = Height \ 3
+            Dim intRow As Integer
+            Dim intX As Integer
+            Dim intGap As Integer
+            Dim intI As Integer
+            '
+            If mlblName(9) Is Nothing Then
+                Exit Sub
+            End If
+            intRow = Height \ 3
             mlblName(0).SetBounds(0, 0, Width, intRow + 4)
             mlblName(1).Location = New Point(8, intRow + 6)
             mlblName(2).Location = New Point(Width - mlblName(2).Width - 8, intRow + 6)
-            '３段目は右寄せ（左下は画面側の処理区分の欄）
-            Dim intX As Integer = Width - 8
-            For intI As Integer = 9 To 3 Step -1
-                intX -= mlblName(intI).Width + If(intI = 4 OrElse intI = 6, 24, 4)
+            '３段目は右寄せ（左下は画面側の処理区分の欄）。値（店舗・端末）の後ろは広く空ける
+            intX = Width - 8
+            For intI = 9 To 3 Step -1
+                If intI = 4 Or intI = 6 Then
+                    intGap = 24
+                Else
+                    intGap = 4
+                End If
+                intX = intX - mlblName(intI).Width - intGap
                 mlblName(intI).Location = New Point(intX, intRow * 2 + 6)
             Next
         End Sub

@@ -35,11 +35,9 @@ Namespace ActiveReports
         Public Sub Run()
             Pages.Clear()
             subPage_New()
-            If DataSource IsNot Nothing Then
-                For Each row As DataRow In DataSource.Rows
-                    subSection_Draw(Detail, row)
-                Next
-            End If
+            For Each row As DataRow In DataSource.Rows
+                subSection_Draw(Detail, row)
+            Next
             subSection_Draw(ReportFooter, Nothing)
             mgrpPage.Dispose()
             mgrpPage = Nothing
@@ -132,7 +130,7 @@ Namespace ActiveReports
 
         Friend Overrides Sub subDraw(ByVal grp As Graphics, ByVal intX As Integer, ByVal intY As Integer,
                                      ByVal row As DataRow, ByVal objPage As ReportPage)
-            subText_Draw(grp, intX, intY, If(Text, ""), objPage)
+            subText_Draw(grp, intX, intY, Text, objPage)
         End Sub
     End Class
 
@@ -144,15 +142,7 @@ Namespace ActiveReports
 
         Friend Overrides Sub subDraw(ByVal grp As Graphics, ByVal intX As Integer, ByVal intY As Integer,
                                      ByVal row As DataRow, ByVal objPage As ReportPage)
-            Dim strText As String = ""
-            If row IsNot Nothing AndAlso Not IsDBNull(row(DataField)) Then
-                If OutputFormat <> "" AndAlso TypeOf row(DataField) Is IFormattable Then
-                    strText = DirectCast(row(DataField), IFormattable).ToString(OutputFormat, Nothing)
-                Else
-                    strText = row(DataField).ToString
-                End If
-            End If
-            subText_Draw(grp, intX, intY, strText, objPage)
+            subText_Draw(grp, intX, intY, Format(row(DataField), OutputFormat), objPage)
         End Sub
     End Class
 

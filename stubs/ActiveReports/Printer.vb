@@ -8,7 +8,7 @@ Imports System.IO
 
 Namespace ActiveReports
 
-    ''' <summary>プリンターの代替（スプールフォルダーへ PNG で出す）</summary>
+    ' プリンターの代替（スプールフォルダーへ PNG で出す）
     Friend Class ReportPrinter
 
         Private ReadOnly mstrPrinterName As String
@@ -17,16 +17,17 @@ Namespace ActiveReports
             mstrPrinterName = strPrinterName
         End Sub
 
+        '----------------------------------------------------------------------------
+        '機能      :ページを１枚ずつ spool フォルダーへ PNG で保存する
+        '----------------------------------------------------------------------------
         Friend Sub subPrint(ByVal objPages As List(Of ReportPage))
             Dim strSpool As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "spool")
-            Dim strName As String = If(String.IsNullOrEmpty(mstrPrinterName), "既定のプリンター", mstrPrinterName)
-            For Each chrBad As Char In Path.GetInvalidFileNameChars()
-                strName = strName.Replace(chrBad, "_"c)
-            Next
-            strName = strName & "_" & DateTime.Now.ToString("yyyyMMddHHmmssfff")
+            Dim strName As String = mstrPrinterName & "_" & DateTime.Now.ToString("yyyyMMddHHmmssfff")
+            Dim intPage As Integer
+            '
             Directory.CreateDirectory(strSpool)
-            For intPage As Integer = 1 To objPages.Count
-                objPages(intPage - 1).Image.Save(Path.Combine(strSpool, strName & "_" & intPage.ToString("000") & ".png"),
+            For intPage = 1 To objPages.Count
+                objPages(intPage - 1).Image.Save(Path.Combine(strSpool, strName & "_" & Format(intPage, "000") & ".png"),
                                                  Imaging.ImageFormat.Png)
             Next
         End Sub

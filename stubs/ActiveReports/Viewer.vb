@@ -6,28 +6,27 @@ Imports System.Windows.Forms
 
 Namespace ActiveReports.Viewer
 
-    ''' <summary>帳票のページを表示するコントロール</summary>
+    ' 帳票のページを表示するコントロール
     Public Class Viewer
         Inherits UserControl
-
-        Private mobjReport As ActiveReport
 
         Public Sub New()
             AutoScroll = True
             BackColor = Color.Gray
         End Sub
 
-        ''' <summary>表示する帳票（Run() の済んだもの）</summary>
-        Public Property Report() As ActiveReport
-            Get
-                Return mobjReport
-            End Get
+        '----------------------------------------------------------------------------
+        '機能      :表示する帳票（Run() の済んだもの）のページを並べる
+        '----------------------------------------------------------------------------
+        Public WriteOnly Property Report() As ActiveReport
             Set(ByVal value As ActiveReport)
-                mobjReport = value
-                Controls.Clear()
                 Dim intTop As Integer = 10
-                For Each objPage As ReportPage In value.Pages
-                    Dim pic As New PictureBox()
+                Dim objPage As ReportPage
+                Dim pic As PictureBox
+                '
+                Controls.Clear()
+                For Each objPage In value.Pages
+                    pic = New PictureBox()
                     pic.Image = objPage.Image
                     pic.SetBounds(10, intTop, objPage.Image.Width, objPage.Image.Height)
                     Controls.Add(pic)

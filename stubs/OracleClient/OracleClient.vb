@@ -10,91 +10,75 @@ Imports Npgsql
 
 Namespace System.Data.OracleClient
 
-    ''' <summary>Oracle 接続の代替（PostgreSQL へ接続する）</summary>
+    ' Oracle 接続の代替（PostgreSQL へ接続する）
     Public Class OracleConnection
-        Implements IDisposable
 
         Private mstrConnectionString As String
         Friend mcnnPg As NpgsqlConnection
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(ByVal strConnectionString As String)
-            ConnectionString = strConnectionString
+            mstrConnectionString = strConnectionString
         End Sub
-
-        Public Property ConnectionString() As String
-            Get
-                Return mstrConnectionString
-            End Get
-            Set(ByVal value As String)
-                mstrConnectionString = value
-            End Set
-        End Property
-
-        Public ReadOnly Property State() As ConnectionState
-            Get
-                If mcnnPg Is Nothing Then Return ConnectionState.Closed
-                Return mcnnPg.State
-            End Get
-        End Property
 
         Public Sub Open()
-            If mcnnPg Is Nothing Then mcnnPg = New NpgsqlConnection(fncToNpgsql(mstrConnectionString))
+            If mcnnPg Is Nothing Then
+                mcnnPg = New NpgsqlConnection(fncToNpgsql(mstrConnectionString))
+            End If
             mcnnPg.Open()
         End Sub
 
         Public Sub Close()
-            If Not mcnnPg Is Nothing Then mcnnPg.Close()
+            If Not mcnnPg Is Nothing Then
+                mcnnPg.Close()
+            End If
         End Sub
 
-        Public Sub Dispose() Implements IDisposable.Dispose
-            If Not mcnnPg Is Nothing Then mcnnPg.Dispose()
-            mcnnPg = Nothing
-        End Sub
-
-        ''' <summary>"Data Source=host:port/db;User Id=u;Password=p" を Npgsql の接続文字列へ変換</summary>
+        '----------------------------------------------------------------------------
+        '機能      :"Data Source=host:port/db;User Id=u;Password=p" を Npgsql の接続文字列へ変換
+        '----------------------------------------------------------------------------
         Friend Shared Function fncToNpgsql(ByVal strOracle As String) As String
-            Dim b As New NpgsqlConnectionStringBuilder()
-            For Each strPart As String In strOracle.Split(";"c)
-                Dim intEq As Integer = strPart.IndexOf("="c)
+            Dim objBuilder As New NpgsqlConnectionStringBuilder()
+            Dim strPart As String
+            Dim intEq As Integer
+            Dim intPos As Integer
+            Dim strKey As String
+            Dim strVal As String
+            '
+            For Each strPart In strOracle.Split(";"c)
+                intEq = strPart.IndexOf("="c)
                 If intEq < 0 Then Continue For
-                Dim strKey As String = strPart.Substring(0, intEq).Trim().ToUpperInvariant()
-                Dim strVal As String = strPart.Substring(intEq + 1).Trim()
+                strKey = strPart.Substring(0, intEq).Trim().ToUpperInvariant()
+                strVal = strPart.Substring(intEq + 1).Trim()
                 Select Case strKey
                     Case "DATA SOURCE"
-                        Dim intSl As Integer = strVal.IndexOf("/"c)
-                        If intSl >= 0 Then
-                            b.Database = strVal.Substring(intSl + 1)
-                            strVal = strVal.Substring(0, intSl)
+                        intPos = strVal.IndexOf("/"c)
+                        If intPos >= 0 Then
+                            objBuilder.Database = strVal.Substring(intPos + 1)
+                            strVal = strVal.Substring(0, intPos)
                         End If
-                        Dim intCo As Integer = strVal.IndexOf(":"c)
-                        If intCo >= 0 Then
-                            b.Port = CInt(strVal.Substring(intCo + 1))
-                            strVal = strVal.Substring(0, intCo)
+                        intPos = strVal.IndexOf(":"c)
+                        If intPos >= 0 Then
+                            objBuilder.Port = CInt(strVal.Substring(intPos + 1))
+                            strVal = strVal.Substring(0, intPos)
                         End If
-                        b.Host = strVal
+                        objBuilder.Host = strVal
                     Case "USER ID"
-                        b.Username = strVal
+                        objBuilder.Username = strVal
                     Case "PASSWORD"
-                        b.Password = strVal
+                        objBuilder.Password = strVal
                 End Select
             Next
-            Return b.ConnectionString
+            Return objBuilder.ConnectionString
         End Function
     End Class
 
-    ''' <summary>Oracle コマンドの代替</summary>
+    ' Oracle コマンドの代替
     Public Class OracleCommand
         Implements IDisposable
 
         Public Property CommandText As String
         Public Property Connection As OracleConnection
         Public ReadOnly Property Parameters As New OracleParameterCollection
-
-        Public Sub New()
-        End Sub
 
         Public Sub New(ByVal strSQL As String, ByVal cnn As OracleConnection)
             CommandText = strSQL
@@ -103,8 +87,10 @@ Namespace System.Data.OracleClient
 
         Friend Function fncPg() As NpgsqlCommand
             Dim cmd As New NpgsqlCommand(CommandText, Connection.mcnnPg)
-            For Each p As OracleParameter In Parameters
-                cmd.Parameters.AddWithValue(p.ParameterName.TrimStart(":"c), If(p.Value, DBNull.Value))
+            Dim prm As OracleParameter
+            '
+            For Each prm In Parameters
+                cmd.Parameters.AddWithValue(prm.ParameterName.TrimStart(":"c), prm.Value)
             Next
             Return cmd
         End Function
@@ -119,34 +105,31 @@ Namespace System.Data.OracleClient
             End Using
         End Function
 
-        Public Function ExecuteNonQuery() As Integer
-            Using cmd As NpgsqlCommand = fncPg()
-                Return cmd.ExecuteNonQuery()
-            End Using
-        End Function
-
         Public Sub Dispose() Implements IDisposable.Dispose
         End Sub
     End Class
 
-    ''' <summary>Oracle パラメータの代替（名前と値）</summary>
+    ' Oracle パラメータの代替（名前と値）
     Public Class OracleParameter
         Public Property ParameterName As String
         Public Property Value As Object
     End Class
 
-    ''' <summary>パラメータの集まり</summary>
+    ' パラメータの集まり
     Public Class OracleParameterCollection
         Inherits Collections.ObjectModel.Collection(Of OracleParameter)
 
         Public Function AddWithValue(ByVal strName As String, ByVal objValue As Object) As OracleParameter
-            Dim p As New OracleParameter With {.ParameterName = strName, .Value = objValue}
-            Add(p)
-            Return p
+            Dim prm As New OracleParameter
+            '
+            prm.ParameterName = strName
+            prm.Value = objValue
+            Add(prm)
+            Return prm
         End Function
     End Class
 
-    ''' <summary>Oracle データリーダーの代替（列名は大文字）</summary>
+    ' Oracle データリーダーの代替（列名は大文字）
     Public Class OracleDataReader
         Implements IDisposable
 
@@ -166,26 +149,12 @@ Namespace System.Data.OracleClient
             End Get
         End Property
 
-        Default Public ReadOnly Property Item(ByVal intIndex As Integer) As Object
-            Get
-                Return mrdr(intIndex)
-            End Get
-        End Property
-
-        Public Function IsDBNull(ByVal intIndex As Integer) As Boolean
-            Return mrdr.IsDBNull(intIndex)
-        End Function
-
-        Public Sub Close()
-            mrdr.Close()
-        End Sub
-
         Public Sub Dispose() Implements IDisposable.Dispose
             mrdr.Dispose()
         End Sub
     End Class
 
-    ''' <summary>Oracle データアダプターの代替（Fill だけ）</summary>
+    ' Oracle データアダプターの代替（Fill だけ）
     Public Class OracleDataAdapter
 
         Public Property SelectCommand As OracleCommand
