@@ -2,6 +2,8 @@
 # PostgreSQL（クラスタ 15/main）を起動し、ユーザー・データベース mt0902 を作って db/*.sql を読み込む
 set -e
 cd "$(dirname "$0")"
+# 止まっているクラスタのソケットのロックは前の起動の残り：そのプロセス番号が別のプロセスに使われていると起動できない
+pg_lsclusters -h 15 main | grep -q online || rm -f /var/run/postgresql/.s.PGSQL.5432.lock
 pg_ctlcluster 15 main start 2>/dev/null || true
 for i in $(seq 1 30); do pg_isready -q -h 127.0.0.1 && break; sleep 1; done
 su postgres -c "psql -q -tc \"SELECT 1 FROM pg_roles WHERE rolname='mt0902'\"" | grep -q 1 ||
