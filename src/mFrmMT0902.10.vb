@@ -423,6 +423,8 @@ Partial Public Class mFrmMT0902
         Select Case int_フォーカスのあるコントロールのタグ
             Case C_日付_From, C_日付_To
                 int_フォーカスのあるコントロールのタグ = C_日付
+            Case C_時間_From, C_時間_To
+                int_フォーカスのあるコントロールのタグ = C_時間
             Case 5, 6
                 int_フォーカスのあるコントロールのタグ = 3
             Case 7, 8
@@ -826,7 +828,7 @@ NO_ERROR:
 
         '抜け処理中、または[F8:抜け処理]入力時はチェックを行なわない
         If mblnChk_Cancel = True Or txtメーカーTo.NnsErrValue = True Then
-            GoTo NO_ERROR
+            GoTo NO_CHECK
         End If
 
         '入ってなかったらMaxをセットする
@@ -845,8 +847,8 @@ NO_ERROR:
                 Me.lblメーカーNmTo.Text = C_NULLSTR
             End If
         End If
-' The label comes before the range check, so a Home-selected or skipped value is still compared
-' with From. Both fields must then hold numbers.
+' The label comes before the range check, so a Home-selected value is still compared with From.
+' A skipped check jumps past it to NO_CHECK.
 NO_ERROR:
         If CLng(txtメーカーFrom.Text) > CLng(txtメーカーTo.Text) Then
 
@@ -863,6 +865,7 @@ NO_ERROR:
             CntFP.mcntFPstrMsg = C_NULLSTR
             CntFP.cntsubFP_Disp(5)
         End If
+NO_CHECK:
 
         'エラーがなければ抜ける
         mblnChk_Cancel = False '抜け処理解除

@@ -181,7 +181,7 @@ Partial Public Class mFrmMT0902
         Else
 
             If mblnChk_Cancel = True Or Me.txtレジ番号To.NnsErrValue = True Then
-
+                GoTo NO_CHECK
             ElseIf txtレジ番号To.Text = "" Then
                 txtレジ番号To.Text = gudt項目Data(C_レジ番号).mlngInitTo
                 Call txtレジ番号To.Focus()
@@ -216,8 +216,8 @@ Partial Public Class mFrmMT0902
             End If
         End If
 
-        ' This runs on every exit from To, whichever branch ran above. It compares numbers, not
-        ' text: From "10" and To "9" give 10 > 9 and raise the warning, where a text comparison
+        ' This runs on every exit from To that was checked or set from Home. It compares numbers,
+        ' not text: From "10" and To "9" give 10 > 9 and raise the warning, where a text comparison
         ' would pass them.
         If CLng(txtレジ番号From.Text) > CLng(txtレジ番号To.Text) Then
             With gobjCommDB
@@ -236,6 +236,7 @@ Partial Public Class mFrmMT0902
             CntFP.mcntFPstrMsg = ""
             Call CntFP.cntsubFP_Disp(5)
         End If
+NO_CHECK:
 
         mblnChk_Cancel = False
         If mblnERR_On = True Then
@@ -419,7 +420,7 @@ Partial Public Class mFrmMT0902
         Else
 
             If mblnChk_Cancel = True Or Me.txt仕入To.NnsErrValue = True Then
-
+                GoTo NO_CHECK
             ElseIf txt仕入To.Text = "" Then
                 txt仕入To.Text = gudt項目Data(7).mlngInitTo
                 Call txt仕入To.Focus()
@@ -448,6 +449,7 @@ Partial Public Class mFrmMT0902
             CntFP.mcntFPstrMsg = ""
             Call CntFP.cntsubFP_Disp(5)
         End If
+NO_CHECK:
 
         mblnChk_Cancel = False
         If mblnERR_On = True Then
@@ -691,7 +693,7 @@ Partial Public Class mFrmMT0902
             If IsDate(txt伝票日付From.Text) Then
                 mclMCalenderFrom.SelectionEnd = CDate(txt伝票日付From.Text)
             Else
-                mclMCalenderFrom.SelectionEnd = CDate(gintSTART_Date.ToString)
+                mclMCalenderFrom.SelectionEnd = CDate(Format(gintSTART_Date, "0000/00/00"))
             End If
 
             Call subタグ処理()

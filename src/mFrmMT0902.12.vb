@@ -205,7 +205,7 @@ Partial Public Class mFrmMT0902
         If IsDate(txt入荷日付From.Text) Then
             mclMCalenderFrom.SelectionEnd = txt入荷日付From.Text
         Else
-            mclMCalenderFrom.SelectionEnd = gintSTART_Date.ToString
+            mclMCalenderFrom.SelectionEnd = CDate(Format(gintSTART_Date, "0000/00/00"))
         End If
         Call subタグ処理()
         mclMCalenderFrom.Focus()
@@ -320,7 +320,7 @@ Partial Public Class mFrmMT0902
         If IsDate(txt日付From.Text) Then
             mclMCalenderFrom.SelectionEnd = txt日付From.Text
         Else
-            mclMCalenderFrom.SelectionEnd = gintSTART_Date.ToString
+            mclMCalenderFrom.SelectionEnd = CDate(Format(gintSTART_Date, "0000/00/00"))
         End If
         Call subタグ処理()
         mclMCalenderFrom.Focus()
@@ -374,6 +374,7 @@ Partial Public Class mFrmMT0902
             lbl分類NmTo.Text = mstrNm
             mintHomeFlag = 0
         ElseIf mblnChk_Cancel = True Or txt分類To.NnsErrValue Then
+            GoTo NO_CHECK
         ElseIf txt分類To.Text = Nothing Then
             txt分類To.Text = CStr(gudt項目Data(5).mlngInitTo)
             txt分類To.Focus()
@@ -388,8 +389,8 @@ Partial Public Class mFrmMT0902
             End If
         End If
 
-        ' Unlike the other To fields, this range check runs even when the cancel flag, an input
-        ' error or the home-position restore skipped the block above.
+        ' The range check runs after the checks above or the home-position restore. The cancel
+        ' flag or an input error skips it.
         If CLng(txt分類From.Text) > CLng(txt分類To.Text) Then
             With gobjCommDB
                 If .FncGET_MSG(16, 16) = True Then CntFP.mcntFPstrMsg = .mstrMsg_1
@@ -401,6 +402,7 @@ Partial Public Class mFrmMT0902
             CntFP.mcntFPstrMsg = ""
             CntFP.cntsubFP_Disp(5)
         End If
+NO_CHECK:
 
         mblnChk_Cancel = False
         If mblnERR_On = True Then

@@ -98,7 +98,7 @@ GOTO_WORK:
         If mblnChk_Cancel Or txt商品To.NnsErrValue Then
             '「NnsErrValue」は、ドロップダウンリストが表示されていてその外を
             'クリックした時にTRUEになる
-            GoTo GOTO_WORL
+            GoTo GOTO_WORK
         End If
 
         If Me.txt商品To.Text = Nothing Then
@@ -132,9 +132,9 @@ GOTO_WORK:
         End If
 
 GOTO_WORL:
-        ' The order check runs even after the Home or cancel jump. The values are compared as
-        ' numbers, not strings, so "9" versus "10" passes, where a string comparison would report
-        ' them out of order. CLng expects both boxes to hold digits.
+        ' The order check runs after the Home jump too; the cancel jump goes past it. The values
+        ' are compared as numbers, not strings, so "9" versus "10" passes, where a string
+        ' comparison would report them out of order.
         If CLng(Me.txt商品From.Text) > CLng(Me.txt商品To.Text) Then
             With gobjCommDB
                 ' If message 16 cannot be loaded, the panel keeps whatever message it showed
@@ -156,6 +156,7 @@ GOTO_WORL:
 
         End If
 
+GOTO_WORK:
         mblnChk_Cancel = Nothing
         If mblnERR_On Then mblnChk_Cancel = True '起動したイベントはそのまま動いてしまうので回避用のフラグを起てる
         If txt商品To.NnsErrValue Then mblnChk_Cancel = True
@@ -387,8 +388,8 @@ GOTO_WORL:
         If gudt項目Data(C_年月).mintCopyFlag = 1 Then
             If e.KeyCode = Keys.Enter Then
                 If Me.txt年月From.Text <> Nothing Then
-                    If IsDate(Format(CInt(Replace(Me.txt年月From.Text, "/", "")), "0000/00/00")) Then
-                        Me.txt年月To.Text = Format(CInt(Replace(Me.txt年月From.Text, "/", "")), "0000/00/00")
+                    If IsDate(Format(CInt(Replace(Me.txt年月From.Text, "/", "")), "0000/00")) Then
+                        Me.txt年月To.Text = Format(CInt(Replace(Me.txt年月From.Text, "/", "")), "0000/00")
                     End If
                 End If
             End If
@@ -478,7 +479,7 @@ GOTO_WORL:
         If IsDate(Me.txt年月From.Text) Then
             Me.mclMCalenderFrom.SelectionEnd = CDate(Me.txt年月From.Text)
         Else
-            Me.txt年月From.Text = Format(gintSTART_Date, "0000/00")
+            Me.txt年月From.Text = Format(CInt(Mid(gintSTART_Date, 1, 6)), "0000/00")
             mclMCalenderFrom.SelectionEnd = CDate(Me.txt年月From.Text)
         End If
 
@@ -492,7 +493,7 @@ GOTO_WORL:
         If IsDate(Me.txt年月To.Text) Then
             Me.mclMCalenderTo.SelectionEnd = CDate(Me.txt年月To.Text)
         Else
-            Me.txt年月To.Text = Format(gintSTART_Date, "0000/00")
+            Me.txt年月To.Text = Format(CInt(Mid(gintSTART_Date, 1, 6)), "0000/00")
             mclMCalenderTo.SelectionEnd = CDate(Me.txt年月To.Text)
         End If
 
@@ -509,7 +510,7 @@ GOTO_WORL:
         If IsDate(Me.txt年月From.Text) Then
             Me.mclMCalenderFrom.SelectionEnd = CDate(Me.txt年月From.Text)
         Else
-            Me.mclMCalenderFrom.SelectionEnd = CDate(gintSTART_Date.ToString)
+            Me.mclMCalenderFrom.SelectionEnd = CDate(Format(gintSTART_Date, "0000/00/00"))
         End If
 
         subタグ処理()

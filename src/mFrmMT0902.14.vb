@@ -42,10 +42,8 @@ Partial Public Class mFrmMT0902
                 End If
             End If
         End If
-' The range check below runs even when the checks above were skipped by the cancel flag, an error
-' value or the Home restore. Both store fields must therefore hold numeric text here, because CLng
-' is applied to each.
-Err_Renamed:
+' The range check below runs after the checks above or the Home restore. The cancel flag or an
+' error value skips it, as it skips those checks.
 
         '店舗の大小チェック
         If CLng(txt店舗From.Text) > CLng(txt店舗To.Text) Then
@@ -64,6 +62,7 @@ Err_Renamed:
             CntFP.mcntFPstrMsg = ""
             CntFP.cntsubFP_Disp(5)
         End If
+Err_Renamed:
 
         'レジ番号、特売名フォーカスイン処理
         If txt店舗From.Text = txt店舗To.Text Then
@@ -262,7 +261,6 @@ Err_Renamed:
                 End If
             End If
         End If
-Err_Renamed:
         '担当の大小チェック
         If CLng(txt担当From.Text) > CLng(txt担当To.Text) Then
             With gobjCommDB
@@ -278,6 +276,7 @@ Err_Renamed:
             CntFP.cntsubFP_Disp(5)
         End If
 
+Err_Renamed:
         '================================================< チェック用 >============================================================
         'フォーカスインから来た場合の処理
         mblnChk_Cancel = False
@@ -468,9 +467,9 @@ Err_Renamed:
 
         '必須チェック
         If txt時間From.Text = vbNullString Then
-            ' The first four characters of gintSTART_Time are read as a number and shown as a
-            ' time, e.g. "0930" becomes 930, shown as "09:30".
-            txt時間From.Text = Format(CInt(Mid(gintSTART_Time, 1, 4)), "00:00")
+            ' The hours and minutes of gintSTART_Time (hhmmss) are shown as a time, e.g. 93059
+            ' becomes 930, shown as "09:30".
+            txt時間From.Text = Format(gintSTART_Time \ 100, "00:00")
             txt時間From.Focus()
             mblnERR_On = True
         End If
@@ -510,7 +509,7 @@ Err_Renamed:
 
         '必須チェック
         If txt時間To.Text = vbNullString Then
-            txt時間To.Text = Format(CInt(Mid(gintSTART_Time, 1, 4)), "00:00")
+            txt時間To.Text = Format(gintSTART_Time \ 100, "00:00")
             txt時間To.Focus()
             mblnERR_On = True
         End If

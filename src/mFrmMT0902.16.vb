@@ -250,9 +250,9 @@ Partial Public Class mFrmMT0902
     Private Sub sub画面初期化()
         'データプロパティからデータを取得し初期値をセット
         txt日付From.Text = Format(gintSTART_Date, "0000/00/00")
-        ' The first four digits of the start time are taken as hours and minutes. For example,
-        ' 143059 becomes 1430 and is shown as "14:30".
-        txt時間From.Text = Format(CInt(Mid(gintSTART_Time, 1, 4)), "00:00")
+        ' The hours and minutes of the start time (hhmmss) are shown. For example, 143059
+        ' becomes 1430 and is shown as "14:30".
+        txt時間From.Text = Format(gintSTART_Time \ 100, "00:00")
 
         ' Per the comment further down, 99999 means all stores. In that case both ends of the
         ' store range take their configured defaults. Otherwise From and To are both fixed to the
@@ -295,7 +295,7 @@ Partial Public Class mFrmMT0902
         txtダミー3From.Text = gudt項目Data(C_ダミー3).mlngInitFrom
 
         txt日付To.Text = Format(gintSTART_Date, "0000/00/00")
-        txt時間To.Text = Format(CInt(Mid(gintSTART_Time, 1, 4)), "00:00")
+        txt時間To.Text = Format(gintSTART_Time \ 100, "00:00")
         If gintIni処理店舗 = 99999 Then
             txt店舗To.Text = gudt項目Data(3).mlngInitTo
         Else

@@ -139,9 +139,7 @@ Partial Public Class mFrmMT0902
             If IsDate(txt発注日付From.Text) Then
                 mclMCalenderFrom.SelectionEnd = CDate(txt発注日付From.Text)
             Else
-                ' The start date is converted here without the slash mask, unlike the double-click
-                ' handlers.
-                mclMCalenderFrom.SelectionEnd = CDate(gintSTART_Date.ToString)
+                mclMCalenderFrom.SelectionEnd = CDate(Format(gintSTART_Date, "0000/00/00"))
             End If
             subタグ処理()
             mclMCalenderFrom.Focus()
@@ -295,6 +293,7 @@ Partial Public Class mFrmMT0902
             lbl部門NmTo.Text = mstrNm
             mintHomeFlag = 0
         ElseIf mblnChk_Cancel = True Or txt部門To.NnsErrValue = True Then
+            GoTo NO_CHECK
         Else
             If txt部門To.Text = vbNullString Then '項目に入力がない場合
                 txt部門To.Text = CStr(gudt項目Data(6).mlngInitTo)
@@ -322,6 +321,7 @@ Partial Public Class mFrmMT0902
             Me.CntFP.mcntFPstrMsg = ""
             Me.CntFP.cntsubFP_Disp(5)
         End If
+NO_CHECK:
 
         mblnChk_Cancel = False
         If mblnERR_On = True Then
@@ -570,6 +570,7 @@ Partial Public Class mFrmMT0902
             lbl顧客NmTo.Text = mstrNm
             mintHomeFlag = 0
         ElseIf mblnChk_Cancel = True Or txt顧客To.NnsErrValue = True Then
+            GoTo NO_CHECK
         Else
             If txt顧客To.Text = vbNullString Then '項目に入力がない場合
                 txt顧客To.Text = CStr(gudt項目Data(C_顧客).mlngInitTo)
@@ -597,6 +598,7 @@ Partial Public Class mFrmMT0902
             Me.CntFP.mcntFPstrMsg = ""
             Me.CntFP.cntsubFP_Disp(5)
         End If
+NO_CHECK:
 
         mblnChk_Cancel = False
         If mblnERR_On = True Then

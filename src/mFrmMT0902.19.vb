@@ -89,9 +89,8 @@ Partial Public Class mFrmMT0902
         End If
 
 
-        ' Even on this early exit the From/To comparison below still runs, because the exit label
-        ' comes before it.
-        If mblnChk_Cancel Or txt大分類To.NnsErrValue Then GoTo txt大分類Lostfocus_Exit
+        ' This early exit also skips the From/To comparison below.
+        If mblnChk_Cancel Or txt大分類To.NnsErrValue Then GoTo txt大分類Lostfocus_End
 
         ' An empty box is refilled with the default and focus is kept here instead of accepting a
         ' blank.
@@ -128,6 +127,7 @@ txt大分類Lostfocus_Exit:
             CntFP.mcntFPstrMsg = ""
             CntFP.cntsubFP_Disp(5)
         End If
+txt大分類Lostfocus_End:
 
         ' Reset first, then set again if this field failed, so the flag reflects only this
         ' handler's result.
@@ -248,8 +248,8 @@ txtダミー2Lostfocus_Exit:
         mblnERR_On = False
         '共通
         mconCONTROL = Me.ActiveControl
-        ' Unlike the code fields, the exit label here follows the comparison, so a cancelled check
-        ' also skips the From/To comparison.
+        ' The exit label here follows the comparison, so a cancelled check also skips the From/To
+        ' comparison.
         If mblnChk_Cancel Or txtダミー2To.NnsErrValue Then GoTo txtダミー2Lostfocus_Exit
         If txtダミー2To.Text = vbNullString Then
             txtダミー2To.Text = gudt項目Data(C_ダミー2).mlngInitTo
@@ -355,7 +355,7 @@ txt移動先店舗Lostfocus_Exit:
             mintHomeFlag = 0
             GoTo txt移動先店舗Lostfocus_Exit
         End If
-        If mblnChk_Cancel Or txt移動先店舗To.NnsErrValue Then GoTo txt移動先店舗Lostfocus_Exit
+        If mblnChk_Cancel Or txt移動先店舗To.NnsErrValue Then GoTo txt移動先店舗Lostfocus_End
 
         If txt移動先店舗To.Text = vbNullString Then
             txt移動先店舗To.Text = gudt項目Data(C_移動先店舗).mlngInitTo
@@ -372,8 +372,8 @@ txt移動先店舗Lostfocus_Exit:
         End If
 
 txt移動先店舗Lostfocus_Exit:
-        ' Runs also after a lookup via Home or a cancelled check, since the exit label precedes
-        ' it.
+        ' Runs also after a lookup via Home, since the exit label precedes it. A cancelled check
+        ' goes past it.
         If CLng(txt移動先店舗From.Text) > CLng(txt移動先店舗To.Text) Then
             Dim d As clsCommDB.mclsCommDB
             d = gobjCommDB
@@ -388,6 +388,7 @@ txt移動先店舗Lostfocus_Exit:
             CntFP.mcntFPstrMsg = ""
             CntFP.cntsubFP_Disp(5)
         End If
+txt移動先店舗Lostfocus_End:
 
         mblnChk_Cancel = False
 

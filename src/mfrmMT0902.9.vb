@@ -56,7 +56,7 @@ Partial Public Class mFrmMT0902
                 If mdecRec_Cnt > 0 Then                         'すでにデータが存在している
                     gintPrintType = 1
                     Call mFrmRptPrint.ShowDialog()              '印刷実行
-                    mFrmRptPrint = Nothing
+                    mFrmRptPrint.Dispose()
                 End If
             End If
         ElseIf e = 6 Then '６が指定された時
@@ -89,7 +89,7 @@ Partial Public Class mFrmMT0902
 
                     gintPrintType = 2
                     Call mFrmRptPrint.ShowDialog()                  'プレビュー表示実行
-                    mFrmRptPrint = Nothing
+                    mFrmRptPrint.Dispose()
 
                     If gobjCommDB.FncGET_MSG(C_伝票日付, C_伝票日付) = True Then
                         Me.CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1
@@ -130,7 +130,7 @@ Partial Public Class mFrmMT0902
                     If intTrancRtn = 0 Then
                         gintPrintType = 3
                         Call mFrmRptPrint.ShowDialog()              '印刷プレビュー実行
-                        mFrmRptPrint = Nothing
+                        mFrmRptPrint.Dispose()
                     End If
                 Else
                     ' With no rows the message line is cleared.
@@ -682,6 +682,7 @@ Partial Public Class mFrmMT0902
             lblクラスNmTo.Text = mstrNm
             mintHomeFlag = 0
         ElseIf mblnChk_Cancel Or txtクラスTo.NnsErrValue = True Then
+            GoTo NO_CHECK
         Else
             ' An empty box is refilled with the initial To value and marked as an input error, as
             ' on the From side.
@@ -702,8 +703,8 @@ Partial Public Class mFrmMT0902
 
         End If
 
-        ' This check runs on every exit from the To box, including after a dialog pick or a
-        ' skipped check. CLng needs both boxes to hold numbers. Equal bounds pass.
+        ' This check runs on every exit from the To box that was checked or set by a dialog pick.
+        ' A skipped check goes past it. Equal bounds pass.
         If CLng(txtクラスFrom.Text) > CLng(txtクラスTo.Text) Then
             If gobjCommDB.FncGET_MSG(16, 16) = True Then
                 Me.CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1
@@ -716,6 +717,7 @@ Partial Public Class mFrmMT0902
             Me.CntFP.mcntFPstrMsg = ""
             Me.CntFP.cntsubFP_Disp(5)
         End If
+NO_CHECK:
 
         mblnChk_Cancel = False
         If mblnERR_On = True Then

@@ -259,14 +259,21 @@ Public Class JobTest
 
     <Fact>
     Public Sub 条件入力_Enterで写す_名称表示_範囲エラー_空は初期値()
-        Dim strNm As String = Nothing, strMsg As String = Nothing, strFrom As String = Nothing
+        Dim strNm As String = Nothing, strMsg As String = Nothing, strFrom As String = Nothing, strErr As String = Nothing
         sub画面で(Of mFrmMT0902)(Sub(f) fnc部品(f, "txt店舗From").Focus())
         sub画面で(Of mFrmMT0902)(Sub(f) fnc部品(f, "txt店舗From").Text = "2")
         sub部品キー("txt店舗From", Keys.Enter)                'Enter で To へ写して次へ
         sub画面で(Of mFrmMT0902)(Sub(f) strNm = fnc部品(f, "lbl店舗NmFrom").Text & "/" & fnc部品(f, "txt店舗To").Text)
         sub入力("txt店舗To", "1", "txt伝票日付From")
         sub画面で(Of mFrmMT0902)(Sub(f) strMsg = f.CntFP.mcntFPstrMsg & "/" & f.ActiveControl.Name)
+        sub入力("txt店舗To", "", "txt伝票日付From")              '範囲エラーの後、空で抜けても落ちない
         sub入力("txt店舗To", "2", "txt伝票日付From")
+        sub入力("txt担当To", "a", "txt伝票日付From")              '数字でない値は入力ボックスのメッセージだけ
+        sub画面で(Of mFrmMT0902)(Sub(f) strErr = f.CntFP.mcntFPstrMsg & "/" & f.ActiveControl.Name)
+        sub入力("txt担当To", "99999", "txt顧客To")
+        sub入力("txt顧客To", "a", "txt伝票日付From")
+        sub画面で(Of mFrmMT0902)(Sub(f) strErr = strErr & "/" & f.CntFP.mcntFPstrMsg & "/" & f.ActiveControl.Name)
+        sub入力("txt顧客To", "9999999999999", "txt伝票日付From")
         sub入力("txt顧客From", "", "txt顧客To")
         sub画面で(Of mFrmMT0902)(Sub(f) strFrom = fnc部品(f, "txt顧客From").Text & "/" & f.ActiveControl.Name)
         sub画面キー(Keys.F1)
@@ -274,6 +281,7 @@ Public Class JobTest
         Assert.Equal("駅前店/2", strNm)
         Assert.Equal("開始が終了より大きくなっています。/txt店舗To", strMsg)
         Assert.Equal("0/txt顧客From", strFrom)
+        Assert.Equal("入力は 0-99999 です。/txt担当To/入力は 0-9999999999999 です。/txt顧客To", strErr)
     End Sub
 
     ''' <summary>伝票日付を 2026/01/01 ～ 2026/12/31 にする（From を抜けると To へ写るので To は後で）</summary>
