@@ -28,6 +28,11 @@ Partial Public Class mFrmMT0902
         Me.CntFP.mcntFPstrMsg = ""                          'メッセージを消す
         Me.CntFP.cntsubFP_Disp(5)
 
+        '入力ボックスが値の誤りでフォーカスを取り戻したままなら入力エラー
+        If TypeOf Me.ActiveControl Is NnsTextBox.NnsTextBox Then
+            If CType(Me.ActiveControl, NnsTextBox.NnsTextBox).NnsErrValue = True Then mblnERR_On = True
+        End If
+
         If e = 1 Then '１が指定された時
             Me.Close()                                  '終了ボタン処理
         ElseIf e = 3 Then '３が指定された時

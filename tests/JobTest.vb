@@ -273,6 +273,8 @@ Public Class JobTest
         sub入力("txt担当To", "99999", "txt顧客To")
         sub入力("txt顧客To", "a", "txt伝票日付From")
         sub画面で(Of mFrmMT0902)(Sub(f) strErr = strErr & "/" & f.CntFP.mcntFPstrMsg & "/" & f.ActiveControl.Name)
+        sub画面キー(Keys.F5)                                      '誤りを残したまま F5 → メッセージ 17
+        sub画面で(Of mFrmMT0902)(Sub(f) strErr = strErr & "/" & f.CntFP.mcntFPstrMsg)
         sub入力("txt顧客To", "9999999999999", "txt伝票日付From")
         sub入力("txt顧客From", "", "txt顧客To")
         sub画面で(Of mFrmMT0902)(Sub(f) strFrom = fnc部品(f, "txt顧客From").Text & "/" & f.ActiveControl.Name)
@@ -281,7 +283,7 @@ Public Class JobTest
         Assert.Equal("駅前店/2", strNm)
         Assert.Equal("開始が終了より大きくなっています。/txt店舗To", strMsg)
         Assert.Equal("0/txt顧客From", strFrom)
-        Assert.Equal("入力は 0-99999 です。/txt担当To/入力は 0-9999999999999 です。/txt顧客To", strErr)
+        Assert.Equal("入力は 0-99999 です。/txt担当To/入力は 0-9999999999999 です。/txt顧客To/入力エラーがあります。訂正してください。", strErr)
     End Sub
 
     ''' <summary>伝票日付を 2026/01/01 ～ 2026/12/31 にする（From を抜けると To へ写るので To は後で）</summary>
