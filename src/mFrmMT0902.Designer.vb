@@ -1,822 +1,908 @@
-Partial Class mFrmMT0902
+Partial Public Class mFrmMT0902
     Inherits System.Windows.Forms.Form
 
-    'メモ：以下のプロシージャは Windows フォーム デザイナで必要です。
+#Region " Windows フォーム デザイナで生成されたコード "
+
+    'メモ: 以下のプロシージャは Windows フォーム デザイナで必要です。
     'Windows フォーム デザイナを使用して変更できます。  
     'コード エディタを使って変更しないでください。
-    <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart2()
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.lbl時間 = New System.Windows.Forms.Label
+        Me.lbl店舗 = New System.Windows.Forms.Label
+        Me.lbl大分類 = New System.Windows.Forms.Label
+        Me.lbl分類 = New System.Windows.Forms.Label
+        Me.CntFP = New cntFkeyPanel.cntFkeyPanel
+        Me.lblMemo1 = New System.Windows.Forms.Label
+        Me.CntHP = New cntHaedPanel.cntHeadPanel
+        Me.lbl処理区分 = New System.Windows.Forms.Label
+        Me.txt分類From = New NnsTextBox.NnsTextBox
+        Me.txt大分類From = New NnsTextBox.NnsTextBox
+        Me.txt店舗From = New NnsTextBox.NnsTextBox
+        Me.txt時間From = New NnsTextBox.NnsTextBox
+        Me.lbl部門 = New System.Windows.Forms.Label
+        Me.txt部門From = New NnsTextBox.NnsTextBox
+        Me.txt日付From = New NnsTextBox.NnsTextBox
+        Me.lbl日付 = New System.Windows.Forms.Label
+        Me.lbl仕入 = New System.Windows.Forms.Label
+        Me.lblメーカー = New System.Windows.Forms.Label
+        Me.lblクラス = New System.Windows.Forms.Label
+        Me.lbl商品 = New System.Windows.Forms.Label
+        Me.lbl担当 = New System.Windows.Forms.Label
+        Me.lbl顧客 = New System.Windows.Forms.Label
+        Me.lbl客層 = New System.Windows.Forms.Label
+        Me.lbl酒級 = New System.Windows.Forms.Label
+        Me.lbl棚番号 = New System.Windows.Forms.Label
+        Me.lbl端末番号 = New System.Windows.Forms.Label
+        Me.txt仕入From = New NnsTextBox.NnsTextBox
+        Me.txtメーカーFrom = New NnsTextBox.NnsTextBox
+        Me.txtクラスFrom = New NnsTextBox.NnsTextBox
+        Me.txt商品From = New NnsTextBox.NnsTextBox
+        Me.txt商品To = New NnsTextBox.NnsTextBox
+        Me.txtクラスTo = New NnsTextBox.NnsTextBox
+        Me.txtメーカーTo = New NnsTextBox.NnsTextBox
+        Me.txt仕入To = New NnsTextBox.NnsTextBox
+        Me.txt日付To = New NnsTextBox.NnsTextBox
+        Me.txt部門To = New NnsTextBox.NnsTextBox
+        Me.txt分類To = New NnsTextBox.NnsTextBox
+        Me.txt大分類To = New NnsTextBox.NnsTextBox
+        Me.txt店舗To = New NnsTextBox.NnsTextBox
+        Me.txt時間To = New NnsTextBox.NnsTextBox
+        Me.lbl商品から = New System.Windows.Forms.Label
+        Me.lblクラスから = New System.Windows.Forms.Label
+        Me.lblメーカーから = New System.Windows.Forms.Label
+        Me.lbl仕入から = New System.Windows.Forms.Label
+        Me.lbl日付から = New System.Windows.Forms.Label
+        Me.lbl部門から = New System.Windows.Forms.Label
+        Me.lbl分類から = New System.Windows.Forms.Label
+        Me.lbl大分類から = New System.Windows.Forms.Label
+        Me.lbl店舗から = New System.Windows.Forms.Label
+        Me.lbl時間から = New System.Windows.Forms.Label
+        Me.lbl担当から = New System.Windows.Forms.Label
+        Me.txt担当To = New NnsTextBox.NnsTextBox
+        Me.txt担当From = New NnsTextBox.NnsTextBox
+        Me.lbl顧客から = New System.Windows.Forms.Label
+        Me.txt顧客To = New NnsTextBox.NnsTextBox
+        Me.txt顧客From = New NnsTextBox.NnsTextBox
+        Me.lbl客層から = New System.Windows.Forms.Label
+        Me.txt客層To = New NnsTextBox.NnsTextBox
+        Me.txt客層From = New NnsTextBox.NnsTextBox
+        Me.lbl酒級から = New System.Windows.Forms.Label
+        Me.txt酒級To = New NnsTextBox.NnsTextBox
+        Me.txt酒級From = New NnsTextBox.NnsTextBox
+        Me.lbl棚番号から = New System.Windows.Forms.Label
+        Me.txt棚番号To = New NnsTextBox.NnsTextBox
+        Me.txt棚番号From = New NnsTextBox.NnsTextBox
+        Me.lbl端末番号から = New System.Windows.Forms.Label
+        Me.txt端末番号To = New NnsTextBox.NnsTextBox
+        Me.txt端末番号From = New NnsTextBox.NnsTextBox
+        Me.lblレジ番号から = New System.Windows.Forms.Label
+        Me.txtレジ番号To = New NnsTextBox.NnsTextBox
+        Me.txtレジ番号From = New NnsTextBox.NnsTextBox
+        Me.lblレジ番号 = New System.Windows.Forms.Label
+        Me.lbl区分から = New System.Windows.Forms.Label
+        Me.txt区分To = New NnsTextBox.NnsTextBox
+        Me.txt区分From = New NnsTextBox.NnsTextBox
+        Me.lbl区分 = New System.Windows.Forms.Label
+        Me.lbl振替区分から = New System.Windows.Forms.Label
+        Me.txt振替区分To = New NnsTextBox.NnsTextBox
+        Me.txt振替区分From = New NnsTextBox.NnsTextBox
+        Me.lbl振替区分 = New System.Windows.Forms.Label
+        Me.lbl伝票番号から = New System.Windows.Forms.Label
+        Me.txt伝票番号To = New NnsTextBox.NnsTextBox
+        Me.txt伝票番号From = New NnsTextBox.NnsTextBox
+        Me.lbl伝票番号 = New System.Windows.Forms.Label
+        Me.lbl日付NmFrom = New System.Windows.Forms.Label
+        Me.lbl時間NmFrom = New System.Windows.Forms.Label
+        Me.lbl店舗NmFrom = New System.Windows.Forms.Label
+        Me.lbl大分類NmFrom = New System.Windows.Forms.Label
+        Me.lbl分類NmFrom = New System.Windows.Forms.Label
+        Me.lblメーカーNmFrom = New System.Windows.Forms.Label
+        Me.lbl仕入NmFrom = New System.Windows.Forms.Label
+        Me.lbl部門NmFrom = New System.Windows.Forms.Label
+        Me.lblクラスNmFrom = New System.Windows.Forms.Label
+        Me.lbl商品NmFrom = New System.Windows.Forms.Label
+        Me.lbl商品NmTo = New System.Windows.Forms.Label
+        Me.lblクラスNmTo = New System.Windows.Forms.Label
+        Me.lblメーカーNmTo = New System.Windows.Forms.Label
+        Me.lbl仕入NmTo = New System.Windows.Forms.Label
+        Me.lbl部門NmTo = New System.Windows.Forms.Label
+        Me.lbl分類NmTo = New System.Windows.Forms.Label
+        Me.lbl大分類NmTo = New System.Windows.Forms.Label
+        Me.lbl店舗NmTo = New System.Windows.Forms.Label
+        Me.lbl時間NmTo = New System.Windows.Forms.Label
+        Me.lbl日付NmTo = New System.Windows.Forms.Label
+        Me.lbl日付Note = New System.Windows.Forms.Label
+        Me.lbl時間Note = New System.Windows.Forms.Label
+        Me.lbl店舗Note = New System.Windows.Forms.Label
+        Me.lbl大分類Note = New System.Windows.Forms.Label
+        Me.lbl分類Note = New System.Windows.Forms.Label
+        Me.lbl部門Note = New System.Windows.Forms.Label
+        Me.lbl仕入Note = New System.Windows.Forms.Label
+        Me.lblメーカーNote = New System.Windows.Forms.Label
+        Me.lblクラスNote = New System.Windows.Forms.Label
+        Me.lbl商品Note = New System.Windows.Forms.Label
+        Me.lbl伝票番号NmFrom = New System.Windows.Forms.Label
+        Me.lbl振替区分NmFrom = New System.Windows.Forms.Label
+        Me.lbl区分NmFrom = New System.Windows.Forms.Label
+        Me.lbl端末番号NmFrom = New System.Windows.Forms.Label
+        Me.lbl棚番号NmFrom = New System.Windows.Forms.Label
+        Me.lblレジ番号NmFrom = New System.Windows.Forms.Label
+        Me.lbl酒級NmFrom = New System.Windows.Forms.Label
+        Me.lbl客層NmFrom = New System.Windows.Forms.Label
+        Me.lbl顧客NmFrom = New System.Windows.Forms.Label
+        Me.lbl担当NmFrom = New System.Windows.Forms.Label
+        Me.lbl伝票番号NmTo = New System.Windows.Forms.Label
+        Me.lbl振替区分NmTo = New System.Windows.Forms.Label
+        Me.lbl区分NmTo = New System.Windows.Forms.Label
+        Me.lbl端末番号NmTo = New System.Windows.Forms.Label
+        Me.lbl棚番号NmTo = New System.Windows.Forms.Label
+        Me.lblレジ番号NmTo = New System.Windows.Forms.Label
+        Me.lbl酒級NmTo = New System.Windows.Forms.Label
+        Me.lbl客層NmTo = New System.Windows.Forms.Label
+        Me.lbl顧客NmTo = New System.Windows.Forms.Label
+        Me.lbl担当NmTo = New System.Windows.Forms.Label
+        Me.lbl担当Note = New System.Windows.Forms.Label
+        Me.lbl顧客Note = New System.Windows.Forms.Label
+        Me.lbl客層Note = New System.Windows.Forms.Label
+        Me.lbl酒級Note = New System.Windows.Forms.Label
+        Me.lblレジ番号Note = New System.Windows.Forms.Label
+        Me.lbl棚番号Note = New System.Windows.Forms.Label
+        Me.lbl端末番号Note = New System.Windows.Forms.Label
+        Me.lbl区分Note = New System.Windows.Forms.Label
+        Me.lbl振替区分Note = New System.Windows.Forms.Label
+        Me.lbl伝票番号Note = New System.Windows.Forms.Label
+        Me.lbl特売 = New System.Windows.Forms.Label
+        Me.lbl委託 = New System.Windows.Forms.Label
+        Me.lbl移動先店舗 = New System.Windows.Forms.Label
+        Me.lbl年月 = New System.Windows.Forms.Label
+        Me.lbl伝票日付 = New System.Windows.Forms.Label
+        Me.lbl入荷日付 = New System.Windows.Forms.Label
+        Me.lbl発注日付 = New System.Windows.Forms.Label
+        Me.lblダミー1 = New System.Windows.Forms.Label
+        Me.lblダミー2 = New System.Windows.Forms.Label
+        Me.lblダミー3 = New System.Windows.Forms.Label
+        Me.txt特売From = New NnsTextBox.NnsTextBox
+        Me.txt委託From = New NnsTextBox.NnsTextBox
+        Me.txt移動先店舗From = New NnsTextBox.NnsTextBox
+        Me.txt年月From = New NnsTextBox.NnsTextBox
+        Me.txt伝票日付From = New NnsTextBox.NnsTextBox
+        Me.txt入荷日付From = New NnsTextBox.NnsTextBox
+        Me.txt発注日付From = New NnsTextBox.NnsTextBox
+        Me.txtダミー1From = New NnsTextBox.NnsTextBox
+        Me.txtダミー2From = New NnsTextBox.NnsTextBox
+        Me.txtダミー3From = New NnsTextBox.NnsTextBox
+        Me.lbl特売から = New System.Windows.Forms.Label
+        Me.lbl年月から = New System.Windows.Forms.Label
+        Me.lbl委託から = New System.Windows.Forms.Label
+        Me.lbl移動先店舗から = New System.Windows.Forms.Label
+        Me.lbl伝票日付から = New System.Windows.Forms.Label
+        Me.lbl入荷日付から = New System.Windows.Forms.Label
+        Me.lbl発注日付から = New System.Windows.Forms.Label
+        Me.lblダミー1から = New System.Windows.Forms.Label
+        Me.lblダミー2から = New System.Windows.Forms.Label
+        Me.lblダミー3から = New System.Windows.Forms.Label
+        Me.txt特売To = New NnsTextBox.NnsTextBox
+        Me.txt委託To = New NnsTextBox.NnsTextBox
+        Me.txt移動先店舗To = New NnsTextBox.NnsTextBox
+        Me.txt年月To = New NnsTextBox.NnsTextBox
+        Me.txt伝票日付To = New NnsTextBox.NnsTextBox
+        Me.txt入荷日付To = New NnsTextBox.NnsTextBox
+        Me.txt発注日付To = New NnsTextBox.NnsTextBox
+        Me.txtダミー1To = New NnsTextBox.NnsTextBox
+        Me.txtダミー2To = New NnsTextBox.NnsTextBox
+        Me.txtダミー3To = New NnsTextBox.NnsTextBox
+        Me.lbl特売NmFrom = New System.Windows.Forms.Label
+        Me.lbl委託NmFrom = New System.Windows.Forms.Label
+        Me.lbl移動先店舗NmFrom = New System.Windows.Forms.Label
+        Me.lbl年月NmFrom = New System.Windows.Forms.Label
+        Me.lbl伝票日付NmFrom = New System.Windows.Forms.Label
+        Me.lbl入荷日付NmFrom = New System.Windows.Forms.Label
+        Me.lbl発注日付NmFrom = New System.Windows.Forms.Label
+        Me.lblダミー1NmFrom = New System.Windows.Forms.Label
+        Me.lblダミー2NmFrom = New System.Windows.Forms.Label
+        Me.lblダミー3NmFrom = New System.Windows.Forms.Label
+        Me.lbl特売NmTo = New System.Windows.Forms.Label
+        Me.lbl委託NmTo = New System.Windows.Forms.Label
+        Me.lbl移動先店舗NmTo = New System.Windows.Forms.Label
+        Me.lbl年月NmTo = New System.Windows.Forms.Label
+        Me.lbl伝票日付NmTo = New System.Windows.Forms.Label
+        Me.lbl入荷日付NmTo = New System.Windows.Forms.Label
+        Me.lbl発注日付NmTo = New System.Windows.Forms.Label
+        Me.lblダミー1NmTo = New System.Windows.Forms.Label
+        Me.lblダミー2NmTo = New System.Windows.Forms.Label
+        Me.lblダミー3NmTo = New System.Windows.Forms.Label
+        Me.lbl特売Note = New System.Windows.Forms.Label
+        Me.lbl委託Note = New System.Windows.Forms.Label
+        Me.lbl移動先店舗Note = New System.Windows.Forms.Label
+        Me.lbl年月Note = New System.Windows.Forms.Label
+        Me.lbl伝票日付Note = New System.Windows.Forms.Label
+        Me.lbl入荷日付Note = New System.Windows.Forms.Label
+        Me.lbl発注日付Note = New System.Windows.Forms.Label
+        Me.lblダミー1Note = New System.Windows.Forms.Label
+        Me.lblダミー2Note = New System.Windows.Forms.Label
+        Me.lblダミー3Note = New System.Windows.Forms.Label
+        Me.gbxMain1 = New System.Windows.Forms.GroupBox
+        Me.rbn4_1 = New System.Windows.Forms.RadioButton
+        Me.rbn3_1 = New System.Windows.Forms.RadioButton
+        Me.rbn2_1 = New System.Windows.Forms.RadioButton
+        Me.rbn1_1 = New System.Windows.Forms.RadioButton
+        Me.gbxMain2 = New System.Windows.Forms.GroupBox
+        Me.rbn4_2 = New System.Windows.Forms.RadioButton
+        Me.rbn3_2 = New System.Windows.Forms.RadioButton
+        Me.rbn2_2 = New System.Windows.Forms.RadioButton
+        Me.rbn1_2 = New System.Windows.Forms.RadioButton
+        Me.mclMCalenderFrom = New System.Windows.Forms.MonthCalendar
+        Me.mclMCalenderTo = New System.Windows.Forms.MonthCalendar
+        Me.cbo移動先店舗From = New System.Windows.Forms.ComboBox
+        Me.cbo特売From = New System.Windows.Forms.ComboBox
+        Me.cboレジ番号From = New System.Windows.Forms.ComboBox
+        Me.cbo顧客From = New System.Windows.Forms.ComboBox
+        Me.cbo担当From = New System.Windows.Forms.ComboBox
+        Me.cbo商品From = New System.Windows.Forms.ComboBox
+        Me.cboクラスFrom = New System.Windows.Forms.ComboBox
+        Me.cboメーカーFrom = New System.Windows.Forms.ComboBox
+        Me.cbo仕入From = New System.Windows.Forms.ComboBox
+        Me.cbo部門From = New System.Windows.Forms.ComboBox
+        Me.cbo分類From = New System.Windows.Forms.ComboBox
+        Me.cbo大分類From = New System.Windows.Forms.ComboBox
+        Me.cbo店舗From = New System.Windows.Forms.ComboBox
+        Me.cbo年月From = New System.Windows.Forms.ComboBox
+        Me.cboダミー3From = New System.Windows.Forms.ComboBox
+        Me.cboダミー2From = New System.Windows.Forms.ComboBox
+        Me.cboダミー1From = New System.Windows.Forms.ComboBox
+        Me.cbo発注日付From = New System.Windows.Forms.ComboBox
+        Me.cbo入荷日付From = New System.Windows.Forms.ComboBox
+        Me.cbo伝票日付From = New System.Windows.Forms.ComboBox
+        Me.cbo委託From = New System.Windows.Forms.ComboBox
+        Me.cbo伝票番号From = New System.Windows.Forms.ComboBox
+        Me.cbo振替区分From = New System.Windows.Forms.ComboBox
+        Me.cbo区分From = New System.Windows.Forms.ComboBox
+        Me.cbo端末番号From = New System.Windows.Forms.ComboBox
+        Me.cbo棚番号From = New System.Windows.Forms.ComboBox
+        Me.cbo酒級From = New System.Windows.Forms.ComboBox
+        Me.cbo客層From = New System.Windows.Forms.ComboBox
+        Me.cbo時間From = New System.Windows.Forms.ComboBox
+        Me.cbo日付From = New System.Windows.Forms.ComboBox
+        Me.cbo年月To = New System.Windows.Forms.ComboBox
+        Me.cboダミー3To = New System.Windows.Forms.ComboBox
+        Me.cboダミー2To = New System.Windows.Forms.ComboBox
+        Me.cboダミー1To = New System.Windows.Forms.ComboBox
+        Me.cbo発注日付To = New System.Windows.Forms.ComboBox
+        Me.cbo入荷日付To = New System.Windows.Forms.ComboBox
+        Me.cbo伝票日付To = New System.Windows.Forms.ComboBox
+        Me.cbo委託To = New System.Windows.Forms.ComboBox
+        Me.cbo伝票番号To = New System.Windows.Forms.ComboBox
+        Me.cbo振替区分To = New System.Windows.Forms.ComboBox
+        Me.cbo区分To = New System.Windows.Forms.ComboBox
+        Me.cbo端末番号To = New System.Windows.Forms.ComboBox
+        Me.cbo棚番号To = New System.Windows.Forms.ComboBox
+        Me.cbo酒級To = New System.Windows.Forms.ComboBox
+        Me.cbo客層To = New System.Windows.Forms.ComboBox
+        Me.cbo時間To = New System.Windows.Forms.ComboBox
+        Me.cbo日付To = New System.Windows.Forms.ComboBox
+        Me.cbo移動先店舗To = New System.Windows.Forms.ComboBox
+        Me.cbo特売To = New System.Windows.Forms.ComboBox
+        Me.cboレジ番号To = New System.Windows.Forms.ComboBox
+        Me.cbo顧客To = New System.Windows.Forms.ComboBox
+        Me.cbo担当To = New System.Windows.Forms.ComboBox
+        Me.cbo商品To = New System.Windows.Forms.ComboBox
+        Me.cboクラスTo = New System.Windows.Forms.ComboBox
+        Me.cboメーカーTo = New System.Windows.Forms.ComboBox
+        Me.cbo仕入To = New System.Windows.Forms.ComboBox
+        Me.cbo部門To = New System.Windows.Forms.ComboBox
+        Me.cbo分類To = New System.Windows.Forms.ComboBox
+        Me.cbo大分類To = New System.Windows.Forms.ComboBox
+        Me.cbo店舗To = New System.Windows.Forms.ComboBox
+        Me.gbxMain1.SuspendLayout()
+        Me.gbxMain2.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'lbl時間
+        '
+        Me.lbl時間.BackColor = System.Drawing.Color.Transparent
+        Me.lbl時間.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl時間.Enabled = False
+        Me.lbl時間.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl時間.Location = New System.Drawing.Point(C_顧客, 146)
+        Me.lbl時間.Name = "lbl時間"
+        Me.lbl時間.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lbl時間.TabIndex = 0
+        Me.lbl時間.Text = "時間:"
+        Me.lbl時間.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.lbl時間.Visible = False
+        '
+        'lbl店舗
+        '
+        Me.lbl店舗.BackColor = System.Drawing.Color.Transparent
+        Me.lbl店舗.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl店舗.Enabled = False
+        Me.lbl店舗.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl店舗.Location = New System.Drawing.Point(C_顧客, 187)
+        Me.lbl店舗.Name = "lbl店舗"
+        Me.lbl店舗.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lbl店舗.TabIndex = 0
+        Me.lbl店舗.Text = "店舗:"
+        Me.lbl店舗.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.lbl店舗.Visible = False
+        '
+        'lbl大分類
+        '
+        Me.lbl大分類.BackColor = System.Drawing.Color.Transparent
+        Me.lbl大分類.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl大分類.Enabled = False
+        Me.lbl大分類.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl大分類.Location = New System.Drawing.Point(C_顧客, 234)
+        Me.lbl大分類.Name = "lbl大分類"
+        Me.lbl大分類.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lbl大分類.TabIndex = 0
+        Me.lbl大分類.Text = "大分類:"
+        Me.lbl大分類.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.lbl大分類.Visible = False
+        '
+        'lbl分類
+        '
+        Me.lbl分類.BackColor = System.Drawing.Color.Transparent
+        Me.lbl分類.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl分類.Enabled = False
+        Me.lbl分類.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl分類.Location = New System.Drawing.Point(C_顧客, 279)
+        Me.lbl分類.Name = "lbl分類"
+        Me.lbl分類.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lbl分類.TabIndex = 0
+        Me.lbl分類.Text = "分類:"
+        Me.lbl分類.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.lbl分類.Visible = False
+        '
+        'CntFP
+        '
+        Me.CntFP.Location = New System.Drawing.Point(0, 616)
+        Me.CntFP.Name = "CntFP"
+        Me.CntFP.Size = New System.Drawing.Size(1012, 100)
+        Me.CntFP.TabIndex = 0
+        Me.CntFP.TabStop = False
+        '
+        'lblMemo1
+        '
+        Me.lblMemo1.BackColor = System.Drawing.Color.Transparent
+        Me.lblMemo1.Font = New System.Drawing.Font("MS UI Gothic", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblMemo1.ForeColor = System.Drawing.Color.Blue
+        Me.lblMemo1.Location = New System.Drawing.Point(8, 592)
+        Me.lblMemo1.Name = "lblMemo1"
+        Me.lblMemo1.Size = New System.Drawing.Size(996, C_年月)
+        Me.lblMemo1.TabIndex = 0
+        Me.lblMemo1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'CntHP
+        '
+        Me.CntHP.Location = New System.Drawing.Point(0, -4)
+        Me.CntHP.Name = "CntHP"
+        Me.CntHP.Size = New System.Drawing.Size(1012, 96)
+        Me.CntHP.TabIndex = 0
+        Me.CntHP.TabStop = False
+        '
+        'lbl処理区分
+        '
+        Me.lbl処理区分.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.lbl処理区分.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl処理区分.Location = New System.Drawing.Point(4, 60)
+        Me.lbl処理区分.Name = "lbl処理区分"
+        Me.lbl処理区分.Size = New System.Drawing.Size(253, C_ダミー1)
+        Me.lbl処理区分.TabIndex = 0
+        Me.lbl処理区分.TextAlign = System.Drawing.ContentAlignment.BottomLeft
+        '
+        'txt分類From
+        '
+        Me.txt分類From.Enabled = False
+        Me.txt分類From.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.txt分類From.ImeMode = System.Windows.Forms.ImeMode.Off
+        Me.txt分類From.Location = New System.Drawing.Point(168, 273)
+        Me.txt分類From.MaxLength = 4
+        Me.txt分類From.Name = "txt分類From"
+        Me.txt分類From.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.None
+        Me.txt分類From.NnsDecimal = 0
+        Me.txt分類From.NnsDefault = ""
+        Me.txt分類From.NnsErrValue = False
+        Me.txt分類From.NnsExitCheck = True
+        Me.txt分類From.NnsFormat = "###0"
+        Me.txt分類From.NnsMaxByte = 4
+        Me.txt分類From.NnsMaxValue = New Decimal(New Integer() {9999, 0, 0, 0})
+        Me.txt分類From.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.txt分類From.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.NUMBER
+        Me.txt分類From.NnsMsg = "入力は 0-9999 です。"
+        Me.txt分類From.NnsNextFocus = True
+        Me.txt分類From.NnsOnlyChar = ""
+        Me.txt分類From.NnsSelAll = True
+        Me.txt分類From.Nnsﾏｲﾅｽ = False
+        Me.txt分類From.Size = New System.Drawing.Size(183, C_ダミー1)
+        Me.txt分類From.TabIndex = 6
+        Me.txt分類From.Tag = "9"
+        Me.txt分類From.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txt分類From.Visible = False
+        '
+        'txt大分類From
+        '
+        Me.txt大分類From.Enabled = False
+        Me.txt大分類From.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.txt大分類From.ImeMode = System.Windows.Forms.ImeMode.Off
+        Me.txt大分類From.Location = New System.Drawing.Point(168, 228)
+        Me.txt大分類From.MaxLength = 4
+        Me.txt大分類From.Name = "txt大分類From"
+        Me.txt大分類From.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.None
+        Me.txt大分類From.NnsDecimal = 0
+        Me.txt大分類From.NnsDefault = ""
+        Me.txt大分類From.NnsErrValue = False
+        Me.txt大分類From.NnsExitCheck = True
+        Me.txt大分類From.NnsFormat = "###0"
+        Me.txt大分類From.NnsMaxByte = 4
+        Me.txt大分類From.NnsMaxValue = New Decimal(New Integer() {9999, 0, 0, 0})
+        Me.txt大分類From.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.txt大分類From.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.NUMBER
+        Me.txt大分類From.NnsMsg = "入力は 0-9999 です。"
+        Me.txt大分類From.NnsNextFocus = True
+        Me.txt大分類From.NnsOnlyChar = ""
+        Me.txt大分類From.NnsSelAll = True
+        Me.txt大分類From.Nnsﾏｲﾅｽ = False
+        Me.txt大分類From.Size = New System.Drawing.Size(183, C_ダミー1)
+        Me.txt大分類From.TabIndex = 5
+        Me.txt大分類From.Tag = "7"
+        Me.txt大分類From.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txt大分類From.Visible = False
+        '
+        'txt店舗From
+        '
+        Me.txt店舗From.Enabled = False
+        Me.txt店舗From.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.txt店舗From.ImeMode = System.Windows.Forms.ImeMode.Off
+        Me.txt店舗From.Location = New System.Drawing.Point(168, 181)
+        Me.txt店舗From.MaxLength = 5
+        Me.txt店舗From.Name = "txt店舗From"
+        Me.txt店舗From.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.None
+        Me.txt店舗From.NnsDecimal = 0
+        Me.txt店舗From.NnsDefault = ""
+        Me.txt店舗From.NnsErrValue = False
+        Me.txt店舗From.NnsExitCheck = True
+        Me.txt店舗From.NnsFormat = "####0"
+        Me.txt店舗From.NnsMaxByte = 5
+        Me.txt店舗From.NnsMaxValue = New Decimal(New Integer() {99999, 0, 0, 0})
+        Me.txt店舗From.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.txt店舗From.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.NUMBER
+        Me.txt店舗From.NnsMsg = "入力は 0-99999 です。"
+        Me.txt店舗From.NnsNextFocus = True
+        Me.txt店舗From.NnsOnlyChar = ""
+        Me.txt店舗From.NnsSelAll = True
+        Me.txt店舗From.Nnsﾏｲﾅｽ = False
+        Me.txt店舗From.Size = New System.Drawing.Size(183, C_ダミー1)
+        Me.txt店舗From.TabIndex = 4
+        Me.txt店舗From.Tag = "5"
+        Me.txt店舗From.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txt店舗From.Visible = False
+        '
+        'txt時間From
+        '
+        Me.txt時間From.Anchor = System.Windows.Forms.AnchorStyles.Right
+        Me.txt時間From.Enabled = False
+        Me.txt時間From.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.txt時間From.ImeMode = System.Windows.Forms.ImeMode.Off
+        Me.txt時間From.Location = New System.Drawing.Point(168, 140)
+        Me.txt時間From.MaxLength = 4
+        Me.txt時間From.Name = "txt時間From"
+        Me.txt時間From.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.None
+        Me.txt時間From.NnsDecimal = 0
+        Me.txt時間From.NnsDefault = ""
+        Me.txt時間From.NnsErrValue = False
+        Me.txt時間From.NnsExitCheck = True
+        Me.txt時間From.NnsFormat = "00:00"
+        Me.txt時間From.NnsMaxByte = 4
+        Me.txt時間From.NnsMaxValue = New Decimal(New Integer() {2359, 0, 0, 0})
+        Me.txt時間From.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.txt時間From.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.TIME_HM
+        Me.txt時間From.NnsMsg = "入力は 時分　です。"
+        Me.txt時間From.NnsNextFocus = True
+        Me.txt時間From.NnsOnlyChar = ""
+        Me.txt時間From.NnsSelAll = True
+        Me.txt時間From.Nnsﾏｲﾅｽ = False
+        Me.txt時間From.Size = New System.Drawing.Size(183, C_ダミー1)
+        Me.txt時間From.TabIndex = 3
+        Me.txt時間From.Tag = "3"
+        Me.txt時間From.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.txt時間From.Visible = False
+        '
+        'lbl部門
+        '
+        Me.lbl部門.BackColor = System.Drawing.Color.Transparent
+        Me.lbl部門.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl部門.Enabled = False
+        Me.lbl部門.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl部門.Location = New System.Drawing.Point(C_顧客, 332)
+        Me.lbl部門.Name = "lbl部門"
+        Me.lbl部門.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lbl部門.TabIndex = 8
+        Me.lbl部門.Text = "部門:"
+        Me.lbl部門.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.lbl部門.Visible = False
+        '
+        'txt部門From
+        '
+        Me.txt部門From.Enabled = False
+        Me.txt部門From.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.txt部門From.ImeMode = System.Windows.Forms.ImeMode.Off
+        Me.txt部門From.Location = New System.Drawing.Point(168, 326)
+        Me.txt部門From.MaxLength = 4
+        Me.txt部門From.Name = "txt部門From"
+        Me.txt部門From.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.None
+        Me.txt部門From.NnsDecimal = 0
+        Me.txt部門From.NnsDefault = ""
+        Me.txt部門From.NnsErrValue = False
+        Me.txt部門From.NnsExitCheck = True
+        Me.txt部門From.NnsFormat = "###0"
+        Me.txt部門From.NnsMaxByte = 4
+        Me.txt部門From.NnsMaxValue = New Decimal(New Integer() {9999, 0, 0, 0})
+        Me.txt部門From.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.txt部門From.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.NUMBER
+        Me.txt部門From.NnsMsg = "入力は 0-9999 です。"
+        Me.txt部門From.NnsNextFocus = True
+        Me.txt部門From.NnsOnlyChar = ""
+        Me.txt部門From.NnsSelAll = True
+        Me.txt部門From.Nnsﾏｲﾅｽ = False
+        Me.txt部門From.Size = New System.Drawing.Size(183, C_ダミー1)
+        Me.txt部門From.TabIndex = 7
+        Me.txt部門From.Tag = "11"
+        Me.txt部門From.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txt部門From.Visible = False
+        '
+        'txt日付From
+        '
+        Me.txt日付From.Anchor = System.Windows.Forms.AnchorStyles.Right
+        Me.txt日付From.Enabled = False
+        Me.txt日付From.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.txt日付From.ImeMode = System.Windows.Forms.ImeMode.Off
+        Me.txt日付From.Location = New System.Drawing.Point(168, 96)
+        Me.txt日付From.MaxLength = 8
+        Me.txt日付From.Name = "txt日付From"
+        Me.txt日付From.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.None
+        Me.txt日付From.NnsDecimal = 0
+        Me.txt日付From.NnsDefault = ""
+        Me.txt日付From.NnsErrValue = False
+        Me.txt日付From.NnsExitCheck = True
+        Me.txt日付From.NnsFormat = "0000/00/00"
+        Me.txt日付From.NnsMaxByte = 8
+        Me.txt日付From.NnsMaxValue = New Decimal(New Integer() {99999999, 0, 0, 0})
+        Me.txt日付From.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.txt日付From.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.DATE_YYYY_MM_DD
+        Me.txt日付From.NnsMsg = "入力は 日付 です。"
+        Me.txt日付From.NnsNextFocus = True
+        Me.txt日付From.NnsOnlyChar = ""
+        Me.txt日付From.NnsSelAll = True
+        Me.txt日付From.Nnsﾏｲﾅｽ = False
+        Me.txt日付From.Size = New System.Drawing.Size(183, C_ダミー1)
+        Me.txt日付From.TabIndex = 2
+        Me.txt日付From.Tag = "1"
+        Me.txt日付From.Text = "12345678901234"
+        Me.txt日付From.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.txt日付From.Visible = False
+        '
+        'lbl日付
+        '
+        Me.lbl日付.BackColor = System.Drawing.Color.Transparent
+        Me.lbl日付.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl日付.Enabled = False
+        Me.lbl日付.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl日付.Location = New System.Drawing.Point(C_顧客, 102)
+        Me.lbl日付.Name = "lbl日付"
+        Me.lbl日付.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lbl日付.TabIndex = 56
+        Me.lbl日付.Text = "日付:"
+        Me.lbl日付.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.lbl日付.Visible = False
+        '
+        'lbl仕入
+        '
+        Me.lbl仕入.BackColor = System.Drawing.Color.Transparent
+        Me.lbl仕入.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl仕入.Enabled = False
+        Me.lbl仕入.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl仕入.Location = New System.Drawing.Point(C_顧客, 370)
+        Me.lbl仕入.Name = "lbl仕入"
+        Me.lbl仕入.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lbl仕入.TabIndex = 59
+        Me.lbl仕入.Text = "仕入:"
+        Me.lbl仕入.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.lbl仕入.Visible = False
+        '
+        'lblメーカー
+        '
+        Me.lblメーカー.BackColor = System.Drawing.Color.Transparent
+        Me.lblメーカー.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblメーカー.Enabled = False
+        Me.lblメーカー.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblメーカー.Location = New System.Drawing.Point(C_顧客, 420)
+        Me.lblメーカー.Name = "lblメーカー"
+        Me.lblメーカー.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lblメーカー.TabIndex = 60
+        Me.lblメーカー.Text = "メーカー:"
+        Me.lblメーカー.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.lblメーカー.Visible = False
+        '
+        'lblクラス
+        '
+        Me.lblクラス.BackColor = System.Drawing.Color.Transparent
+        Me.lblクラス.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblクラス.Enabled = False
+        Me.lblクラス.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblクラス.Location = New System.Drawing.Point(C_顧客, 469)
+        Me.lblクラス.Name = "lblクラス"
+        Me.lblクラス.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lblクラス.TabIndex = 61
+        Me.lblクラス.Text = "クラス:"
+        Me.lblクラス.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.lblクラス.Visible = False
+        '
+        'lbl商品
+        '
+        Me.lbl商品.BackColor = System.Drawing.Color.Transparent
+        Me.lbl商品.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl商品.Enabled = False
+        Me.lbl商品.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl商品.Location = New System.Drawing.Point(C_顧客, 516)
+        Me.lbl商品.Name = "lbl商品"
+        Me.lbl商品.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lbl商品.TabIndex = 62
+        Me.lbl商品.Text = "商品:"
+        Me.lbl商品.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.lbl商品.Visible = False
+        '
+        'lbl担当
+        '
+        Me.lbl担当.BackColor = System.Drawing.Color.Transparent
+        Me.lbl担当.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl担当.Enabled = False
+        Me.lbl担当.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl担当.Location = New System.Drawing.Point(58, 576)
+        Me.lbl担当.Name = "lbl担当"
+        Me.lbl担当.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lbl担当.TabIndex = 63
+        Me.lbl担当.Text = "担当:"
+        Me.lbl担当.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.lbl担当.Visible = False
+        '
+        'lbl顧客
+        '
+        Me.lbl顧客.BackColor = System.Drawing.Color.Transparent
+        Me.lbl顧客.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl顧客.Enabled = False
+        Me.lbl顧客.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl顧客.Location = New System.Drawing.Point(58, 576)
+        Me.lbl顧客.Name = "lbl顧客"
+        Me.lbl顧客.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lbl顧客.TabIndex = 64
+        Me.lbl顧客.Text = "顧客:"
+        Me.lbl顧客.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.lbl顧客.Visible = False
+        '
+        'lbl客層
+        '
+        Me.lbl客層.BackColor = System.Drawing.Color.Transparent
+        Me.lbl客層.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl客層.Enabled = False
+        Me.lbl客層.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl客層.Location = New System.Drawing.Point(58, 576)
+        Me.lbl客層.Name = "lbl客層"
+        Me.lbl客層.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lbl客層.TabIndex = 65
+        Me.lbl客層.Text = "客層:"
+        Me.lbl客層.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.lbl客層.Visible = False
+        '
+        'lbl酒級
+        '
+        Me.lbl酒級.BackColor = System.Drawing.Color.Transparent
+        Me.lbl酒級.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl酒級.Enabled = False
+        Me.lbl酒級.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl酒級.Location = New System.Drawing.Point(58, 576)
+        Me.lbl酒級.Name = "lbl酒級"
+        Me.lbl酒級.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lbl酒級.TabIndex = 66
+        Me.lbl酒級.Text = "酒級:"
+        Me.lbl酒級.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.lbl酒級.Visible = False
+        '
+        'lbl棚番号
+        '
+        Me.lbl棚番号.BackColor = System.Drawing.Color.Transparent
+        Me.lbl棚番号.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl棚番号.Enabled = False
+        Me.lbl棚番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl棚番号.Location = New System.Drawing.Point(58, 576)
+        Me.lbl棚番号.Name = "lbl棚番号"
+        Me.lbl棚番号.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lbl棚番号.TabIndex = 68
+        Me.lbl棚番号.Text = "棚番号:"
+        Me.lbl棚番号.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.lbl棚番号.Visible = False
+        '
+        'lbl端末番号
+        '
+        Me.lbl端末番号.BackColor = System.Drawing.Color.Transparent
+        Me.lbl端末番号.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl端末番号.Enabled = False
+        Me.lbl端末番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl端末番号.Location = New System.Drawing.Point(58, 576)
+        Me.lbl端末番号.Name = "lbl端末番号"
+        Me.lbl端末番号.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lbl端末番号.TabIndex = 69
+        Me.lbl端末番号.Text = "端末番号:"
+        Me.lbl端末番号.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.lbl端末番号.Visible = False
+        '
+        'txt仕入From
+        '
+        Me.txt仕入From.Enabled = False
+        Me.txt仕入From.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.txt仕入From.ImeMode = System.Windows.Forms.ImeMode.Off
+        Me.txt仕入From.Location = New System.Drawing.Point(168, 367)
+        Me.txt仕入From.MaxLength = 6
+        Me.txt仕入From.Name = "txt仕入From"
+        Me.txt仕入From.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.None
+        Me.txt仕入From.NnsDecimal = 0
+        Me.txt仕入From.NnsDefault = ""
+        Me.txt仕入From.NnsErrValue = False
+        Me.txt仕入From.NnsExitCheck = True
+        Me.txt仕入From.NnsFormat = "#####0"
+        Me.txt仕入From.NnsMaxByte = 6
+        Me.txt仕入From.NnsMaxValue = New Decimal(New Integer() {999999, 0, 0, 0})
+        Me.txt仕入From.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.txt仕入From.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.NUMBER
+        Me.txt仕入From.NnsMsg = "入力は 0-999999 です。"
+        Me.txt仕入From.NnsNextFocus = True
+        Me.txt仕入From.NnsOnlyChar = ""
+        Me.txt仕入From.NnsSelAll = True
+        Me.txt仕入From.Nnsﾏｲﾅｽ = False
+        Me.txt仕入From.Size = New System.Drawing.Size(183, C_ダミー1)
+        Me.txt仕入From.TabIndex = 70
+        Me.txt仕入From.Tag = "13"
+        Me.txt仕入From.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txt仕入From.Visible = False
+        '
+        'txtメーカーFrom
+        '
+        Me.txtメーカーFrom.Enabled = False
+        Me.txtメーカーFrom.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.txtメーカーFrom.ImeMode = System.Windows.Forms.ImeMode.Off
+        Me.txtメーカーFrom.Location = New System.Drawing.Point(168, 414)
+        Me.txtメーカーFrom.MaxLength = 9
+        Me.txtメーカーFrom.Name = "txtメーカーFrom"
+        Me.txtメーカーFrom.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.None
+        Me.txtメーカーFrom.NnsDecimal = 0
+        Me.txtメーカーFrom.NnsDefault = ""
+        Me.txtメーカーFrom.NnsErrValue = False
+        Me.txtメーカーFrom.NnsExitCheck = True
+        Me.txtメーカーFrom.NnsFormat = "########0"
+        Me.txtメーカーFrom.NnsMaxByte = 9
+        Me.txtメーカーFrom.NnsMaxValue = New Decimal(New Integer() {999999999, 0, 0, 0})
+        Me.txtメーカーFrom.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.txtメーカーFrom.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.NUMBER
+        Me.txtメーカーFrom.NnsMsg = "入力は 0-999999999 です。"
+        Me.txtメーカーFrom.NnsNextFocus = True
+        Me.txtメーカーFrom.NnsOnlyChar = ""
+        Me.txtメーカーFrom.NnsSelAll = True
+        Me.txtメーカーFrom.Nnsﾏｲﾅｽ = False
+        Me.txtメーカーFrom.Size = New System.Drawing.Size(183, C_ダミー1)
+        Me.txtメーカーFrom.TabIndex = 71
+        Me.txtメーカーFrom.Tag = "15"
+        Me.txtメーカーFrom.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtメーカーFrom.Visible = False
+        '
+        'txtクラスFrom
+        '
+        Me.txtクラスFrom.Enabled = False
+        Me.txtクラスFrom.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.txtクラスFrom.ImeMode = System.Windows.Forms.ImeMode.Off
+        Me.txtクラスFrom.Location = New System.Drawing.Point(168, 464)
+        Me.txtクラスFrom.MaxLength = 4
+        Me.txtクラスFrom.Name = "txtクラスFrom"
+        Me.txtクラスFrom.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.None
+        Me.txtクラスFrom.NnsDecimal = 0
+        Me.txtクラスFrom.NnsDefault = ""
+        Me.txtクラスFrom.NnsErrValue = False
+        Me.txtクラスFrom.NnsExitCheck = True
+        Me.txtクラスFrom.NnsFormat = "###0"
+        Me.txtクラスFrom.NnsMaxByte = 4
+        Me.txtクラスFrom.NnsMaxValue = New Decimal(New Integer() {9999, 0, 0, 0})
+        Me.txtクラスFrom.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.txtクラスFrom.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.NUMBER
+        Me.txtクラスFrom.NnsMsg = "入力は 0-9999 です。"
+        Me.txtクラスFrom.NnsNextFocus = True
+        Me.txtクラスFrom.NnsOnlyChar = ""
+        Me.txtクラスFrom.NnsSelAll = True
+        Me.txtクラスFrom.Nnsﾏｲﾅｽ = False
+        Me.txtクラスFrom.Size = New System.Drawing.Size(183, C_ダミー1)
+        Me.txtクラスFrom.TabIndex = 72
+        Me.txtクラスFrom.Tag = "17"
+        Me.txtクラスFrom.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtクラスFrom.Visible = False
+        '
+        'txt商品From
+        '
+        Me.txt商品From.Enabled = False
+        Me.txt商品From.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.txt商品From.ImeMode = System.Windows.Forms.ImeMode.Off
+        Me.txt商品From.Location = New System.Drawing.Point(168, 511)
+        Me.txt商品From.MaxLength = 13
+        Me.txt商品From.Name = "txt商品From"
+        Me.txt商品From.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.None
+        Me.txt商品From.NnsDecimal = 0
+        Me.txt商品From.NnsDefault = ""
+        Me.txt商品From.NnsErrValue = False
+        Me.txt商品From.NnsExitCheck = True
+        Me.txt商品From.NnsFormat = "############0"
+        Me.txt商品From.NnsMaxByte = 13
+        Me.txt商品From.NnsMaxValue = New Decimal(New Integer() {1316134911, 2328, 0, 0})
+        Me.txt商品From.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.txt商品From.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.NUMBER
+        Me.txt商品From.NnsMsg = "入力は 0-9999999999999 です。"
+        Me.txt商品From.NnsNextFocus = True
+        Me.txt商品From.NnsOnlyChar = ""
+        Me.txt商品From.NnsSelAll = True
+        Me.txt商品From.Nnsﾏｲﾅｽ = False
+        Me.txt商品From.Size = New System.Drawing.Size(183, C_ダミー1)
+        Me.txt商品From.TabIndex = 73
+        Me.txt商品From.Tag = "19"
+        Me.txt商品From.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txt商品From.Visible = False
+        '
+        'txt商品To
+        '
+        Me.txt商品To.Enabled = False
+        Me.txt商品To.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.txt商品To.ImeMode = System.Windows.Forms.ImeMode.Off
+        Me.txt商品To.Location = New System.Drawing.Point(515, 511)
+        Me.txt商品To.MaxLength = 13
+        Me.txt商品To.Name = "txt商品To"
+        Me.txt商品To.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.None
+        Me.txt商品To.NnsDecimal = 0
+        Me.txt商品To.NnsDefault = ""
+        Me.txt商品To.NnsErrValue = False
+        Me.txt商品To.NnsExitCheck = True
+        Me.txt商品To.NnsFormat = "############0"
+        Me.txt商品To.NnsMaxByte = 13
+        Me.txt商品To.NnsMaxValue = New Decimal(New Integer() {1316134911, 2328, 0, 0})
+        Me.txt商品To.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.txt商品To.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.NUMBER
+        Me.txt商品To.NnsMsg = "入力は 0-9999999999999 です。"
+        Me.txt商品To.NnsNextFocus = True
+        Me.txt商品To.NnsOnlyChar = ""
+        Me.txt商品To.NnsSelAll = True
+        Me.txt商品To.Nnsﾏｲﾅｽ = False
+        Me.txt商品To.Size = New System.Drawing.Size(183, C_ダミー1)
+        Me.txt商品To.TabIndex = 83
+        Me.txt商品To.Tag = "20"
+        Me.txt商品To.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txt商品To.Visible = False
         '
         'txtクラスTo
         '
-        Me.txtクラスTo.NnsMaxValue = New Decimal(New Integer() {9999, 0, 0, 0})
-        Me.txtクラスTo.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
-        Me.txtクラスTo.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.数値
-        Me.txtクラスTo.NnsMsg = "入力は 0-9999 です。"
-        Me.txtクラスTo.NnsNextFocus = True
-        Me.txtクラスTo.NnsOnlyChar = ""
-        Me.txtクラスTo.NnsSelAll = True
-        Me.txtクラスTo.Nnsﾏｲﾅｽ = False
-        Me.txtクラスTo.Size = New System.Drawing.Size(183, C_ダミー1)
-        Me.txtクラスTo.TabIndex = 82
-        Me.txtクラスTo.Tag = "18"
-        Me.txtクラスTo.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txtクラスTo.Visible = False
-        '
-        'txtメーカーTo
-        '
-        Me.txtメーカーTo.Enabled = False
-        Me.txtメーカーTo.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txtメーカーTo.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.txtメーカーTo.Location = New System.Drawing.Point(515, 414)
-        Me.txtメーカーTo.MaxLength = 9
-        Me.txtメーカーTo.Name = "txtメーカーTo"
-        Me.txtメーカーTo.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角固定
-        Me.txtメーカーTo.NnsDecimal = 0
-        Me.txtメーカーTo.NnsDefault = ""
-        Me.txtメーカーTo.NnsErrValue = False
-        Me.txtメーカーTo.NnsExitCheck = True
-        Me.txtメーカーTo.NnsFormat = "########0"
-        Me.txtメーカーTo.NnsMaxByte = 9
-        Me.txtメーカーTo.NnsMaxValue = New Decimal(New Integer() {999999999, 0, 0, 0})
-        Me.txtメーカーTo.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
-        Me.txtメーカーTo.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.数値
-        Me.txtメーカーTo.NnsMsg = "入力は 0-999999999 です。"
-        Me.txtメーカーTo.NnsNextFocus = True
-        Me.txtメーカーTo.NnsOnlyChar = ""
-        Me.txtメーカーTo.NnsSelAll = True
-        Me.txtメーカーTo.Nnsﾏｲﾅｽ = False
-        Me.txtメーカーTo.Size = New System.Drawing.Size(183, C_ダミー1)
-        Me.txtメーカーTo.TabIndex = 81
-        Me.txtメーカーTo.Tag = "16"
-        Me.txtメーカーTo.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txtメーカーTo.Visible = False
-        '
-        'txt仕入To
-        '
-        Me.txt仕入To.Enabled = False
-        Me.txt仕入To.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt仕入To.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.txt仕入To.Location = New System.Drawing.Point(515, 367)
-        Me.txt仕入To.MaxLength = 6
-        Me.txt仕入To.Name = "txt仕入To"
-        Me.txt仕入To.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角固定
-        Me.txt仕入To.NnsDecimal = 0
-        Me.txt仕入To.NnsDefault = ""
-        Me.txt仕入To.NnsErrValue = False
-        Me.txt仕入To.NnsExitCheck = True
-        Me.txt仕入To.NnsFormat = "#####0"
-        Me.txt仕入To.NnsMaxByte = 6
-        Me.txt仕入To.NnsMaxValue = New Decimal(New Integer() {999999, 0, 0, 0})
-        Me.txt仕入To.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
-        Me.txt仕入To.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.数値
-        Me.txt仕入To.NnsMsg = "入力は 0-999999 です。"
-        Me.txt仕入To.NnsNextFocus = True
-        Me.txt仕入To.NnsOnlyChar = ""
-        Me.txt仕入To.NnsSelAll = True
-        Me.txt仕入To.Nnsﾏｲﾅｽ = False
-        Me.txt仕入To.Size = New System.Drawing.Size(183, C_ダミー1)
-        Me.txt仕入To.TabIndex = 80
-        Me.txt仕入To.Tag = "14"
-        Me.txt仕入To.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txt仕入To.Visible = False
-        '
-        'txt日付To
-        '
-        Me.txt日付To.Anchor = System.Windows.Forms.AnchorStyles.Right
-        Me.txt日付To.Enabled = False
-        Me.txt日付To.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt日付To.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.txt日付To.Location = New System.Drawing.Point(515, 96)
-        Me.txt日付To.MaxLength = 8
-        Me.txt日付To.Name = "txt日付To"
-        Me.txt日付To.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角固定
-        Me.txt日付To.NnsDecimal = 0
-        Me.txt日付To.NnsDefault = ""
-        Me.txt日付To.NnsErrValue = False
-        Me.txt日付To.NnsExitCheck = True
-        Me.txt日付To.NnsFormat = "0000/00/00"
-        Me.txt日付To.NnsMaxByte = 8
-        Me.txt日付To.NnsMaxValue = New Decimal(New Integer() {99999999, 0, 0, 0})
-        Me.txt日付To.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
-        Me.txt日付To.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.日付
-        Me.txt日付To.NnsMsg = "入力は 日付 です。"
-        Me.txt日付To.NnsNextFocus = True
-        Me.txt日付To.NnsOnlyChar = ""
-        Me.txt日付To.NnsSelAll = True
-        Me.txt日付To.Nnsﾏｲﾅｽ = False
-        Me.txt日付To.Size = New System.Drawing.Size(183, C_ダミー1)
-        Me.txt日付To.TabIndex = 74
-        Me.txt日付To.Tag = "2"
-        Me.txt日付To.Text = "12345678901234"
-        Me.txt日付To.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.txt日付To.Visible = False
-        '
-        'txt部門To
-        '
-        Me.txt部門To.Enabled = False
-        Me.txt部門To.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt部門To.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.txt部門To.Location = New System.Drawing.Point(515, 326)
-        Me.txt部門To.MaxLength = 5
-        Me.txt部門To.Name = "txt部門To"
-        Me.txt部門To.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角固定
-        Me.txt部門To.NnsDecimal = 0
-        Me.txt部門To.NnsDefault = ""
-        Me.txt部門To.NnsErrValue = False
-        Me.txt部門To.NnsExitCheck = True
-        Me.txt部門To.NnsFormat = "###0"
-        Me.txt部門To.NnsMaxByte = 4
-        Me.txt部門To.NnsMaxValue = New Decimal(New Integer() {9999, 0, 0, 0})
-        Me.txt部門To.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
-        Me.txt部門To.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.数値
-        Me.txt部門To.NnsMsg = "入力は 0-9999 です。"
-        Me.txt部門To.NnsNextFocus = True
-        Me.txt部門To.NnsOnlyChar = ""
-        Me.txt部門To.NnsSelAll = True
-        Me.txt部門To.Nnsﾏｲﾅｽ = False
-        Me.txt部門To.Size = New System.Drawing.Size(183, C_ダミー1)
-        Me.txt部門To.TabIndex = 79
-        Me.txt部門To.Tag = "12"
-        Me.txt部門To.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txt部門To.Visible = False
-        '
-        'txt分類To
-        '
-        Me.txt分類To.Enabled = False
-        Me.txt分類To.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt分類To.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.txt分類To.Location = New System.Drawing.Point(515, 273)
-        Me.txt分類To.MaxLength = 4
-        Me.txt分類To.Name = "txt分類To"
-        Me.txt分類To.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角固定
-        Me.txt分類To.NnsDecimal = 0
-        Me.txt分類To.NnsDefault = ""
-        Me.txt分類To.NnsErrValue = False
-        Me.txt分類To.NnsExitCheck = True
-        Me.txt分類To.NnsFormat = "###0"
-        Me.txt分類To.NnsMaxByte = 4
-        Me.txt分類To.NnsMaxValue = New Decimal(New Integer() {9999, 0, 0, 0})
-        Me.txt分類To.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
-        Me.txt分類To.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.数値
-        Me.txt分類To.NnsMsg = "入力は 0-9999 です。"
-        Me.txt分類To.NnsNextFocus = True
-        Me.txt分類To.NnsOnlyChar = ""
-        Me.txt分類To.NnsSelAll = True
-        Me.txt分類To.Nnsﾏｲﾅｽ = False
-        Me.txt分類To.Size = New System.Drawing.Size(183, C_ダミー1)
-        Me.txt分類To.TabIndex = 78
-        Me.txt分類To.Tag = "10"
-        Me.txt分類To.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txt分類To.Visible = False
-        '
-        'txt大分類To
-        '
-        Me.txt大分類To.Enabled = False
-        Me.txt大分類To.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt大分類To.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.txt大分類To.Location = New System.Drawing.Point(515, 228)
-        Me.txt大分類To.MaxLength = 5
-        Me.txt大分類To.Name = "txt大分類To"
-        Me.txt大分類To.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角固定
-        Me.txt大分類To.NnsDecimal = 0
-        Me.txt大分類To.NnsDefault = ""
-        Me.txt大分類To.NnsErrValue = False
-        Me.txt大分類To.NnsExitCheck = True
-        Me.txt大分類To.NnsFormat = "###0"
-        Me.txt大分類To.NnsMaxByte = 4
-        Me.txt大分類To.NnsMaxValue = New Decimal(New Integer() {9999, 0, 0, 0})
-        Me.txt大分類To.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
-        Me.txt大分類To.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.数値
-        Me.txt大分類To.NnsMsg = "入力は 0-9999 です。"
-        Me.txt大分類To.NnsNextFocus = True
-        Me.txt大分類To.NnsOnlyChar = ""
-        Me.txt大分類To.NnsSelAll = True
-        Me.txt大分類To.Nnsﾏｲﾅｽ = False
-        Me.txt大分類To.Size = New System.Drawing.Size(183, C_ダミー1)
-        Me.txt大分類To.TabIndex = 77
-        Me.txt大分類To.Tag = "8"
-        Me.txt大分類To.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txt大分類To.Visible = False
-        '
-        'txt店舗To
-        '
-        Me.txt店舗To.Enabled = False
-        Me.txt店舗To.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt店舗To.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.txt店舗To.Location = New System.Drawing.Point(515, 181)
-        Me.txt店舗To.MaxLength = 5
-        Me.txt店舗To.Name = "txt店舗To"
-        Me.txt店舗To.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角固定
-        Me.txt店舗To.NnsDecimal = 0
-        Me.txt店舗To.NnsDefault = ""
-        Me.txt店舗To.NnsErrValue = False
-        Me.txt店舗To.NnsExitCheck = True
-        Me.txt店舗To.NnsFormat = "####0"
-        Me.txt店舗To.NnsMaxByte = 5
-        Me.txt店舗To.NnsMaxValue = New Decimal(New Integer() {99999, 0, 0, 0})
-        Me.txt店舗To.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
-        Me.txt店舗To.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.数値
-        Me.txt店舗To.NnsMsg = "入力は 0-99999 です。"
-        Me.txt店舗To.NnsNextFocus = True
-        Me.txt店舗To.NnsOnlyChar = ""
-        Me.txt店舗To.NnsSelAll = True
-        Me.txt店舗To.Nnsﾏｲﾅｽ = False
-        Me.txt店舗To.Size = New System.Drawing.Size(183, C_ダミー1)
-        Me.txt店舗To.TabIndex = 76
-        Me.txt店舗To.Tag = "6"
-        Me.txt店舗To.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txt店舗To.Visible = False
-        '
-        'txt時間To
-        '
-        Me.txt時間To.Anchor = System.Windows.Forms.AnchorStyles.Right
-        Me.txt時間To.Enabled = False
-        Me.txt時間To.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt時間To.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.txt時間To.Location = New System.Drawing.Point(515, 140)
-        Me.txt時間To.MaxLength = 4
-        Me.txt時間To.Name = "txt時間To"
-        Me.txt時間To.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角固定
-        Me.txt時間To.NnsDecimal = 0
-        Me.txt時間To.NnsDefault = ""
-        Me.txt時間To.NnsErrValue = False
-        Me.txt時間To.NnsExitCheck = True
-        Me.txt時間To.NnsFormat = "00:00"
-        Me.txt時間To.NnsMaxByte = 4
-        Me.txt時間To.NnsMaxValue = New Decimal(New Integer() {2359, 0, 0, 0})
-        Me.txt時間To.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
-        Me.txt時間To.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.時間
-        Me.txt時間To.NnsMsg = "入力は 時分　です。"
-        Me.txt時間To.NnsNextFocus = True
-        Me.txt時間To.NnsOnlyChar = ""
-        Me.txt時間To.NnsSelAll = True
-        Me.txt時間To.Nnsﾏｲﾅｽ = False
-        Me.txt時間To.Size = New System.Drawing.Size(183, C_ダミー1)
-        Me.txt時間To.TabIndex = 75
-        Me.txt時間To.Tag = "4"
-        Me.txt時間To.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.txt時間To.Visible = False
-        '
-        'lbl商品から
-        '
-        Me.lbl商品から.BackColor = System.Drawing.Color.Transparent
-        Me.lbl商品から.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lbl商品から.Enabled = False
-        Me.lbl商品から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl商品から.Location = New System.Drawing.Point(436, 512)
-        Me.lbl商品から.Name = "lbl商品から"
-        Me.lbl商品から.Size = New System.Drawing.Size(C_ダミー3, C_ダミー1)
-        Me.lbl商品から.TabIndex = 93
-        Me.lbl商品から.Text = "～"
-        Me.lbl商品から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.lbl商品から.Visible = False
-        '
-        'lblクラスから
-        '
-        Me.lblクラスから.BackColor = System.Drawing.Color.Transparent
-        Me.lblクラスから.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lblクラスから.Enabled = False
-        Me.lblクラスから.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lblクラスから.Location = New System.Drawing.Point(436, 465)
-        Me.lblクラスから.Name = "lblクラスから"
-        Me.lblクラスから.Size = New System.Drawing.Size(C_ダミー3, C_ダミー1)
-        Me.lblクラスから.TabIndex = 92
-        Me.lblクラスから.Text = "～"
-        Me.lblクラスから.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.lblクラスから.Visible = False
-        '
-        'lblメーカーから
-        '
-        Me.lblメーカーから.BackColor = System.Drawing.Color.Transparent
-        Me.lblメーカーから.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lblメーカーから.Enabled = False
-        Me.lblメーカーから.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lblメーカーから.Location = New System.Drawing.Point(436, 415)
-        Me.lblメーカーから.Name = "lblメーカーから"
-        Me.lblメーカーから.Size = New System.Drawing.Size(C_ダミー3, C_ダミー1)
-        Me.lblメーカーから.TabIndex = 91
-        Me.lblメーカーから.Text = "～"
-        Me.lblメーカーから.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.lblメーカーから.Visible = False
-        '
-        'lbl仕入から
-        '
-        Me.lbl仕入から.BackColor = System.Drawing.Color.Transparent
-        Me.lbl仕入から.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lbl仕入から.Enabled = False
-        Me.lbl仕入から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl仕入から.Location = New System.Drawing.Point(436, 372)
-        Me.lbl仕入から.Name = "lbl仕入から"
-        Me.lbl仕入から.Size = New System.Drawing.Size(C_ダミー3, C_ダミー1)
-        Me.lbl仕入から.TabIndex = 90
-        Me.lbl仕入から.Text = "～"
-        Me.lbl仕入から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.lbl仕入から.Visible = False
-        '
-        'lbl日付から
-        '
-        Me.lbl日付から.BackColor = System.Drawing.Color.Transparent
-        Me.lbl日付から.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lbl日付から.Enabled = False
-        Me.lbl日付から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl日付から.Location = New System.Drawing.Point(436, 95)
-        Me.lbl日付から.Name = "lbl日付から"
-        Me.lbl日付から.Size = New System.Drawing.Size(C_ダミー3, C_ダミー1)
-        Me.lbl日付から.TabIndex = 89
-        Me.lbl日付から.Text = "～"
-        Me.lbl日付から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.lbl日付から.Visible = False
-        '
-        'lbl部門から
-        '
-        Me.lbl部門から.BackColor = System.Drawing.Color.Transparent
-        Me.lbl部門から.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lbl部門から.Enabled = False
-        Me.lbl部門から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl部門から.Location = New System.Drawing.Point(436, 327)
-        Me.lbl部門から.Name = "lbl部門から"
-        Me.lbl部門から.Size = New System.Drawing.Size(C_ダミー3, C_ダミー1)
-        Me.lbl部門から.TabIndex = 88
-        Me.lbl部門から.Text = "～"
-        Me.lbl部門から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.lbl部門から.Visible = False
-        '
-        'lbl分類から
-        '
-        Me.lbl分類から.BackColor = System.Drawing.Color.Transparent
-        Me.lbl分類から.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lbl分類から.Enabled = False
-        Me.lbl分類から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl分類から.Location = New System.Drawing.Point(436, 274)
-        Me.lbl分類から.Name = "lbl分類から"
-        Me.lbl分類から.Size = New System.Drawing.Size(C_ダミー3, C_ダミー1)
-        Me.lbl分類から.TabIndex = 85
-        Me.lbl分類から.Text = "～"
-        Me.lbl分類から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.lbl分類から.Visible = False
-        '
-        'lbl大分類から
-        '
-        Me.lbl大分類から.BackColor = System.Drawing.Color.Transparent
-        Me.lbl大分類から.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lbl大分類から.Enabled = False
-        Me.lbl大分類から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl大分類から.Location = New System.Drawing.Point(436, 229)
-        Me.lbl大分類から.Name = "lbl大分類から"
-        Me.lbl大分類から.Size = New System.Drawing.Size(C_ダミー3, C_ダミー1)
-        Me.lbl大分類から.TabIndex = 84
-        Me.lbl大分類から.Text = "～"
-        Me.lbl大分類から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.lbl大分類から.Visible = False
-        '
-        'lbl店舗から
-        '
-        Me.lbl店舗から.BackColor = System.Drawing.Color.Transparent
-        Me.lbl店舗から.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lbl店舗から.Enabled = False
-        Me.lbl店舗から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl店舗から.Location = New System.Drawing.Point(436, 182)
-        Me.lbl店舗から.Name = "lbl店舗から"
-        Me.lbl店舗から.Size = New System.Drawing.Size(C_ダミー3, C_ダミー1)
-        Me.lbl店舗から.TabIndex = 87
-        Me.lbl店舗から.Text = "～"
-        Me.lbl店舗から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.lbl店舗から.Visible = False
-        '
-        'lbl時間から
-        '
-        Me.lbl時間から.BackColor = System.Drawing.Color.Transparent
-        Me.lbl時間から.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lbl時間から.Enabled = False
-        Me.lbl時間から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl時間から.Location = New System.Drawing.Point(436, 141)
-        Me.lbl時間から.Name = "lbl時間から"
-        Me.lbl時間から.Size = New System.Drawing.Size(C_ダミー3, C_ダミー1)
-        Me.lbl時間から.TabIndex = 86
-        Me.lbl時間から.Text = "～"
-        Me.lbl時間から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.lbl時間から.Visible = False
-        '
-        'lbl担当から
-        '
-        Me.lbl担当から.BackColor = System.Drawing.Color.Transparent
-        Me.lbl担当から.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lbl担当から.Enabled = False
-        Me.lbl担当から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl担当から.Location = New System.Drawing.Point(436, C_Left_F)
-        Me.lbl担当から.Name = "lbl担当から"
-        Me.lbl担当から.Size = New System.Drawing.Size(C_ダミー3, C_ダミー1)
-        Me.lbl担当から.TabIndex = 106
-        Me.lbl担当から.Text = "～"
-        Me.lbl担当から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.lbl担当から.Visible = False
-        '
-        'txt担当To
-        '
-        Me.txt担当To.Enabled = False
-        Me.txt担当To.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt担当To.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.txt担当To.Location = New System.Drawing.Point(515, C_Left_F)
-        Me.txt担当To.MaxLength = 5
-        Me.txt担当To.Name = "txt担当To"
-        Me.txt担当To.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角固定
-        Me.txt担当To.NnsDecimal = 0
-        Me.txt担当To.NnsDefault = ""
-        Me.txt担当To.NnsErrValue = False
-        Me.txt担当To.NnsExitCheck = True
-        Me.txt担当To.NnsFormat = "####0"
-        Me.txt担当To.NnsMaxByte = 5
-        Me.txt担当To.NnsMaxValue = New Decimal(New Integer() {99999, 0, 0, 0})
-        Me.txt担当To.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
-        Me.txt担当To.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.数値
-        Me.txt担当To.NnsMsg = "入力は 0-99999 です。"
-        Me.txt担当To.NnsNextFocus = True
-        Me.txt担当To.NnsOnlyChar = ""
-        Me.txt担当To.NnsSelAll = True
-        Me.txt担当To.Nnsﾏｲﾅｽ = False
-        Me.txt担当To.Size = New System.Drawing.Size(183, C_ダミー1)
-        Me.txt担当To.TabIndex = 105
-        Me.txt担当To.Tag = "22"
-        Me.txt担当To.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txt担当To.Visible = False
-        '
-        'txt担当From
-        '
-        Me.txt担当From.Enabled = False
-        Me.txt担当From.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt担当From.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.txt担当From.Location = New System.Drawing.Point(168, C_Left_F)
-        Me.txt担当From.MaxLength = 5
-        Me.txt担当From.Name = "txt担当From"
-        Me.txt担当From.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角固定
-        Me.txt担当From.NnsDecimal = 0
-        Me.txt担当From.NnsDefault = ""
-        Me.txt担当From.NnsErrValue = False
-        Me.txt担当From.NnsExitCheck = True
-        Me.txt担当From.NnsFormat = "####0"
-        Me.txt担当From.NnsMaxByte = 5
-        Me.txt担当From.NnsMaxValue = New Decimal(New Integer() {99999, 0, 0, 0})
-        Me.txt担当From.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
-        Me.txt担当From.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.数値
-        Me.txt担当From.NnsMsg = "入力は 0-99999 です。"
-        Me.txt担当From.NnsNextFocus = True
-        Me.txt担当From.NnsOnlyChar = ""
-        Me.txt担当From.NnsSelAll = True
-        Me.txt担当From.Nnsﾏｲﾅｽ = False
-        Me.txt担当From.Size = New System.Drawing.Size(183, C_ダミー1)
-        Me.txt担当From.TabIndex = 104
-        Me.txt担当From.Tag = "21"
-        Me.txt担当From.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txt担当From.Visible = False
-        '
-        'lbl顧客から
-        '
-        Me.lbl顧客から.BackColor = System.Drawing.Color.Transparent
-        Me.lbl顧客から.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lbl顧客から.Enabled = False
-        Me.lbl顧客から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl顧客から.Location = New System.Drawing.Point(436, C_Left_F)
-        Me.lbl顧客から.Name = "lbl顧客から"
-        Me.lbl顧客から.Size = New System.Drawing.Size(C_ダミー3, C_ダミー1)
-        Me.lbl顧客から.TabIndex = 110
-        Me.lbl顧客から.Text = "～"
-        Me.lbl顧客から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.lbl顧客から.Visible = False
-        '
-        'txt顧客To
-        '
-        Me.txt顧客To.Enabled = False
-        Me.txt顧客To.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt顧客To.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.txt顧客To.Location = New System.Drawing.Point(515, C_Left_F)
-        Me.txt顧客To.MaxLength = 13
-        Me.txt顧客To.Name = "txt顧客To"
-        Me.txt顧客To.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角固定
-        Me.txt顧客To.NnsDecimal = 0
-        Me.txt顧客To.NnsDefault = ""
-        Me.txt顧客To.NnsErrValue = False
-        Me.txt顧客To.NnsExitCheck = True
-        Me.txt顧客To.NnsFormat = "############0"
-        Me.txt顧客To.NnsMaxByte = 13
-        Me.txt顧客To.NnsMaxValue = New Decimal(New Integer() {1316134911, 2328, 0, 0})
-        Me.txt顧客To.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
-        Me.txt顧客To.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.数値
-        Me.txt顧客To.NnsMsg = "入力は 0-9999999999999 です。"
-        Me.txt顧客To.NnsNextFocus = True
-        Me.txt顧客To.NnsOnlyChar = ""
-        Me.txt顧客To.NnsSelAll = True
-        Me.txt顧客To.Nnsﾏｲﾅｽ = False
-        Me.txt顧客To.Size = New System.Drawing.Size(183, C_ダミー1)
-        Me.txt顧客To.TabIndex = 109
-        Me.txt顧客To.Tag = "24"
-        Me.txt顧客To.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txt顧客To.Visible = False
-        '
-        'txt顧客From
-        '
-        Me.txt顧客From.Enabled = False
-        Me.txt顧客From.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt顧客From.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.txt顧客From.Location = New System.Drawing.Point(168, C_Left_F)
-        Me.txt顧客From.MaxLength = 13
-        Me.txt顧客From.Name = "txt顧客From"
-        Me.txt顧客From.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角固定
-        Me.txt顧客From.NnsDecimal = 0
-        Me.txt顧客From.NnsDefault = ""
-        Me.txt顧客From.NnsErrValue = False
-        Me.txt顧客From.NnsExitCheck = True
-        Me.txt顧客From.NnsFormat = "############0"
-        Me.txt顧客From.NnsMaxByte = 13
-        Me.txt顧客From.NnsMaxValue = New Decimal(New Integer() {1316134911, 2328, 0, 0})
-        Me.txt顧客From.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
-        Me.txt顧客From.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.数値
-        Me.txt顧客From.NnsMsg = "入力は 0-9999999999999 です。"
-        Me.txt顧客From.NnsNextFocus = True
-        Me.txt顧客From.NnsOnlyChar = ""
-        Me.txt顧客From.NnsSelAll = True
-        Me.txt顧客From.Nnsﾏｲﾅｽ = False
-        Me.txt顧客From.Size = New System.Drawing.Size(183, C_ダミー1)
-        Me.txt顧客From.TabIndex = 108
-        Me.txt顧客From.Tag = "23"
-        Me.txt顧客From.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txt顧客From.Visible = False
-        '
-        'lbl客層から
-        '
-        Me.lbl客層から.BackColor = System.Drawing.Color.Transparent
-        Me.lbl客層から.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lbl客層から.Enabled = False
-        Me.lbl客層から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl客層から.Location = New System.Drawing.Point(436, C_Left_F)
-        Me.lbl客層から.Name = "lbl客層から"
-        Me.lbl客層から.Size = New System.Drawing.Size(C_ダミー3, C_ダミー1)
-        Me.lbl客層から.TabIndex = 114
-        Me.lbl客層から.Text = "～"
-        Me.lbl客層から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.lbl客層から.Visible = False
-        '
-        'txt客層To
-        '
-        Me.txt客層To.Enabled = False
-        Me.txt客層To.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt客層To.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.txt客層To.Location = New System.Drawing.Point(515, C_Left_F)
-        Me.txt客層To.MaxLength = 3
-        Me.txt客層To.Name = "txt客層To"
-        Me.txt客層To.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角固定
-        Me.txt客層To.NnsDecimal = 0
-        Me.txt客層To.NnsDefault = ""
-        Me.txt客層To.NnsErrValue = False
-        Me.txt客層To.NnsExitCheck = True
-        Me.txt客層To.NnsFormat = "##0"
-        Me.txt客層To.NnsMaxByte = 3
-        Me.txt客層To.NnsMaxValue = New Decimal(New Integer() {999, 0, 0, 0})
-        Me.txt客層To.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
-        Me.txt客層To.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.数値
-        Me.txt客層To.NnsMsg = "入力は 0-999 です。"
-        Me.txt客層To.NnsNextFocus = True
-        Me.txt客層To.NnsOnlyChar = ""
-        Me.txt客層To.NnsSelAll = True
-        Me.txt客層To.Nnsﾏｲﾅｽ = False
-        Me.txt客層To.Size = New System.Drawing.Size(183, C_ダミー1)
-        Me.txt客層To.TabIndex = 113
-        Me.txt客層To.Tag = "26"
-        Me.txt客層To.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txt客層To.Visible = False
-        '
-        'txt客層From
-        '
-        Me.txt客層From.Enabled = False
-        Me.txt客層From.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt客層From.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.txt客層From.Location = New System.Drawing.Point(168, C_Left_F)
-        Me.txt客層From.MaxLength = 3
-        Me.txt客層From.Name = "txt客層From"
-        Me.txt客層From.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角固定
-        Me.txt客層From.NnsDecimal = 0
-        Me.txt客層From.NnsDefault = ""
-        Me.txt客層From.NnsErrValue = False
-        Me.txt客層From.NnsExitCheck = True
-        Me.txt客層From.NnsFormat = "##0"
-        Me.txt客層From.NnsMaxByte = 3
-        Me.txt客層From.NnsMaxValue = New Decimal(New Integer() {999, 0, 0, 0})
-        Me.txt客層From.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
-        Me.txt客層From.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.数値
-        Me.txt客層From.NnsMsg = "入力は 0-999 です。"
-        Me.txt客層From.NnsNextFocus = True
-        Me.txt客層From.NnsOnlyChar = ""
-        Me.txt客層From.NnsSelAll = True
-        Me.txt客層From.Nnsﾏｲﾅｽ = False
-        Me.txt客層From.Size = New System.Drawing.Size(183, C_ダミー1)
-        Me.txt客層From.TabIndex = 112
-        Me.txt客層From.Tag = "25"
-        Me.txt客層From.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txt客層From.Visible = False
-        '
-        'lbl酒級から
-        '
-        Me.lbl酒級から.BackColor = System.Drawing.Color.Transparent
-        Me.lbl酒級から.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lbl酒級から.Enabled = False
-        Me.lbl酒級から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl酒級から.Location = New System.Drawing.Point(436, C_Left_F)
-        Me.lbl酒級から.Name = "lbl酒級から"
-        Me.lbl酒級から.Size = New System.Drawing.Size(C_ダミー3, C_ダミー1)
-        Me.lbl酒級から.TabIndex = 118
-        Me.lbl酒級から.Text = "～"
-        Me.lbl酒級から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.lbl酒級から.Visible = False
-        '
-        'txt酒級To
-        '
-        Me.txt酒級To.Enabled = False
-        Me.txt酒級To.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt酒級To.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.txt酒級To.Location = New System.Drawing.Point(515, C_Left_F)
-        Me.txt酒級To.MaxLength = 2
-        Me.txt酒級To.Name = "txt酒級To"
-        Me.txt酒級To.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角固定
-        Me.txt酒級To.NnsDecimal = 0
-        Me.txt酒級To.NnsDefault = ""
-        Me.txt酒級To.NnsErrValue = False
-        Me.txt酒級To.NnsExitCheck = True
-        Me.txt酒級To.NnsFormat = "#0"
-        Me.txt酒級To.NnsMaxByte = 2
-        Me.txt酒級To.NnsMaxValue = New Decimal(New Integer() {99, 0, 0, 0})
-        Me.txt酒級To.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
-        Me.txt酒級To.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.数値
-        Me.txt酒級To.NnsMsg = "入力は 0-99 です。"
-        Me.txt酒級To.NnsNextFocus = True
-        Me.txt酒級To.NnsOnlyChar = ""
-        Me.txt酒級To.NnsSelAll = True
-        Me.txt酒級To.Nnsﾏｲﾅｽ = False
-        Me.txt酒級To.Size = New System.Drawing.Size(183, C_ダミー1)
-        Me.txt酒級To.TabIndex = 117
-        Me.txt酒級To.Tag = "28"
-        Me.txt酒級To.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txt酒級To.Visible = False
-        '
-        'txt酒級From
-        '
-        Me.txt酒級From.Enabled = False
-        Me.txt酒級From.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt酒級From.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.txt酒級From.Location = New System.Drawing.Point(168, C_Left_F)
-        Me.txt酒級From.MaxLength = 2
-        Me.txt酒級From.Name = "txt酒級From"
-        Me.txt酒級From.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角固定
-        Me.txt酒級From.NnsDecimal = 0
-        Me.txt酒級From.NnsDefault = ""
-        Me.txt酒級From.NnsErrValue = False
-        Me.txt酒級From.NnsExitCheck = True
-        Me.txt酒級From.NnsFormat = "#0"
-        Me.txt酒級From.NnsMaxByte = 2
-        Me.txt酒級From.NnsMaxValue = New Decimal(New Integer() {99, 0, 0, 0})
-        Me.txt酒級From.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
-        Me.txt酒級From.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.数値
-        Me.txt酒級From.NnsMsg = "入力は 0-99 です。"
-        Me.txt酒級From.NnsNextFocus = True
-        Me.txt酒級From.NnsOnlyChar = ""
-        Me.txt酒級From.NnsSelAll = True
-        Me.txt酒級From.Nnsﾏｲﾅｽ = False
-        Me.txt酒級From.Size = New System.Drawing.Size(183, C_ダミー1)
-        Me.txt酒級From.TabIndex = 116
-        Me.txt酒級From.Tag = "27"
-        Me.txt酒級From.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txt酒級From.Visible = False
-        '
-        'lbl棚番号から
-        '
-        Me.lbl棚番号から.BackColor = System.Drawing.Color.Transparent
-        Me.lbl棚番号から.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lbl棚番号から.Enabled = False
-        Me.lbl棚番号から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl棚番号から.Location = New System.Drawing.Point(436, C_Left_F)
-        Me.lbl棚番号から.Name = "lbl棚番号から"
-        Me.lbl棚番号から.Size = New System.Drawing.Size(C_ダミー3, C_ダミー1)
-        Me.lbl棚番号から.TabIndex = 122
-        Me.lbl棚番号から.Text = "～"
-        Me.lbl棚番号から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.lbl棚番号から.Visible = False
-        '
-        'txt棚番号To
-        '
-        Me.txt棚番号To.Enabled = False
-        Me.txt棚番号To.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt棚番号To.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.txt棚番号To.Location = New System.Drawing.Point(515, C_Left_F)
-        Me.txt棚番号To.MaxLength = 8
-        Me.txt棚番号To.Name = "txt棚番号To"
-        Me.txt棚番号To.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角固定
-        Me.txt棚番号To.NnsDecimal = 0
-        Me.txt棚番号To.NnsDefault = ""
-        Me.txt棚番号To.NnsErrValue = False
-        Me.txt棚番号To.NnsExitCheck = True
-        Me.txt棚番号To.NnsFormat = "#######0"
-        Me.txt棚番号To.NnsMaxByte = 8
-        Me.txt棚番号To.NnsMaxValue = New Decimal(New Integer() {99999999, 0, 0, 0})
-        Me.txt棚番号To.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
-        Me.txt棚番号To.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.数値
-        Me.txt棚番号To.NnsMsg = "入力は 0-99999999 です。"
-        Me.txt棚番号To.NnsNextFocus = True
-        Me.txt棚番号To.NnsOnlyChar = ""
-        Me.txt棚番号To.NnsSelAll = True
-        Me.txt棚番号To.Nnsﾏｲﾅｽ = False
-        Me.txt棚番号To.Size = New System.Drawing.Size(183, C_ダミー1)
-        Me.txt棚番号To.TabIndex = 121
-        Me.txt棚番号To.Tag = "32"
-        Me.txt棚番号To.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txt棚番号To.Visible = False
-        '
-        'txt棚番号From
-        '
-        Me.txt棚番号From.Enabled = False
-        Me.txt棚番号From.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt棚番号From.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.txt棚番号From.Location = New System.Drawing.Point(168, C_Left_F)
-        Me.txt棚番号From.MaxLength = 8
-        Me.txt棚番号From.Name = "txt棚番号From"
-        Me.txt棚番号From.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角固定
-        Me.txt棚番号From.NnsDecimal = 0
-        Me.txt棚番号From.NnsDefault = ""
-        Me.txt棚番号From.NnsErrValue = False
-        Me.txt棚番号From.NnsExitCheck = True
-        Me.txt棚番号From.NnsFormat = "#######0"
-        Me.txt棚番号From.NnsMaxByte = 8
-        Me.txt棚番号From.NnsMaxValue = New Decimal(New Integer() {99999999, 0, 0, 0})
-        Me.txt棚番号From.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
-        Me.txt棚番号From.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.数値
-        Me.txt棚番号From.NnsMsg = "入力は 0-99999999 です。"
-        Me.txt棚番号From.NnsNextFocus = True
-        Me.txt棚番号From.NnsOnlyChar = ""
-        Me.txt棚番号From.NnsSelAll = True
-        Me.txt棚番号From.Nnsﾏｲﾅｽ = False
-        Me.txt棚番号From.Size = New System.Drawing.Size(183, C_ダミー1)
-        Me.txt棚番号From.TabIndex = 120
-        Me.txt棚番号From.Tag = "31"
-        Me.txt棚番号From.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txt棚番号From.Visible = False
-        '
-        'lbl端末番号から
-        '
-        Me.lbl端末番号から.BackColor = System.Drawing.Color.Transparent
-        Me.lbl端末番号から.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lbl端末番号から.Enabled = False
-        Me.lbl端末番号から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl端末番号から.Location = New System.Drawing.Point(436, C_Left_F)
-        Me.lbl端末番号から.Name = "lbl端末番号から"
-        Me.lbl端末番号から.Size = New System.Drawing.Size(C_ダミー3, C_ダミー1)
-        Me.lbl端末番号から.TabIndex = 126
-        Me.lbl端末番号から.Text = "～"
-        Me.lbl端末番号から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.lbl端末番号から.Visible = False
-        '
-        'txt端末番号To
-        '
-        Me.txt端末番号To.Enabled = False
-        Me.txt端末番号To.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt端末番号To.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.txt端末番号To.Location = New System.Drawing.Point(515, C_Left_F)
-        Me.txt端末番号To.MaxLength = 4
-        Me.txt端末番号To.Name = "txt端末番号To"
-        Me.txt端末番号To.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角固定
-        Me.txt端末番号To.NnsDecimal = 0
-        Me.txt端末番号To.NnsDefault = ""
-        Me.txt端末番号To.NnsErrValue = False
-        Me.txt端末番号To.NnsExitCheck = True
-        Me.txt端末番号To.NnsFormat = "###0"
-        Me.txt端末番号To.NnsMaxByte = 4
-        Me.txt端末番号To.NnsMaxValue = New Decimal(New Integer() {9999, 0, 0, 0})
-        Me.txt端末番号To.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
-        Me.txt端末番号To.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.数値
-        Me.txt端末番号To.NnsMsg = "入力は 0-9999 です。"
-        Me.txt端末番号To.NnsNextFocus = True
-        Me.txt端末番号To.NnsOnlyChar = ""
-        Me.txt端末番号To.NnsSelAll = True
-        Me.txt端末番号To.Nnsﾏｲﾅｽ = False
-        Me.txt端末番号To.Size = New System.Drawing.Size(183, C_ダミー1)
-        Me.txt端末番号To.TabIndex = 125
-        Me.txt端末番号To.Tag = "34"
-        Me.txt端末番号To.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txt端末番号To.Visible = False
-        '
-        'txt端末番号From
-        '
-        Me.txt端末番号From.Enabled = False
-        Me.txt端末番号From.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.txt端末番号From.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.txt端末番号From.Location = New System.Drawing.Point(168, C_Left_F)
-        Me.txt端末番号From.MaxLength = 5
-        Me.txt端末番号From.Name = "txt端末番号From"
-        Me.txt端末番号From.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角固定
-        Me.txt端末番号From.NnsDecimal = 0
-        Me.txt端末番号From.NnsDefault = ""
-        Me.txt端末番号From.NnsErrValue = False
-        Me.txt端末番号From.NnsExitCheck = True
-        Me.txt端末番号From.NnsFormat = "###0"
-        Me.txt端末番号From.NnsMaxByte = 4
-        Me.txt端末番号From.NnsMaxValue = New Decimal(New Integer() {9999, 0, 0, 0})
+        Me.txtクラスTo.Enabled = False
+        Me.txtクラスTo.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.txtクラスTo.ImeMode = System.Windows.Forms.ImeMode.Off
+        Me.txtクラスTo.Location = New System.Drawing.Point(515, 464)
+        Me.txtクラスTo.MaxLength = 4
+        Me.txtクラスTo.Name = "txtクラスTo"
+        Me.txtクラスTo.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.None
+        Me.txtクラスTo.NnsDecimal = 0
+        Me.txtクラスTo.NnsDefault = ""
+        Me.txtクラスTo.NnsErrValue = False
+        Me.txtクラスTo.NnsExitCheck = True
+        Me.txtクラスTo.NnsFormat = "###0"
+        Me.txtクラスTo.NnsMaxByte = 4
+        Me.InitializeComponentPart2()
+        Me.InitializeComponentPart3()
+        Me.InitializeComponentPart4()
+        Me.InitializeComponentPart5()
+        Me.InitializeComponentPart6()
+        Me.InitializeComponentPart7()
     End Sub
+
+#End Region
 
 End Class
