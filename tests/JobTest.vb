@@ -338,8 +338,7 @@ Public Class JobTest
                 Dim ctl As Control = fnc部品(f, strName)
                 Dim msg As Message = Message.Create(ctl.Handle, &H100, New IntPtr(CInt(key)), IntPtr.Zero)
                 ctl.PreProcessMessage(msg)
-                Dim objArg() As Object = {msg}
-                GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctl, objArg)
+                GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctl, {msg})
             End Sub)
     End Sub
 
