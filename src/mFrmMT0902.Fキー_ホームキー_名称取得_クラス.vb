@@ -33,11 +33,11 @@ Partial Public Class mFrmMT0902
             If CType(Me.ActiveControl, NnsTextBox.NnsTextBox).NnsErrValue = True Then mblnERR_On = True
         End If
 
-        If e = 1 Then '１が指定された時
+        If e = F終了 Then '１が指定された時
             Me.Close()                                  '終了ボタン処理
-        ElseIf e = 3 Then '３が指定された時
+        ElseIf e = F中止 Then '３が指定された時
             Call sub画面初期化()                            'クリアボタン処理
-        ElseIf e = 5 Then '５が指定された時
+        ElseIf e = F印刷 Then '５が指定された時
             If mblnERR_On = True Then
                 If gobjCommDB.FncGET_MSG(17, 17) = True Then
                     'Ｆ５時入力エラーがあります。
@@ -64,7 +64,7 @@ Partial Public Class mFrmMT0902
                     mFrmRptPrint.Dispose()
                 End If
             End If
-        ElseIf e = 6 Then '６が指定された時
+        ElseIf e = F即印刷 Then '６が指定された時
             If mblnERR_On = True Then
                 If gobjCommDB.FncGET_MSG(17, 17) = True Then
                     'Ｆ６時入力エラーがあります。
@@ -104,7 +104,7 @@ Partial Public Class mFrmMT0902
                 End If
 
                 End If
-		ElseIf e = 7 Then								'７が指定された時
+		ElseIf e = FＰＤＦ Then								'７が指定された時
 			If mblnERR_On = True Then
                 If gobjCommDB.FncGET_MSG(17, 17) = True Then
                     'Ｆ7時入力エラーがあります。
@@ -145,7 +145,7 @@ Partial Public Class mFrmMT0902
                     Me.CntFP.cntsubFP_Disp(5)
                 End If
             End If
-        ElseIf e = 8 Then
+        ElseIf e = FＣＳＶ Then
             '８が指定された時
             If mblnERR_On = True Then
                 If gobjCommDB.FncGET_MSG(17, 17) = True Then

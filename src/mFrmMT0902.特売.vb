@@ -367,14 +367,14 @@ Partial Public Class mFrmMT0902
         End If
 
         'ファンクションキー設定
-        Fkey(1) = True       '検索
-        Fkey(3) = True       '条件クリア
-        Fkey(5) = True       '画面ハードコピー
-        Fkey(6) = True       '印刷設定
-        Fkey(7) = True       '印刷
-        Fkey(8) = True       'プレビュー
-        Fkey(13) = True      '前頁
-        Fkey(17) = True      '次頁
+        Fkey(F終了) = True       '検索
+        Fkey(F中止) = True       '条件クリア
+        Fkey(F印刷) = True       '画面ハードコピー
+        Fkey(F即印刷) = True       '印刷設定
+        Fkey(FＰＤＦ) = True       '印刷
+        Fkey(FＣＳＶ) = True       'プレビュー
+        Fkey(F担当) = True      '前頁
+        Fkey(F設定) = True      '次頁
 
         'ファンクションキーの設定
         Call subFkey_Function()
