@@ -206,11 +206,11 @@ Partial Public Class mFrmMT0902
 
 			' The calendar is picked by mintTag, not by intTag. A tag outside both lists shows no
 			' calendar, since both were hidden above.
-			If mintTag = 1 Or mintTag = 47 Or mintTag = 49 Or mintTag = 51 Or mintTag = 53 Then						'カレンダー表示のＴＡＧ
+			If mintTag = C_日付_From Or mintTag = C_年月_From Or mintTag = C_伝票日付_From Or mintTag = C_入荷日付_From Or mintTag = C_発注日付_From Then						'カレンダー表示のＴＡＧ
 				mclMCalenderFrom.Visible = True
 				mclMCalenderFrom.Enabled = True
 				Exit Sub
-			ElseIf mintTag = 2 Or mintTag = 48 Or mintTag = 50 Or mintTag = 52 Or mintTag = 54 Then
+			ElseIf mintTag = C_日付_To Or mintTag = C_年月_To Or mintTag = C_伝票日付_To Or mintTag = C_入荷日付_To Or mintTag = C_発注日付_To Then
 				mclMCalenderTo.Visible = True
 				mclMCalenderTo.Enabled = True
 				Exit Sub
@@ -222,8 +222,8 @@ Partial Public Class mFrmMT0902
                 ' store item is in use and names exactly one store; otherwise intChk stays 0 and
                 ' no dialog is shown. CLng needs the store boxes to hold a number.
                 If intHome = 4 Or intHome = C_商品 Or intHome = C_区分 Or intHome = 20 Or intHome = C_ダミー1 Then
-                    If gudt項目Data(3).mintFlag = 1 Then
-                        If gudt項目Data(3).mintToTxtFlag = 1 Then
+                    If gudt項目Data(C_店舗).mintFlag = 1 Then
+                        If gudt項目Data(C_店舗).mintToTxtFlag = 1 Then
                             If txt店舗From.Text = txt店舗To.Text Then
                                 .mlngInCond1_From = CLng(txt店舗From.Text)
                                 .mlngInCond1_To = CLng(txt店舗To.Text)
@@ -383,19 +383,19 @@ Partial Public Class mFrmMT0902
 	Private Sub mclMCalenderFrom_DateSelected(ByVal sender As Object, ByVal e As System.Windows.Forms.DateRangeEventArgs) Handles mclMCalenderFrom.DateSelected
 
 		Select Case mintTag
-			Case 1
+			Case C_日付_From
 				' SelectionEnd is a date; assigning it turns it into short date text.
 				txt日付From.Text = mclMCalenderFrom.SelectionEnd
-			Case 47
+			Case C_年月_From
 				' The date becomes text through the current culture's short date format. The first
 				' seven characters are year and month only when that format is year/month/day with
 				' a four-digit year.
 				txt年月From.Text = Mid(CStr(mclMCalenderFrom.SelectionEnd), 1, 7)
-			Case 49
+			Case C_伝票日付_From
 				txt伝票日付From.Text = mclMCalenderFrom.SelectionEnd
-			Case 51
+			Case C_入荷日付_From
 				txt入荷日付From.Text = mclMCalenderFrom.SelectionEnd
-			Case 53
+			Case C_発注日付_From
 				txt発注日付From.Text = mclMCalenderFrom.SelectionEnd
 		End Select
 
@@ -407,17 +407,17 @@ Partial Public Class mFrmMT0902
 	Private Sub mclMCalenderTo_DateSelected(ByVal sender As Object, ByVal e As System.Windows.Forms.DateRangeEventArgs) Handles mclMCalenderTo.DateSelected
 
 		Select Case mintTag
-			Case 2
+			Case C_日付_To
 				txt日付To.Text = mclMCalenderTo.SelectionEnd
-			Case 48
+			Case C_年月_To
 				' As on the From side, the year-month text depends on the culture's short date
 				' format.
 				txt年月To.Text = Mid(CStr(mclMCalenderTo.SelectionEnd), 1, 7)
-			Case 50
+			Case C_伝票日付_To
 				txt伝票日付To.Text = mclMCalenderTo.SelectionEnd
-			Case 52
+			Case C_入荷日付_To
 				txt入荷日付To.Text = mclMCalenderTo.SelectionEnd
-			Case 54
+			Case C_発注日付_To
 				txt発注日付To.Text = mclMCalenderTo.SelectionEnd
 		End Select
 
@@ -648,7 +648,7 @@ Partial Public Class mFrmMT0902
             ' An empty box is refilled with the item's initial From value and keeps focus. This
             ' marks an input error that makes F5 to F8 show a message instead of running.
             If txtクラスFrom.Text = CStr(Nothing) Then
-                txtクラスFrom.Text = gudt項目Data(9).mlngInitFrom                                   'クラス設定
+                txtクラスFrom.Text = gudt項目Data(C_クラス).mlngInitFrom                                   'クラス設定
                 txtクラスFrom.Focus()
                     mblnERR_On = True
             Else
@@ -692,7 +692,7 @@ Partial Public Class mFrmMT0902
             ' An empty box is refilled with the initial To value and marked as an input error, as
             ' on the From side.
             If txtクラスTo.Text = CStr(Nothing) Then
-                txtクラスTo.Text = gudt項目Data(9).mlngInitTo
+                txtクラスTo.Text = gudt項目Data(C_クラス).mlngInitTo
                 txtクラスTo.Focus()
                     mblnERR_On = True
             Else
@@ -742,7 +742,7 @@ NO_CHECK:
         '             それぞれがコピー可能ならコピーする                       *
         '************************************************************************
 
-        If gudt項目Data(9).mintCopyFlag = 1 Then                                '項目がコピー可能ならば
+        If gudt項目Data(C_クラス).mintCopyFlag = 1 Then                                '項目がコピー可能ならば
             ' Home copies as well as Enter. An empty or "0" From is not copied; "120" makes To
             ' "120", a single class.
             If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Home Then                 'リターンキーならば

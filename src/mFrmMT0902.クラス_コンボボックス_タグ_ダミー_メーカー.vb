@@ -426,15 +426,15 @@ Partial Public Class mFrmMT0902
             Case C_時間_From, C_時間_To
                 int_フォーカスのあるコントロールのタグ = C_時間
             Case 5, 6
-                int_フォーカスのあるコントロールのタグ = 3
+                int_フォーカスのあるコントロールのタグ = C_店舗
             Case 7, 8
-                int_フォーカスのあるコントロールのタグ = 4
+                int_フォーカスのあるコントロールのタグ = C_大分
             Case 9, 10
-                int_フォーカスのあるコントロールのタグ = 5
+                int_フォーカスのあるコントロールのタグ = C_分類
             Case 11, 12
-                int_フォーカスのあるコントロールのタグ = 6
+                int_フォーカスのあるコントロールのタグ = C_部門
             Case 13, 14
-                int_フォーカスのあるコントロールのタグ = 7
+                int_フォーカスのあるコントロールのタグ = C_仕入
             Case C_メーカー_From, C_メーカー_To
                 int_フォーカスのあるコントロールのタグ = C_メーカー
             Case C_クラス_From, C_クラス_To
@@ -675,18 +675,18 @@ Partial Public Class mFrmMT0902
         Select Case intIdx
             Case C_日付_From, C_日付_To
                 lblMemo1.Text = gudt項目Data(C_日付).mstrMemo1
-            Case 3, 4
-                lblMemo1.Text = gudt項目Data(2).mstrMemo1
+            Case C_時間_From, C_時間_To
+                lblMemo1.Text = gudt項目Data(C_時間).mstrMemo1
             Case 5, 6
-                lblMemo1.Text = gudt項目Data(3).mstrMemo1
+                lblMemo1.Text = gudt項目Data(C_店舗).mstrMemo1
             Case 7, 8
-                lblMemo1.Text = gudt項目Data(4).mstrMemo1
+                lblMemo1.Text = gudt項目Data(C_大分).mstrMemo1
             Case 9, 10
-                lblMemo1.Text = gudt項目Data(5).mstrMemo1
+                lblMemo1.Text = gudt項目Data(C_分類).mstrMemo1
             Case 11, 12
-                lblMemo1.Text = gudt項目Data(6).mstrMemo1
+                lblMemo1.Text = gudt項目Data(C_部門).mstrMemo1
             Case 13, 14
-                lblMemo1.Text = gudt項目Data(7).mstrMemo1
+                lblMemo1.Text = gudt項目Data(C_仕入).mstrMemo1
             Case C_メーカー_From, C_メーカー_To
                 lblMemo1.Text = gudt項目Data(C_メーカー).mstrMemo1
             Case C_クラス_From, C_クラス_To
@@ -704,9 +704,9 @@ Partial Public Class mFrmMT0902
             Case C_レジ番号_From, C_レジ番号_To
                 lblMemo1.Text = gudt項目Data(C_レジ番号).mstrMemo1
             Case 31, 32
-                lblMemo1.Text = gudt項目Data(16).mstrMemo1
+                lblMemo1.Text = gudt項目Data(C_棚番号).mstrMemo1
             Case 33, 34
-                lblMemo1.Text = gudt項目Data(17).mstrMemo1
+                lblMemo1.Text = gudt項目Data(C_端末番号).mstrMemo1
             Case C_区分_From, C_区分_To
                 lblMemo1.Text = gudt項目Data(C_区分).mstrMemo1
             Case C_振替区分_From, C_振替区分_To

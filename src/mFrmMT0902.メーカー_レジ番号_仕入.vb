@@ -13,7 +13,7 @@ Partial Public Class mFrmMT0902
     Private Sub cboメーカーTo_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboメーカーTo.DropDown
         ' While the list is open, the combo is widened to C_ComboBoxWidth at the To column. Its
         ' top is set 6 pixels below this item's row position.
-        Call cboメーカーTo.SetBounds(C_ComboBoxX_To, gudt項目Data(8).mintPosY + 6, C_ComboBoxWidth, 20)
+        Call cboメーカーTo.SetBounds(C_ComboBoxX_To, gudt項目Data(C_メーカー).mintPosY + 6, C_ComboBoxWidth, 20)
         cboメーカーTo.MaxDropDownItems = C_商品
     End Sub
     ''' <summary>
@@ -22,7 +22,7 @@ Partial Public Class mFrmMT0902
     Private Sub cboメーカーFrom_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboメーカーFrom.DropDownClosed
         ' On close, the combo shrinks back to a 20x20 button at the From minimum position. Refresh
         ' redraws it at once.
-        Call cboメーカーFrom.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(8).mintPosY + 6, 20, 20)
+        Call cboメーカーFrom.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(C_メーカー).mintPosY + 6, 20, 20)
         cboメーカーFrom.Refresh()
         ' After the From list closes, focus moves to the To text box.
         txtメーカーTo.Focus()
@@ -31,7 +31,7 @@ Partial Public Class mFrmMT0902
     ''' メーカーTo ドロップダウンクローズ時の処理
     ''' </summary>
     Private Sub cboメーカーTo_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboメーカーTo.DropDownClosed
-        Call cboメーカーTo.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(8).mintPosY + 6, 20, 20)
+        Call cboメーカーTo.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(C_メーカー).mintPosY + 6, 20, 20)
         cboメーカーTo.Refresh()
         ' After the To list closes, focus returns to the To text box.
         txtメーカーTo.Focus()
@@ -119,10 +119,10 @@ Partial Public Class mFrmMT0902
             Else
                 ' When this flag is not 1, no name lookup is done and the name label keeps its
                 ' current text.
-                If gudt項目Data(3).mintFlag = 1 Then
+                If gudt項目Data(C_店舗).mintFlag = 1 Then
                     '店舗が1件のレジ番号指定
 
-                    If gudt項目Data(3).mintToTxtFlag = 1 Then
+                    If gudt項目Data(C_店舗).mintToTxtFlag = 1 Then
                         '店舗を範囲指定
                         If txt店舗From.Text = txt店舗To.Text Then
                             ' Only the first 5 characters of the store code and the first 4 of the
@@ -187,10 +187,10 @@ Partial Public Class mFrmMT0902
                 Call txtレジ番号To.Focus()
                 mblnERR_On = True
             Else
-                If gudt項目Data(3).mintFlag = 1 Then
+                If gudt項目Data(C_店舗).mintFlag = 1 Then
                     '店舗が1件のレジ番号指定
 
-                    If gudt項目Data(3).mintToTxtFlag = 1 Then
+                    If gudt項目Data(C_店舗).mintToTxtFlag = 1 Then
                         '店舗を範囲指定
                         If txt店舗From.Text = txt店舗To.Text Then
                             mintTenpoTemp = CInt(Mid(txt店舗From.Text, 1, 5))
@@ -380,7 +380,7 @@ NO_CHECK:
             If mblnChk_Cancel = True Or Me.txt仕入From.NnsErrValue = True Then
 
             ElseIf txt仕入From.Text = "" Then
-                txt仕入From.Text = gudt項目Data(7).mlngInitFrom
+                txt仕入From.Text = gudt項目Data(C_仕入).mlngInitFrom
                 Call txt仕入From.Focus()
                 mblnERR_On = True
 
@@ -422,7 +422,7 @@ NO_CHECK:
             If mblnChk_Cancel = True Or Me.txt仕入To.NnsErrValue = True Then
                 GoTo NO_CHECK
             ElseIf txt仕入To.Text = "" Then
-                txt仕入To.Text = gudt項目Data(7).mlngInitTo
+                txt仕入To.Text = gudt項目Data(C_仕入).mlngInitTo
                 Call txt仕入To.Focus()
                 mblnERR_On = True
             Else
@@ -464,7 +464,7 @@ NO_CHECK:
     ''' KeyDownイベント処理（ｺｰﾄﾞテキスト使用）
     ''' </summary>
     Private Sub txt仕入From_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt仕入From.KeyDown
-        If gudt項目Data(7).mintCopyFlag = 1 Then
+        If gudt項目Data(C_仕入).mintCopyFlag = 1 Then
             If e.KeyCode = System.Windows.Forms.Keys.Enter _
             Or e.KeyCode = System.Windows.Forms.Keys.Home Then
                 If txt仕入From.Text = "" Then
@@ -495,7 +495,7 @@ NO_CHECK:
     ''' MouseClickイベント処理 
     ''' </summary>
     Private Sub lbl仕入_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbl仕入.MouseClick
-        If gudt項目Data(7).mintToTxtFlag <> 1 Then
+        If gudt項目Data(C_仕入).mintToTxtFlag <> 1 Then
             Call subタグ処理()
         End If
     End Sub
@@ -503,14 +503,14 @@ NO_CHECK:
     ''' DropDownイベント（共通コンボボックス処理）
     ''' </summary>
     Private Sub cbo仕入From_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo仕入From.DropDown
-        Call cbo仕入From.SetBounds(C_ComboBoxX_From, gudt項目Data(7).mintPosY + 6, C_ComboBoxWidth, 20)
+        Call cbo仕入From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_仕入).mintPosY + 6, C_ComboBoxWidth, 20)
         cbo仕入From.MaxDropDownItems = C_商品
     End Sub
     ''' <summary>
     ''' DropDownイベント（共通コンボボックス処理）
     ''' </summary>
     Private Sub cbo仕入To_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo仕入To.DropDown
-        Call cbo仕入To.SetBounds(C_ComboBoxX_To, gudt項目Data(7).mintPosY + 6, C_ComboBoxWidth, 20)
+        Call cbo仕入To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_仕入).mintPosY + 6, C_ComboBoxWidth, 20)
         cbo仕入To.MaxDropDownItems = C_商品
     End Sub
     ''' <summary>初期値に戻す()
@@ -519,7 +519,7 @@ NO_CHECK:
     Private Sub cbo仕入From_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo仕入From.DropDownClosed
         ' On close, the combo shrinks back to a 20x20 button at the From minimum position. Focus
         ' then moves to the To text box.
-        Call cbo仕入From.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(7).mintPosY + 6, 20, 20)
+        Call cbo仕入From.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(C_仕入).mintPosY + 6, 20, 20)
         cbo仕入From.Refresh()
         txt仕入To.Focus()
     End Sub
@@ -527,7 +527,7 @@ NO_CHECK:
     ''' DropDownClosedイベント
     ''' </summary>
     Private Sub cbo仕入To_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo仕入To.DropDownClosed
-        Call cbo仕入To.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(7).mintPosY + 6, 20, 20)
+        Call cbo仕入To.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(C_仕入).mintPosY + 6, 20, 20)
         cbo仕入To.Refresh()
         txt仕入To.Focus()
     End Sub
@@ -714,7 +714,7 @@ NO_CHECK:
         ElseIf txt伝票番号From.Text = "" Then
             ' An empty slip number From gets the configured default and focus returns here. No
             ' From/To range check is done on this item.
-            txt伝票番号From.Text = gudt項目Data(20).mlngInitFrom
+            txt伝票番号From.Text = gudt項目Data(C_伝票番号).mlngInitFrom
             Call txt伝票番号From.Focus()
             mblnERR_On = True
         End If

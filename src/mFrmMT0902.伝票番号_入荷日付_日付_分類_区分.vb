@@ -34,7 +34,7 @@ Partial Public Class mFrmMT0902
             If txt伝票番号To.Text = Nothing Then
                 ' An empty To is filled with the item's default and counted as an error, so focus
                 ' stays here. The default is then range-checked like typed input.
-                txt伝票番号To.Text = CStr(gudt項目Data(20).mlngInitTo)
+                txt伝票番号To.Text = CStr(gudt項目Data(C_伝票番号).mlngInitTo)
                 txt伝票番号To.Focus()
                 mblnERR_On = True 'エラーオン
             End If
@@ -73,7 +73,7 @@ Partial Public Class mFrmMT0902
 
     Private Sub txt伝票番号From_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt伝票番号From.KeyDown
         ' Empty and "0" are not copied, so the To field keeps whatever it already held.
-        If gudt項目Data(20).mintCopyFlag = 1 Then
+        If gudt項目Data(C_伝票番号).mintCopyFlag = 1 Then
             If e.KeyCode = Keys.Enter Then
                 If txt伝票番号From.Text = Nothing Then
                 ElseIf txt伝票番号From.Text = "0" Then
@@ -234,7 +234,7 @@ Partial Public Class mFrmMT0902
         End If
 
         ' As with the arrival date, this copy runs even when the checks above were skipped.
-        If gudt項目Data(1).mintCopyFlag = 1 Then
+        If gudt項目Data(C_日付).mintCopyFlag = 1 Then
             If IsDate(txt日付From.Text) Then txt日付To.Text = txt日付From.Text
         End If
 
@@ -293,7 +293,7 @@ Partial Public Class mFrmMT0902
     End Sub
 
     Private Sub txt日付From_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt日付From.KeyDown
-        If gudt項目Data(1).mintCopyFlag = 1 Then
+        If gudt項目Data(C_日付).mintCopyFlag = 1 Then
             If e.KeyCode = Keys.Enter Then
                 If txt日付From.Text = Nothing Then
                     Exit Sub
@@ -312,7 +312,7 @@ Partial Public Class mFrmMT0902
     End Sub
 
     Private Sub lbl日付_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbl日付.MouseClick
-        If gudt項目Data(1).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_日付).mintToTxtFlag = 1 Then
             '項目が設定用フラグが１の時-->表示のみの項目
             Exit Sub
         End If
@@ -339,7 +339,7 @@ Partial Public Class mFrmMT0902
             mintHomeFlag = 0
         ElseIf mblnChk_Cancel = True Or txt分類From.NnsErrValue Then
         ElseIf txt分類From.Text = Nothing Then
-            txt分類From.Text = CStr(gudt項目Data(5).mlngInitFrom)
+            txt分類From.Text = CStr(gudt項目Data(C_分類).mlngInitFrom)
             txt分類From.Focus()
             mblnERR_On = True 'エラーオン
         Else
@@ -376,7 +376,7 @@ Partial Public Class mFrmMT0902
         ElseIf mblnChk_Cancel = True Or txt分類To.NnsErrValue Then
             GoTo NO_CHECK
         ElseIf txt分類To.Text = Nothing Then
-            txt分類To.Text = CStr(gudt項目Data(5).mlngInitTo)
+            txt分類To.Text = CStr(gudt項目Data(C_分類).mlngInitTo)
             txt分類To.Focus()
             mblnERR_On = True 'エラーオン
         Else
@@ -416,7 +416,7 @@ NO_CHECK:
     End Sub
 
     Private Sub txt分類From_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt分類From.KeyDown
-        If gudt項目Data(5).mintCopyFlag = 1 Then
+        If gudt項目Data(C_分類).mintCopyFlag = 1 Then
             ' Home also triggers the copy here, while the other fields react to Enter only.
             If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Home Then
                 If txt分類From.Text = Nothing Then
@@ -440,7 +440,7 @@ NO_CHECK:
 
     Private Sub lbl分類_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbl分類.MouseClick
         '項目が設定用フラグが１の時-->表示のみの項目
-        If gudt項目Data(5).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_分類).mintToTxtFlag = 1 Then
             Exit Sub
         End If
 
@@ -449,27 +449,27 @@ NO_CHECK:
 
     Private Sub cbo分類From_DropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbo分類From.DropDown
         '"分類NO"のドロップ項目のサイズを決める
-        Me.cbo分類From.SetBounds(C_ComboBoxX_From, gudt項目Data(5).mintPosY + 6, C_ComboBoxWidth, 20)
+        Me.cbo分類From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_分類).mintPosY + 6, C_ComboBoxWidth, 20)
         ' C_商品 is used here as the number of visible dropdown rows, 10.
         Me.cbo分類From.MaxDropDownItems = C_商品
     End Sub
 
     Private Sub cbo分類To_DropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbo分類To.DropDown
         '"分類NO"のドロップ項目のサイズを決める
-        Me.cbo分類To.SetBounds(C_ComboBoxX_To, gudt項目Data(5).mintPosY + 6, C_ComboBoxWidth, 20)
+        Me.cbo分類To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_分類).mintPosY + 6, C_ComboBoxWidth, 20)
         Me.cbo分類To.MaxDropDownItems = C_商品
     End Sub
 
 
     Private Sub cbo分類From_DropDownClosed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbo分類From.DropDownClosed
-        Me.cbo分類From.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(5).mintPosY + 6, 20, 20)
+        Me.cbo分類From.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(C_分類).mintPosY + 6, 20, 20)
         Me.cbo分類From.Refresh()
 
         txt分類To.Focus()
     End Sub
 
     Private Sub cbo分類To_DropDownClosed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbo分類To.DropDownClosed
-        Me.cbo分類To.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(5).mintPosY + 6, 20, 20)
+        Me.cbo分類To.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(C_分類).mintPosY + 6, 20, 20)
         Me.cbo分類To.Refresh()
 
         txt分類To.Focus()

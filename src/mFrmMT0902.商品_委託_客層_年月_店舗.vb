@@ -253,9 +253,7 @@ GOTO_WORK:
             '「NnsErrValue」は、ドロップダウンリストが表示されていてその外を
             'クリックした時にTRUEになる
         ElseIf Me.txt客層From.Text = Nothing Then
-            ' The customer-group item is read from fixed index 13 of the item table, not from a
-            ' named constant.
-            Me.txt客層From.Text = gudt項目Data(13).mlngInitFrom
+            Me.txt客層From.Text = gudt項目Data(C_客層).mlngInitFrom
             Me.txt客層From.Focus()
             mblnERR_On = True
         End If
@@ -275,7 +273,7 @@ GOTO_WORK:
             'クリックした時にTRUEになる
         Else
             If Me.txt客層To.Text = Nothing Then
-                Me.txt客層To.Text = gudt項目Data(13).mlngInitTo
+                Me.txt客層To.Text = gudt項目Data(C_客層).mlngInitTo
                 Me.txt客層To.Focus()
                 mblnERR_On = True
             End If
@@ -305,7 +303,7 @@ GOTO_WORK:
     End Sub
 
     Private Sub txt客層From_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt客層From.KeyDown
-        If gudt項目Data(13).mintCopyFlag = 1 Then
+        If gudt項目Data(C_客層).mintCopyFlag = 1 Then
             If e.KeyCode = Keys.Enter Then
                 If Me.txt客層From.Text = Nothing Then Exit Sub
                 If Me.txt客層From.Text = "0" Then Exit Sub
@@ -559,7 +557,7 @@ GOTO_WORK:
         End If
 
         If Me.txt店舗From.Text = Nothing Then
-            Me.txt店舗From.Text = gudt項目Data(3).mlngInitFrom
+            Me.txt店舗From.Text = gudt項目Data(C_店舗).mlngInitFrom
             Me.txt店舗From.Focus()
             mblnERR_On = True
             GoTo GOTO_WORK
@@ -576,7 +574,7 @@ GOTO_WORK:
         ' The register and sale lists depend on a single store. With a To store field present,
         ' they are rebuilt only when From and To match and are emptied otherwise. This runs after
         ' the Home and cancel jumps too, so those paths also refresh the lists.
-        If gudt項目Data(3).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_店舗).mintToTxtFlag = 1 Then
             If Me.txt店舗From.Text = Me.txt店舗To.Text Then
                 Call subレジ番号コンボボックス生成()
                 Call sub特売名コンボボックス生成()

@@ -95,7 +95,7 @@ Partial Public Class mFrmMT0902
         ' An empty box is refilled with the default and focus is kept here instead of accepting a
         ' blank.
         If txt大分類To.Text = vbNullString Then
-            txt大分類To.Text = gudt項目Data(4).mlngInitTo
+            txt大分類To.Text = gudt項目Data(C_大分).mlngInitTo
             txt大分類To.Focus()
             mblnERR_On = True
         Else
@@ -145,7 +145,7 @@ txt大分類Lostfocus_End:
 
         ' When copy is on, Enter or Home puts the From value into To. An empty value or "0" is
         ' never copied.
-        If gudt項目Data(4).mintCopyFlag = 1 Then
+        If gudt項目Data(C_大分).mintCopyFlag = 1 Then
             If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Home Then
 
                 If txt大分類From.Text = vbNullString Then GoTo ProcEnd
@@ -168,28 +168,28 @@ ProcEnd:
 
     Private Sub lbl大分類_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbl大分類.MouseClick
         'ﾀｸﾞ処理
-        If gudt項目Data(4).mintToTxtFlag = 1 Then Exit Sub
+        If gudt項目Data(C_大分).mintToTxtFlag = 1 Then Exit Sub
         Call subタグ処理()
     End Sub
 
     Private Sub cbo大分類From_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo大分類From.DropDown
         ' The picker is widened to full size only while its list is open. It sits 6 pixels below
         ' the item's row.
-        cbo大分類From.SetBounds(C_ComboBoxX_From, gudt項目Data(4).mintPosY + 6, C_ComboBoxWidth, 20)
+        cbo大分類From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_大分).mintPosY + 6, C_ComboBoxWidth, 20)
         cbo大分類From.MaxDropDownItems = C_商品
     End Sub
     Private Sub cbo大分類To_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo大分類To.DropDown
-        cbo大分類To.SetBounds(C_ComboBoxX_To, gudt項目Data(4).mintPosY + 6, C_ComboBoxWidth, 20)
+        cbo大分類To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_大分).mintPosY + 6, C_ComboBoxWidth, 20)
         cbo大分類To.MaxDropDownItems = C_商品
     End Sub
     Private Sub cbo大分類From_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo大分類From.DropDownClosed
         ' Shrinks back to a 20x20 button beside the text box once the list closes.
-        cbo大分類From.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(4).mintPosY + 6, 20, 20)
+        cbo大分類From.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(C_大分).mintPosY + 6, 20, 20)
         cbo大分類From.Refresh()
         txt大分類To.Focus()
     End Sub
     Private Sub cbo大分類To_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo大分類To.DropDownClosed
-        cbo大分類To.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(4).mintPosY + 6, 20, 20)
+        cbo大分類To.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(C_大分).mintPosY + 6, 20, 20)
         cbo大分類To.Refresh()
         txt大分類To.Focus()
     End Sub

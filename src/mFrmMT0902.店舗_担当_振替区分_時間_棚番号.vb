@@ -26,7 +26,7 @@ Partial Public Class mFrmMT0902
             If txt店舗To.Text = vbNullString Then
                 ' The empty field gets its configured default and keeps focus. mblnERR_On makes
                 ' the handler that follows skip its checks.
-                txt店舗To.Text = gudt項目Data(3).mlngInitTo
+                txt店舗To.Text = gudt項目Data(C_店舗).mlngInitTo
                 txt店舗To.Focus()
                 mblnERR_On = True
             Else
@@ -99,7 +99,7 @@ Err_Renamed:
     End Sub
 
     Private Sub txt店舗From_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txt店舗From.KeyDown
-        If gudt項目Data(3).mintCopyFlag = 1 Then
+        If gudt項目Data(C_店舗).mintCopyFlag = 1 Then
             ' The copy is made on the key press, before LostFocus, so the To field already holds
             ' the From value when its checks run. Empty text and "0" are not copied.
             If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Home Then '相手を初期値に移しておく必要有
@@ -112,7 +112,7 @@ Err_Renamed:
 
     Private Sub lbl店舗_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles lbl店舗.MouseClick
         ' Tag processing is skipped when the item's cursor flag is Move.
-        If gudt項目Data(3).mintToTxtFlag = C_カーソル移動許.Move Then Exit Sub
+        If gudt項目Data(C_店舗).mintToTxtFlag = C_カーソル移動許.Move Then Exit Sub
 
         'タグ処理
         Call subタグ処理()
@@ -123,18 +123,18 @@ Err_Renamed:
         ' While open, the combo is widened to 200 pixels at x = 373, so it spans 373 to 573. When
         ' closed it shrinks back to a 20-pixel button at 555 to 575, and the right edges differ by
         ' only 2.
-        cbo店舗From.SetBounds(C_ComboBoxX_From, gudt項目Data(3).mintPosY + 6, C_ComboBoxWidth, 20)
+        cbo店舗From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_店舗).mintPosY + 6, C_ComboBoxWidth, 20)
         cbo店舗From.MaxDropDownItems = C_商品
     End Sub
 
     Private Sub cbo店舗To_DropDown(sender As Object, e As System.EventArgs) Handles cbo店舗To.DropDown
         ' The To combo spans 608 to 808 while open and 790 to 810 once closed.
-        cbo店舗To.SetBounds(C_ComboBoxX_To, gudt項目Data(3).mintPosY + 6, C_ComboBoxWidth, 20)
+        cbo店舗To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_店舗).mintPosY + 6, C_ComboBoxWidth, 20)
         cbo店舗To.MaxDropDownItems = C_商品
     End Sub
 
     Private Sub cbo店舗From_DropDownClosed(sender As Object, e As System.EventArgs) Handles cbo店舗From.DropDownClosed
-        cbo店舗From.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(3).mintPosY + 6, 20, 20)
+        cbo店舗From.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(C_店舗).mintPosY + 6, 20, 20)
         cbo店舗From.Refresh()
         ' Closing either store combo moves focus to txt店舗To, even when the From combo was the one
         ' closed.
@@ -142,7 +142,7 @@ Err_Renamed:
     End Sub
 
     Private Sub cbo店舗To_DropDownClosed(sender As Object, e As System.EventArgs) Handles cbo店舗To.DropDownClosed
-        cbo店舗To.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(3).mintPosY + 6, 20, 20)
+        cbo店舗To.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(C_店舗).mintPosY + 6, 20, 20)
         cbo店舗To.Refresh()
         txt店舗To.Focus()
     End Sub
@@ -477,7 +477,7 @@ Err_Renamed:
 Err_Renamed:
         ' This copy runs after Err_Renamed, so it happens even when the checks were skipped. Only
         ' text that IsDate accepts is copied to the To field.
-        If gudt項目Data(2).mintCopyFlag = 1 Then
+        If gudt項目Data(C_時間).mintCopyFlag = 1 Then
             If IsDate(txt時間From.Text) = True Then
                 txt時間To.Text = txt時間From.Text
             End If
@@ -545,7 +545,7 @@ Err_Renamed:
     End Sub
 
     Private Sub txt時間From_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txt時間From.KeyDown
-        If gudt項目Data(2).mintCopyFlag = 1 Then
+        If gudt項目Data(C_時間).mintCopyFlag = 1 Then
             If e.KeyCode = Keys.Enter Then
                 If txt時間From.Text = vbNullString Then Exit Sub
                 ' Enter copies the time the same way LostFocus does, so the To field is already
@@ -570,7 +570,7 @@ Err_Renamed:
         '必須チェック
         If txt棚番号From.Text = vbNullString Then
             ' The shelf defaults come from row 16.
-            txt棚番号From.Text = gudt項目Data(16).mlngInitFrom
+            txt棚番号From.Text = gudt項目Data(C_棚番号).mlngInitFrom
             txt棚番号From.Focus()
             mblnERR_On = True
         End If
@@ -604,7 +604,7 @@ Err_Renamed:
 
         '必須チェック
         If txt棚番号To.Text = vbNullString Then
-            txt棚番号To.Text = gudt項目Data(16).mlngInitTo
+            txt棚番号To.Text = gudt項目Data(C_棚番号).mlngInitTo
             txt棚番号To.Focus()
             mblnERR_On = True
         End If
@@ -640,7 +640,7 @@ Err_Renamed:
     End Sub
 
     Private Sub txt棚番号From_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txt棚番号From.KeyDown
-        If gudt項目Data(16).mintCopyFlag = 1 Then
+        If gudt項目Data(C_棚番号).mintCopyFlag = 1 Then
             If e.KeyCode = Keys.Enter Then '相手を初期値に移しておく必要有
                 If txt棚番号From.Text = vbNullString Then Exit Sub
                 If txt棚番号From.Text = "0" Then Exit Sub

@@ -258,29 +258,29 @@ Partial Public Class mFrmMT0902
         ' store range take their configured defaults. Otherwise From and To are both fixed to the
         ' processing store, giving a one-store range.
         If gintIni処理店舗 = 99999 Then
-            txt店舗From.Text = gudt項目Data(3).mlngInitFrom
+            txt店舗From.Text = gudt項目Data(C_店舗).mlngInitFrom
         Else
             txt店舗From.Text = gintIni処理店舗
             lbl店舗NmFrom.Text = fncTenpo_Nm_Get(txt店舗From.Text)
         End If
 
-        txt大分類From.Text = gudt項目Data(4).mlngInitFrom
-        txt分類From.Text = gudt項目Data(5).mlngInitFrom
-        txt部門From.Text = gudt項目Data(6).mlngInitFrom
-        txt仕入From.Text = gudt項目Data(7).mlngInitFrom
-        txtメーカーFrom.Text = gudt項目Data(8).mlngInitFrom
-        txtクラスFrom.Text = gudt項目Data(9).mlngInitFrom
+        txt大分類From.Text = gudt項目Data(C_大分).mlngInitFrom
+        txt分類From.Text = gudt項目Data(C_分類).mlngInitFrom
+        txt部門From.Text = gudt項目Data(C_部門).mlngInitFrom
+        txt仕入From.Text = gudt項目Data(C_仕入).mlngInitFrom
+        txtメーカーFrom.Text = gudt項目Data(C_メーカー).mlngInitFrom
+        txtクラスFrom.Text = gudt項目Data(C_クラス).mlngInitFrom
         txt商品From.Text = gudt項目Data(C_商品).mlngInitFrom
         txt担当From.Text = gudt項目Data(C_担当).mlngInitFrom
         txt顧客From.Text = gudt項目Data(C_顧客).mlngInitFrom
-        txt客層From.Text = gudt項目Data(13).mlngInitFrom
+        txt客層From.Text = gudt項目Data(C_客層).mlngInitFrom
         txt酒級From.Text = gudt項目Data(C_酒級).mlngInitFrom
         txtレジ番号From.Text = gudt項目Data(C_レジ番号).mlngInitFrom
-        txt棚番号From.Text = gudt項目Data(16).mlngInitFrom
-        txt端末番号From.Text = gudt項目Data(17).mlngInitFrom
+        txt棚番号From.Text = gudt項目Data(C_棚番号).mlngInitFrom
+        txt端末番号From.Text = gudt項目Data(C_端末番号).mlngInitFrom
         txt区分From.Text = gudt項目Data(C_区分).mlngInitFrom
         txt振替区分From.Text = gudt項目Data(C_振替区分).mlngInitFrom
-        txt伝票番号From.Text = gudt項目Data(20).mlngInitFrom
+        txt伝票番号From.Text = gudt項目Data(C_伝票番号).mlngInitFrom
         txt特売From.Text = gudt項目Data(C_特売).mlngInitFrom
         txt委託From.Text = gudt項目Data(C_委託).mlngInitFrom
         txt移動先店舗From.Text = gudt項目Data(C_移動先店舗).mlngInitFrom
@@ -297,27 +297,27 @@ Partial Public Class mFrmMT0902
         txt日付To.Text = Format(gintSTART_Date, "0000/00/00")
         txt時間To.Text = Format(gintSTART_Time \ 100, "00:00")
         If gintIni処理店舗 = 99999 Then
-            txt店舗To.Text = gudt項目Data(3).mlngInitTo
+            txt店舗To.Text = gudt項目Data(C_店舗).mlngInitTo
         Else
             txt店舗To.Text = gintIni処理店舗
         End If
-        txt大分類To.Text = gudt項目Data(4).mlngInitTo
-        txt分類To.Text = gudt項目Data(5).mlngInitTo
-        txt部門To.Text = gudt項目Data(6).mlngInitTo
-        txt仕入To.Text = gudt項目Data(7).mlngInitTo
-        txtメーカーTo.Text = gudt項目Data(8).mlngInitTo
-        txtクラスTo.Text = gudt項目Data(9).mlngInitTo
+        txt大分類To.Text = gudt項目Data(C_大分).mlngInitTo
+        txt分類To.Text = gudt項目Data(C_分類).mlngInitTo
+        txt部門To.Text = gudt項目Data(C_部門).mlngInitTo
+        txt仕入To.Text = gudt項目Data(C_仕入).mlngInitTo
+        txtメーカーTo.Text = gudt項目Data(C_メーカー).mlngInitTo
+        txtクラスTo.Text = gudt項目Data(C_クラス).mlngInitTo
         txt商品To.Text = gudt項目Data(C_商品).mlngInitTo
         txt担当To.Text = gudt項目Data(C_担当).mlngInitTo
         txt顧客To.Text = gudt項目Data(C_顧客).mlngInitTo
-        txt客層To.Text = gudt項目Data(13).mlngInitTo
+        txt客層To.Text = gudt項目Data(C_客層).mlngInitTo
         txt酒級To.Text = gudt項目Data(C_酒級).mlngInitTo
         txtレジ番号To.Text = gudt項目Data(C_レジ番号).mlngInitTo
-        txt棚番号To.Text = gudt項目Data(16).mlngInitTo
-        txt端末番号To.Text = gudt項目Data(17).mlngInitTo
+        txt棚番号To.Text = gudt項目Data(C_棚番号).mlngInitTo
+        txt端末番号To.Text = gudt項目Data(C_端末番号).mlngInitTo
         txt区分To.Text = gudt項目Data(C_区分).mlngInitTo
         txt振替区分To.Text = gudt項目Data(C_振替区分).mlngInitTo
-        txt伝票番号To.Text = gudt項目Data(20).mlngInitTo
+        txt伝票番号To.Text = gudt項目Data(C_伝票番号).mlngInitTo
         txt特売To.Text = gudt項目Data(C_特売).mlngInitTo
         txt委託To.Text = gudt項目Data(C_委託).mlngInitTo
         txt移動先店舗To.Text = gudt項目Data(C_移動先店舗).mlngInitTo

@@ -157,7 +157,7 @@ Partial Public Class mFrmMT0902
             If txt端末番号From.Text = vbNullString Then '項目に入力がない場合
                 ' Blank fields are filled from the item's InitFrom or InitTo default. Focus stays
                 ' on the field so the user sees the value that was filled in.
-                txt端末番号From.Text = CStr(gudt項目Data(17).mlngInitFrom)
+                txt端末番号From.Text = CStr(gudt項目Data(C_端末番号).mlngInitFrom)
                 txt端末番号From.Focus()
                 mblnERR_On = True
             End If
@@ -180,7 +180,7 @@ Partial Public Class mFrmMT0902
         If mblnChk_Cancel = True Or txt端末番号To.NnsErrValue = True Then
         Else
             If txt端末番号To.Text = vbNullString Then '項目に入力がない場合
-                txt端末番号To.Text = CStr(gudt項目Data(17).mlngInitTo)
+                txt端末番号To.Text = CStr(gudt項目Data(C_端末番号).mlngInitTo)
                 txt端末番号To.Focus()
                 mblnERR_On = True
             End If
@@ -212,7 +212,7 @@ Partial Public Class mFrmMT0902
     End Sub
 
     Private Sub txt端末番号From_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txt端末番号From.KeyDown
-        If gudt項目Data(17).mintCopyFlag <> 1 Then Exit Sub
+        If gudt項目Data(C_端末番号).mintCopyFlag <> 1 Then Exit Sub
         If e.KeyCode = Keys.Enter Then
             If txt端末番号From.Text = vbNullString Then Exit Sub
             ' A From of "0" is not copied, so To keeps its value.
@@ -259,7 +259,7 @@ Partial Public Class mFrmMT0902
         ElseIf mblnChk_Cancel = True Or txt部門From.NnsErrValue = True Then
         Else
             If txt部門From.Text = vbNullString Then '項目に入力がない場合
-                txt部門From.Text = CStr(gudt項目Data(6).mlngInitFrom)
+                txt部門From.Text = CStr(gudt項目Data(C_部門).mlngInitFrom)
                 txt部門From.Focus()
                 mblnERR_On = True
             Else
@@ -296,7 +296,7 @@ Partial Public Class mFrmMT0902
             GoTo NO_CHECK
         Else
             If txt部門To.Text = vbNullString Then '項目に入力がない場合
-                txt部門To.Text = CStr(gudt項目Data(6).mlngInitTo)
+                txt部門To.Text = CStr(gudt項目Data(C_部門).mlngInitTo)
                 txt部門To.Focus()
                 mblnERR_On = True
             Else
@@ -336,7 +336,7 @@ NO_CHECK:
 
     '部門From------------------------------------------------------------------------------
     Private Sub txt部門From_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txt部門From.KeyDown
-        If gudt項目Data(6).mintCopyFlag <> 1 Then Exit Sub
+        If gudt項目Data(C_部門).mintCopyFlag <> 1 Then Exit Sub
         ' Home triggers the copy here as well as Enter. This is also true of the customer field,
         ' but not of the date, terminal and grade fields.
         If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Home Then
@@ -355,7 +355,7 @@ NO_CHECK:
         subタグ処理()
     End Sub
     Private Sub lbl部門_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbl部門.MouseClick
-        If gudt項目Data(6).mintToTxtFlag <> 1 Then
+        If gudt項目Data(C_部門).mintToTxtFlag <> 1 Then
             subタグ処理()
         End If
     End Sub
@@ -364,26 +364,26 @@ NO_CHECK:
     Private Sub cbo部門From_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo部門From.DropDown
         ' While the list is open, the combo is moved left and widened to C_ComboBoxWidth so names
         ' can be read. It sits 6 pixels below the item's stored Y position.
-        Me.cbo部門From.SetBounds(C_ComboBoxX_From, gudt項目Data(6).mintPosY + 6, C_ComboBoxWidth, 20)        'Ver.7.00変更
+        Me.cbo部門From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_部門).mintPosY + 6, C_ComboBoxWidth, 20)        'Ver.7.00変更
         Me.cbo部門From.MaxDropDownItems = C_商品
     End Sub
     ' cbo部門To ドロップダウン
     Private Sub cbo部門To_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo部門To.DropDown
-        Me.cbo部門To.SetBounds(C_ComboBoxX_To, gudt項目Data(6).mintPosY + 6, C_ComboBoxWidth, 20)
+        Me.cbo部門To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_部門).mintPosY + 6, C_ComboBoxWidth, 20)
         Me.cbo部門To.MaxDropDownItems = C_商品
     End Sub
     ' cbo部門From ドロップダウンクローズド
     Private Sub cbo部門From_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo部門From.DropDownClosed
         ' After closing, the combo shrinks back to 20 pixels at the pre-input X, which leaves only
         ' the arrow beside the field.
-        Me.cbo部門From.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(6).mintPosY + 6, 20, 20)    'Ver.7.00変更
+        Me.cbo部門From.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(C_部門).mintPosY + 6, 20, 20)    'Ver.7.00変更
         Me.cbo部門From.Refresh()
         ' Focus moves to the To field, even from the From combo.
         Me.txt部門To.Focus()
     End Sub
     ' cbo部門To ドロップダウンクローズド
     Private Sub cbo部門To_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo部門To.DropDownClosed
-        Me.cbo部門To.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(6).mintPosY + 6, 20, 20)
+        Me.cbo部門To.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(C_部門).mintPosY + 6, 20, 20)
         Me.cbo部門To.Refresh()
         Me.txt部門To.Focus()
     End Sub
@@ -653,7 +653,7 @@ NO_CHECK:
         ElseIf mblnChk_Cancel = True Or txt大分類From.NnsErrValue = True Then
         Else
             If txt大分類From.Text = vbNullString Then '項目に入力がない場合
-                txt大分類From.Text = CStr(gudt項目Data(4).mlngInitFrom)
+                txt大分類From.Text = CStr(gudt項目Data(C_大分).mlngInitFrom)
                 txt大分類From.Focus()
                 mblnERR_On = True
             Else
