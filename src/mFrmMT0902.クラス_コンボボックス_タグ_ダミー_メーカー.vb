@@ -83,10 +83,10 @@ Partial Public Class mFrmMT0902
     ''' </remarks>
     Private Sub cboクラスFrom_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboクラスFrom.DropDownClosed
         With cboクラスFrom
-            ' Width and height are both C_ComboBoxHeight, so the closed combo becomes a square at
-            ' the _Min X, showing only its arrow. Refresh redraws it at once.
+            ' C_ComboBoxWidth_Min and C_ComboBoxHeight are both 20, so the closed combo becomes a
+            ' square at the _Min X, showing only its arrow. Refresh redraws it at once.
             .SetBounds(C_ComboBoxX_From_Min, gudt項目Data(C_クラス).mintPosY + C_CalendarY_Space,
-                     C_ComboBoxHeight, C_ComboBoxHeight)
+                     C_ComboBoxWidth_Min, C_ComboBoxHeight)
             .Refresh()
         End With
         txtクラスTo.Focus()
@@ -100,7 +100,7 @@ Partial Public Class mFrmMT0902
     Private Sub cboクラスTo_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboクラスTo.DropDownClosed
         With cboクラスTo
             .SetBounds(C_ComboBoxX_To_Min, gudt項目Data(C_クラス).mintPosY + C_CalendarY_Space,
-                     C_ComboBoxHeight, C_ComboBoxHeight)
+                     C_ComboBoxWidth_Min, C_ComboBoxHeight)
             .Refresh()
         End With
         txtクラスTo.Focus()

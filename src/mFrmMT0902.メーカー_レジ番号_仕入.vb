@@ -13,7 +13,7 @@ Partial Public Class mFrmMT0902
     Private Sub cboメーカーTo_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboメーカーTo.DropDown
         ' While the list is open, the combo is widened to C_ComboBoxWidth at the To column. Its
         ' top is set 6 pixels below this item's row position.
-        Call cboメーカーTo.SetBounds(C_ComboBoxX_To, gudt項目Data(C_メーカー).mintPosY + 6, C_ComboBoxWidth, 20)
+        Call cboメーカーTo.SetBounds(C_ComboBoxX_To, gudt項目Data(C_メーカー).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
         cboメーカーTo.MaxDropDownItems = C_商品
     End Sub
     ''' <summary>
@@ -22,7 +22,7 @@ Partial Public Class mFrmMT0902
     Private Sub cboメーカーFrom_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboメーカーFrom.DropDownClosed
         ' On close, the combo shrinks back to a 20x20 button at the From minimum position. Refresh
         ' redraws it at once.
-        Call cboメーカーFrom.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(C_メーカー).mintPosY + 6, 20, 20)
+        Call cboメーカーFrom.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(C_メーカー).mintPosY + C_CalendarY_Space, C_ComboBoxWidth_Min, C_ComboBoxHeight)
         cboメーカーFrom.Refresh()
         ' After the From list closes, focus moves to the To text box.
         txtメーカーTo.Focus()
@@ -31,7 +31,7 @@ Partial Public Class mFrmMT0902
     ''' メーカーTo ドロップダウンクローズ時の処理
     ''' </summary>
     Private Sub cboメーカーTo_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboメーカーTo.DropDownClosed
-        Call cboメーカーTo.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(C_メーカー).mintPosY + 6, 20, 20)
+        Call cboメーカーTo.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(C_メーカー).mintPosY + C_CalendarY_Space, C_ComboBoxWidth_Min, C_ComboBoxHeight)
         cboメーカーTo.Refresh()
         ' After the To list closes, focus returns to the To text box.
         txtメーカーTo.Focus()
@@ -294,7 +294,7 @@ NO_CHECK:
     ''' DropDownイベント（共通コンボボックス処理）
     ''' </summary>
     Private Sub cboレジ番号From_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboレジ番号From.DropDown
-        Call cboレジ番号From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_レジ番号).mintPosY + 6, C_ComboBoxWidth, 20)
+        Call cboレジ番号From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_レジ番号).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
         ' C_商品 sets how many items the open list shows at once.
         cboレジ番号From.MaxDropDownItems = C_商品
     End Sub
@@ -302,7 +302,7 @@ NO_CHECK:
     ''' DropDownイベント（共通コンボボックス処理）
     ''' </summary>
     Private Sub cboレジ番号To_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboレジ番号To.DropDown
-        Call cboレジ番号To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_レジ番号).mintPosY + 6, C_ComboBoxWidth, 20)
+        Call cboレジ番号To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_レジ番号).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
         cboレジ番号To.MaxDropDownItems = C_商品
     End Sub
     ''' <summary>初期値に戻す()
@@ -311,7 +311,7 @@ NO_CHECK:
     Private Sub cboレジ番号From_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboレジ番号From.DropDownClosed
         ' On close, the combo shrinks back to a 20x20 button at the From minimum position. Focus
         ' then moves to the To text box.
-        Call cboレジ番号From.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(C_レジ番号).mintPosY + 6, 20, 20)
+        Call cboレジ番号From.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(C_レジ番号).mintPosY + C_CalendarY_Space, C_ComboBoxWidth_Min, C_ComboBoxHeight)
         cboレジ番号From.Refresh()
         txtレジ番号To.Focus()
     End Sub
@@ -319,7 +319,7 @@ NO_CHECK:
     ''' DropDownClosedイベント
     ''' </summary>
     Private Sub cboレジ番号To_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboレジ番号To.DropDownClosed
-        Call cboレジ番号To.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(C_レジ番号).mintPosY + 6, 20, 20)
+        Call cboレジ番号To.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(C_レジ番号).mintPosY + C_CalendarY_Space, C_ComboBoxWidth_Min, C_ComboBoxHeight)
         cboレジ番号To.Refresh()
         txtレジ番号To.Focus()
     End Sub
@@ -503,14 +503,14 @@ NO_CHECK:
     ''' DropDownイベント（共通コンボボックス処理）
     ''' </summary>
     Private Sub cbo仕入From_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo仕入From.DropDown
-        Call cbo仕入From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_仕入).mintPosY + 6, C_ComboBoxWidth, 20)
+        Call cbo仕入From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_仕入).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
         cbo仕入From.MaxDropDownItems = C_商品
     End Sub
     ''' <summary>
     ''' DropDownイベント（共通コンボボックス処理）
     ''' </summary>
     Private Sub cbo仕入To_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo仕入To.DropDown
-        Call cbo仕入To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_仕入).mintPosY + 6, C_ComboBoxWidth, 20)
+        Call cbo仕入To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_仕入).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
         cbo仕入To.MaxDropDownItems = C_商品
     End Sub
     ''' <summary>初期値に戻す()
@@ -519,7 +519,7 @@ NO_CHECK:
     Private Sub cbo仕入From_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo仕入From.DropDownClosed
         ' On close, the combo shrinks back to a 20x20 button at the From minimum position. Focus
         ' then moves to the To text box.
-        Call cbo仕入From.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(C_仕入).mintPosY + 6, 20, 20)
+        Call cbo仕入From.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(C_仕入).mintPosY + C_CalendarY_Space, C_ComboBoxWidth_Min, C_ComboBoxHeight)
         cbo仕入From.Refresh()
         txt仕入To.Focus()
     End Sub
@@ -527,7 +527,7 @@ NO_CHECK:
     ''' DropDownClosedイベント
     ''' </summary>
     Private Sub cbo仕入To_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo仕入To.DropDownClosed
-        Call cbo仕入To.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(C_仕入).mintPosY + 6, 20, 20)
+        Call cbo仕入To.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(C_仕入).mintPosY + C_CalendarY_Space, C_ComboBoxWidth_Min, C_ComboBoxHeight)
         cbo仕入To.Refresh()
         txt仕入To.Focus()
     End Sub

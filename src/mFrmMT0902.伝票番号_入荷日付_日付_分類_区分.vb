@@ -449,27 +449,27 @@ NO_CHECK:
 
     Private Sub cbo分類From_DropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbo分類From.DropDown
         '"分類NO"のドロップ項目のサイズを決める
-        Me.cbo分類From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_分類).mintPosY + 6, C_ComboBoxWidth, 20)
+        Me.cbo分類From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_分類).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
         ' C_商品 is used here as the number of visible dropdown rows, 10.
         Me.cbo分類From.MaxDropDownItems = C_商品
     End Sub
 
     Private Sub cbo分類To_DropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbo分類To.DropDown
         '"分類NO"のドロップ項目のサイズを決める
-        Me.cbo分類To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_分類).mintPosY + 6, C_ComboBoxWidth, 20)
+        Me.cbo分類To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_分類).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
         Me.cbo分類To.MaxDropDownItems = C_商品
     End Sub
 
 
     Private Sub cbo分類From_DropDownClosed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbo分類From.DropDownClosed
-        Me.cbo分類From.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(C_分類).mintPosY + 6, 20, 20)
+        Me.cbo分類From.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(C_分類).mintPosY + C_CalendarY_Space, C_ComboBoxWidth_Min, C_ComboBoxHeight)
         Me.cbo分類From.Refresh()
 
         txt分類To.Focus()
     End Sub
 
     Private Sub cbo分類To_DropDownClosed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbo分類To.DropDownClosed
-        Me.cbo分類To.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(C_分類).mintPosY + 6, 20, 20)
+        Me.cbo分類To.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(C_分類).mintPosY + C_CalendarY_Space, C_ComboBoxWidth_Min, C_ComboBoxHeight)
         Me.cbo分類To.Refresh()
 
         txt分類To.Focus()

@@ -175,21 +175,21 @@ ProcEnd:
     Private Sub cbo大分類From_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo大分類From.DropDown
         ' The picker is widened to full size only while its list is open. It sits 6 pixels below
         ' the item's row.
-        cbo大分類From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_大分).mintPosY + 6, C_ComboBoxWidth, 20)
+        cbo大分類From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_大分).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
         cbo大分類From.MaxDropDownItems = C_商品
     End Sub
     Private Sub cbo大分類To_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo大分類To.DropDown
-        cbo大分類To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_大分).mintPosY + 6, C_ComboBoxWidth, 20)
+        cbo大分類To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_大分).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
         cbo大分類To.MaxDropDownItems = C_商品
     End Sub
     Private Sub cbo大分類From_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo大分類From.DropDownClosed
         ' Shrinks back to a 20x20 button beside the text box once the list closes.
-        cbo大分類From.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(C_大分).mintPosY + 6, 20, 20)
+        cbo大分類From.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(C_大分).mintPosY + C_CalendarY_Space, C_ComboBoxWidth_Min, C_ComboBoxHeight)
         cbo大分類From.Refresh()
         txt大分類To.Focus()
     End Sub
     Private Sub cbo大分類To_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo大分類To.DropDownClosed
-        cbo大分類To.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(C_大分).mintPosY + 6, 20, 20)
+        cbo大分類To.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(C_大分).mintPosY + C_CalendarY_Space, C_ComboBoxWidth_Min, C_ComboBoxHeight)
         cbo大分類To.Refresh()
         txt大分類To.Focus()
     End Sub
@@ -430,20 +430,20 @@ ProcEnd:
     End Sub
 
     Private Sub cbo移動先店舗From_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo移動先店舗From.DropDown
-        cbo移動先店舗From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_移動先店舗).mintPosY + 6, C_ComboBoxWidth, 20)
+        cbo移動先店舗From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_移動先店舗).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
         cbo移動先店舗From.MaxDropDownItems = C_商品
     End Sub
     Private Sub cbo移動先店舗To_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo移動先店舗To.DropDown
-        cbo移動先店舗To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_移動先店舗).mintPosY + 6, C_ComboBoxWidth, 20)
+        cbo移動先店舗To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_移動先店舗).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
         cbo移動先店舗To.MaxDropDownItems = C_商品
     End Sub
     Private Sub cbo移動先店舗From_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo移動先店舗From.DropDownClosed
-        cbo移動先店舗From.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(C_移動先店舗).mintPosY + 6, 20, 20)
+        cbo移動先店舗From.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(C_移動先店舗).mintPosY + C_CalendarY_Space, C_ComboBoxWidth_Min, C_ComboBoxHeight)
         cbo移動先店舗From.Refresh()
         txt移動先店舗To.Focus()
     End Sub
     Private Sub cbo移動先店舗To_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo移動先店舗To.DropDownClosed
-        cbo移動先店舗To.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(C_移動先店舗).mintPosY + 6, 20, 20)
+        cbo移動先店舗To.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(C_移動先店舗).mintPosY + C_CalendarY_Space, C_ComboBoxWidth_Min, C_ComboBoxHeight)
         cbo移動先店舗To.Refresh()
         txt移動先店舗To.Focus()
     End Sub

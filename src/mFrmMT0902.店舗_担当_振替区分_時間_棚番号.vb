@@ -123,18 +123,18 @@ Err_Renamed:
         ' While open, the combo is widened to 200 pixels at x = 373, so it spans 373 to 573. When
         ' closed it shrinks back to a 20-pixel button at 555 to 575, and the right edges differ by
         ' only 2.
-        cbo店舗From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_店舗).mintPosY + 6, C_ComboBoxWidth, 20)
+        cbo店舗From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_店舗).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
         cbo店舗From.MaxDropDownItems = C_商品
     End Sub
 
     Private Sub cbo店舗To_DropDown(sender As Object, e As System.EventArgs) Handles cbo店舗To.DropDown
         ' The To combo spans 608 to 808 while open and 790 to 810 once closed.
-        cbo店舗To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_店舗).mintPosY + 6, C_ComboBoxWidth, 20)
+        cbo店舗To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_店舗).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
         cbo店舗To.MaxDropDownItems = C_商品
     End Sub
 
     Private Sub cbo店舗From_DropDownClosed(sender As Object, e As System.EventArgs) Handles cbo店舗From.DropDownClosed
-        cbo店舗From.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(C_店舗).mintPosY + 6, 20, 20)
+        cbo店舗From.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(C_店舗).mintPosY + C_CalendarY_Space, C_ComboBoxWidth_Min, C_ComboBoxHeight)
         cbo店舗From.Refresh()
         ' Closing either store combo moves focus to txt店舗To, even when the From combo was the one
         ' closed.
@@ -142,7 +142,7 @@ Err_Renamed:
     End Sub
 
     Private Sub cbo店舗To_DropDownClosed(sender As Object, e As System.EventArgs) Handles cbo店舗To.DropDownClosed
-        cbo店舗To.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(C_店舗).mintPosY + 6, 20, 20)
+        cbo店舗To.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(C_店舗).mintPosY + C_CalendarY_Space, C_ComboBoxWidth_Min, C_ComboBoxHeight)
         cbo店舗To.Refresh()
         txt店舗To.Focus()
     End Sub
@@ -324,23 +324,23 @@ Err_Renamed:
     End Sub
 
     Private Sub cbo担当From_DropDown(sender As Object, e As System.EventArgs) Handles cbo担当From.DropDown
-        cbo担当From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_担当).mintPosY + 6, C_ComboBoxWidth, 20)
+        cbo担当From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_担当).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
         cbo担当From.MaxDropDownItems = C_商品
     End Sub
 
     Private Sub cbo担当To_DropDown(sender As Object, e As System.EventArgs) Handles cbo担当To.DropDown
-        cbo担当To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_担当).mintPosY + 6, C_ComboBoxWidth, 20)
+        cbo担当To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_担当).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
         cbo担当To.MaxDropDownItems = C_商品
     End Sub
 
     Private Sub cbo担当From_DropDownClosed(sender As Object, e As System.EventArgs) Handles cbo担当From.DropDownClosed
-        cbo担当From.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(C_担当).mintPosY + 6, 20, 20)
+        cbo担当From.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(C_担当).mintPosY + C_CalendarY_Space, C_ComboBoxWidth_Min, C_ComboBoxHeight)
         cbo担当From.Refresh()
         txt担当To.Focus()
     End Sub
 
     Private Sub cbo担当To_DropDownClosed(sender As Object, e As System.EventArgs) Handles cbo担当To.DropDownClosed
-        cbo担当To.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(C_担当).mintPosY + 6, 20, 20)
+        cbo担当To.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(C_担当).mintPosY + C_CalendarY_Space, C_ComboBoxWidth_Min, C_ComboBoxHeight)
         cbo担当To.Refresh()
         txt担当To.Focus()
     End Sub

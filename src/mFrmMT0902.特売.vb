@@ -174,13 +174,13 @@ Partial Public Class mFrmMT0902
     Private Sub cbo特売From_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo特売From.DropDown
         'コンボの位置をずらす
         cbo特売From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_特売).mintPosY + _
-                        6, C_ComboBoxWidth, 20)
+                        C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
         cbo特売From.MaxDropDownItems = C_商品
     End Sub
     Private Sub cbo特売To_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo特売To.DropDown
         'コンボの位置をずらす
         cbo特売To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_特売).mintPosY + _
-                        6, C_ComboBoxWidth, 20)
+                        C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
         cbo特売To.MaxDropDownItems = C_商品
     End Sub
 
@@ -198,13 +198,13 @@ Partial Public Class mFrmMT0902
         ' arrow shows beside the text box. The Y offset matches the one used when it opened, so
         ' the row stays aligned.
         cbo特売From.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(C_特売).mintPosY + _
-                        6, 20, 20)
+                        C_CalendarY_Space, C_ComboBoxWidth_Min, C_ComboBoxHeight)
         cbo特売From.Refresh()
         txt特売To.Focus()
     End Sub
     Private Sub cbo特売To_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo特売To.DropDownClosed
         cbo特売To.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(C_特売).mintPosY + _
-                        6, 20, 20)
+                        C_CalendarY_Space, C_ComboBoxWidth_Min, C_ComboBoxHeight)
         cbo特売To.Refresh()
         txt特売To.Focus()
     End Sub

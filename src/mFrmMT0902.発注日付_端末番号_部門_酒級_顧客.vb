@@ -364,26 +364,26 @@ NO_CHECK:
     Private Sub cbo部門From_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo部門From.DropDown
         ' While the list is open, the combo is moved left and widened to C_ComboBoxWidth so names
         ' can be read. It sits 6 pixels below the item's stored Y position.
-        Me.cbo部門From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_部門).mintPosY + 6, C_ComboBoxWidth, 20)        'Ver.7.00変更
+        Me.cbo部門From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_部門).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)        'Ver.7.00変更
         Me.cbo部門From.MaxDropDownItems = C_商品
     End Sub
     ' cbo部門To ドロップダウン
     Private Sub cbo部門To_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo部門To.DropDown
-        Me.cbo部門To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_部門).mintPosY + 6, C_ComboBoxWidth, 20)
+        Me.cbo部門To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_部門).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
         Me.cbo部門To.MaxDropDownItems = C_商品
     End Sub
     ' cbo部門From ドロップダウンクローズド
     Private Sub cbo部門From_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo部門From.DropDownClosed
         ' After closing, the combo shrinks back to 20 pixels at the pre-input X, which leaves only
         ' the arrow beside the field.
-        Me.cbo部門From.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(C_部門).mintPosY + 6, 20, 20)    'Ver.7.00変更
+        Me.cbo部門From.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(C_部門).mintPosY + C_CalendarY_Space, C_ComboBoxWidth_Min, C_ComboBoxHeight)    'Ver.7.00変更
         Me.cbo部門From.Refresh()
         ' Focus moves to the To field, even from the From combo.
         Me.txt部門To.Focus()
     End Sub
     ' cbo部門To ドロップダウンクローズド
     Private Sub cbo部門To_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo部門To.DropDownClosed
-        Me.cbo部門To.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(C_部門).mintPosY + 6, 20, 20)
+        Me.cbo部門To.SetBounds(C_ComboBoxX_To_Min, gudt項目Data(C_部門).mintPosY + C_CalendarY_Space, C_ComboBoxWidth_Min, C_ComboBoxHeight)
         Me.cbo部門To.Refresh()
         Me.txt部門To.Focus()
     End Sub
