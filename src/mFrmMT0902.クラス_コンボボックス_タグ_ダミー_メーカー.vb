@@ -790,8 +790,8 @@ Partial Public Class mFrmMT0902
             mblnERR_On = True
         Else
             '９桁より大きい部分（ダミーをカット）
-            Dim lngCd As Integer = CInt(Mid(txtメーカーFrom.Text, 1, 9))
-            Me.lblメーカーNmFrom.Text = fncMaker_Nm_Get(lngCd)
+            Dim intCd As Integer = CInt(Mid(txtメーカーFrom.Text, 1, 9))
+            Me.lblメーカーNmFrom.Text = fncMaker_Nm_Get(intCd)
 
             ' Code 0 is the lower bound and shows no name.
             If txtメーカーFrom.Text = C_ZERO Then
@@ -839,8 +839,8 @@ NO_ERROR:
             mblnERR_On = True
         Else
             '９桁より大きい部分（ダミーをカット）
-            Dim lngCd As Integer = CInt(Mid(txtメーカーTo.Text, 1, 9))
-            Me.lblメーカーNmTo.Text = fncMaker_Nm_Get(lngCd)
+            Dim intCd As Integer = CInt(Mid(txtメーカーTo.Text, 1, 9))
+            Me.lblメーカーNmTo.Text = fncMaker_Nm_Get(intCd)
 
             ' The all-nines code is the upper bound and shows no name.
             If txtメーカーTo.Text = "999999999" Then

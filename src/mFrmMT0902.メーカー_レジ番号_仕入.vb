@@ -72,18 +72,18 @@ Partial Public Class mFrmMT0902
     Private Function fncRegmf_Nm_Get(ByVal intTenpo As Integer, ByVal intCd As Integer) As String
 
         Dim kys As Object() = New Object(1) {}
-        Dim mrow売上ヘッダ As DataRow
+        Dim drwFind As DataRow
         kys(0) = intTenpo
         kys(1) = intCd
         ' Rows.Find needs a two-column primary key on gdtbRegmf, with the store first and the
         ' register second, because the key values must come in that order. When no row matches, it
         ' returns Nothing and the name is blank.
-        mrow売上ヘッダ = gdtbRegmf.Rows.Find(kys)
+        drwFind = gdtbRegmf.Rows.Find(kys)
 
-        If mrow売上ヘッダ Is Nothing Then
+        If drwFind Is Nothing Then
             fncRegmf_Nm_Get = ""
         Else
-            fncRegmf_Nm_Get = mrow売上ヘッダ("NM").ToString
+            fncRegmf_Nm_Get = drwFind("NM").ToString
         End If
     End Function
     ''' <summary>
@@ -350,15 +350,15 @@ NO_CHECK:
     ''' </summary>
     Private Function fncSiire_Nm_Get(ByVal intCd As Integer) As String
         Dim kys As Object() = New Object(0) {}
-        Dim mrow売上ヘッダ As DataRow
+        Dim drwFind As DataRow
         kys(0) = intCd
         ' Rows.Find needs gdtbSiire to have a one-column primary key on the supplier code. When no
         ' row matches, the name is blank.
-        mrow売上ヘッダ = gdtbSiire.Rows.Find(kys)
-        If mrow売上ヘッダ Is Nothing Then
+        drwFind = gdtbSiire.Rows.Find(kys)
+        If drwFind Is Nothing Then
             fncSiire_Nm_Get = ""
         Else
-            fncSiire_Nm_Get = mrow売上ヘッダ("NM").ToString
+            fncSiire_Nm_Get = drwFind("NM").ToString
         End If
     End Function
     ''' <summary>

@@ -595,7 +595,7 @@ NO_CHECK:
     ''' Returns the name found by fnc商品_get for the given store and code, or "" when it returns
     ''' False.
     ''' </summary>
-    Private Function fncSyohn_Nm_Get(ByVal intCd As Integer, ByVal lngCd As Long) As String
+    Private Function fncSyohn_Nm_Get(ByVal intTenpo As Integer, ByVal lngCd As Long) As String
         Dim blnCkCd As Boolean
         ' The data array is replaced by one new element, so the lookup uses only the key values
         ' set below.
@@ -603,7 +603,7 @@ NO_CHECK:
 
         With gobjSyohn.mudtSYOHN(0)
             .mintKAISYA = gintIni会社      '--会社CD
-            .mintTENPO = intCd      '--店舗CD
+            .mintTENPO = intTenpo   '--店舗CD
             .mlngCD = lngCd         '--分類CD
             '見出しでない場合は、ＣＤの存在チェックを行う
             blnCkCd = gobjSyohn.fnc商品_get  '--SQL実行

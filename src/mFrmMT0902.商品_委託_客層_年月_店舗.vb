@@ -92,7 +92,7 @@ GOTO_WORK:
             Me.txt商品To.Text = Me.mstrCd
             lbl商品NmTo.Text = Me.mstrNm
             mintHomeFlag = 0
-            GoTo GOTO_WORL
+            GoTo GOTO_CHECK
         End If
 
         If mblnChk_Cancel Or txt商品To.NnsErrValue Then
@@ -105,7 +105,7 @@ GOTO_WORK:
             Me.txt商品To.Text = gudt項目Data(C_商品).mlngInitTo
             Me.txt商品To.Focus()
             mblnERR_On = True
-            GoTo GOTO_WORL
+            GoTo GOTO_CHECK
         End If
 
         '値があった場合の処理
@@ -131,7 +131,7 @@ GOTO_WORK:
             End If
         End If
 
-GOTO_WORL:
+GOTO_CHECK:
         ' The order check runs after the Home jump too; the cancel jump goes past it. The values
         ' are compared as numbers, not strings, so "9" versus "10" passes, where a string
         ' comparison would report them out of order.

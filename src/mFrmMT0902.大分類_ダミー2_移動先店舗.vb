@@ -99,10 +99,10 @@ Partial Public Class mFrmMT0902
             txt大分類To.Focus()
             mblnERR_On = True
         Else
-            Dim int As Integer
+            Dim intCd As Integer
             ' Only the first 4 characters are used for the name lookup.
-            int = CInt(Mid(txt大分類To.Text, 1, 4))
-            lbl大分類NmTo.Text = fncDbnri_Nm_Get(int)
+            intCd = CInt(Mid(txt大分類To.Text, 1, 4))
+            lbl大分類NmTo.Text = fncDbnri_Nm_Get(intCd)
             ' Exact text "9999" shows a blank name whatever the lookup returned.
             If txt大分類To.Text = "9999" Then
                 lbl大分類NmTo.Text = ""
@@ -113,16 +113,16 @@ txt大分類Lostfocus_Exit:
         ' Compared as numbers, not text: "900" and "1000" pass as a range here, although "900" >
         ' "1000" as strings.
         If CLng(txt大分類From.Text) > CLng(txt大分類To.Text) Then
-            Dim d As clsCommDB.mclsCommDB
-            d = gobjCommDB
+            Dim objCOMMON As clsCommDB.mclsCommDB
+            objCOMMON = gobjCommDB
             ' If the message cannot be fetched, the panel shows the message it last held.
-            If d.FncGET_MSG(16, 16) = True Then
-                CntFP.mcntFPstrMsg = d.mstrMsg_1
+            If objCOMMON.FncGET_MSG(16, 16) = True Then
+                CntFP.mcntFPstrMsg = objCOMMON.mstrMsg_1
             End If
             CntFP.cntsubFP_Disp(5)
             txt大分類To.Focus()
             mblnERR_On = True
-            d = Nothing
+            objCOMMON = Nothing
         Else
             CntFP.mcntFPstrMsg = ""
             CntFP.cntsubFP_Disp(5)
@@ -258,15 +258,15 @@ txtダミー2Lostfocus_Exit:
         End If
 
         If CLng(txtダミー2From.Text) > CLng(txtダミー2To.Text) Then
-            Dim d As clsCommDB.mclsCommDB
-            d = gobjCommDB
-            If d.FncGET_MSG(16, 16) = True Then
-                CntFP.mcntFPstrMsg = d.mstrMsg_1
+            Dim objCOMMON As clsCommDB.mclsCommDB
+            objCOMMON = gobjCommDB
+            If objCOMMON.FncGET_MSG(16, 16) = True Then
+                CntFP.mcntFPstrMsg = objCOMMON.mstrMsg_1
             End If
             CntFP.cntsubFP_Disp(5)
             txtダミー2To.Focus()
             mblnERR_On = True
-            d = Nothing
+            objCOMMON = Nothing
         Else
             CntFP.mcntFPstrMsg = ""
             CntFP.cntsubFP_Disp(5)
@@ -324,10 +324,10 @@ ProcEnd:
             txt移動先店舗From.Focus()
             mblnERR_On = True
         Else
-            Dim int As Integer
+            Dim intCd As Integer
             ' The first 5 characters give the store code for the name lookup.
-            int = CInt(Mid(txt移動先店舗From.Text, 1, 5))
-            lbl移動先店舗NmFrom.Text = fncTenpo_Nm_Get(int)
+            intCd = CInt(Mid(txt移動先店舗From.Text, 1, 5))
+            lbl移動先店舗NmFrom.Text = fncTenpo_Nm_Get(intCd)
             ' Exact text "0" shows a blank name.
             If txt移動先店舗From.Text = "0" Then
                 lbl移動先店舗NmFrom.Text = ""
@@ -362,9 +362,9 @@ txt移動先店舗Lostfocus_Exit:
             txt移動先店舗To.Focus()
             mblnERR_On = True
         Else
-            Dim int As Integer
-            int = CInt(Mid(txt移動先店舗To.Text, 1, 5))
-            lbl移動先店舗NmTo.Text = fncTenpo_Nm_Get(int)
+            Dim intCd As Integer
+            intCd = CInt(Mid(txt移動先店舗To.Text, 1, 5))
+            lbl移動先店舗NmTo.Text = fncTenpo_Nm_Get(intCd)
             ' Exact text "99999" shows a blank name.
             If txt移動先店舗To.Text = "99999" Then
                 lbl移動先店舗NmTo.Text = ""
@@ -375,15 +375,15 @@ txt移動先店舗Lostfocus_Exit:
         ' Runs also after a lookup via Home, since the exit label precedes it. A cancelled check
         ' goes past it.
         If CLng(txt移動先店舗From.Text) > CLng(txt移動先店舗To.Text) Then
-            Dim d As clsCommDB.mclsCommDB
-            d = gobjCommDB
-            If d.FncGET_MSG(16, 16) = True Then
-                CntFP.mcntFPstrMsg = d.mstrMsg_1
+            Dim objCOMMON As clsCommDB.mclsCommDB
+            objCOMMON = gobjCommDB
+            If objCOMMON.FncGET_MSG(16, 16) = True Then
+                CntFP.mcntFPstrMsg = objCOMMON.mstrMsg_1
             End If
             CntFP.cntsubFP_Disp(5)
             txt移動先店舗To.Focus()
             mblnERR_On = True
-            d = Nothing
+            objCOMMON = Nothing
         Else
             CntFP.mcntFPstrMsg = ""
             CntFP.cntsubFP_Disp(5)

@@ -30,12 +30,12 @@ Partial Public Class mFrmMT0902
                 txt店舗To.Focus()
                 mblnERR_On = True
             Else
-                Dim lngCD As Integer
+                Dim intCD As Integer
                 ' Only the first five characters are used as the lookup key, e.g. "123456" looks
                 ' up 12345.
-                lngCD = CInt(Mid(txt店舗To.Text, 1, 5)) '16/05/27 TD7769対応 add
+                intCD = CInt(Mid(txt店舗To.Text, 1, 5)) '16/05/27 TD7769対応 add
                 '店舗名称を取得、表示
-                lbl店舗NmTo.Text = fncTenpo_Nm_Get(lngCD) '16/05/27 TD7769対応 change
+                lbl店舗NmTo.Text = fncTenpo_Nm_Get(intCD) '16/05/27 TD7769対応 change
                 '16/07/01 TD7769対応
                 If txt店舗To.Text = "99999" Then
                     lbl店舗NmTo.Text = ""
@@ -205,10 +205,10 @@ Err_Renamed:
                 txt担当From.Focus()
                 mblnERR_On = True
             Else
-                Dim lngCD As Integer
-                lngCD = CInt(Mid(txt担当From.Text, 1, 5)) '16/05/27 TD7769対応 add
+                Dim intCD As Integer
+                intCD = CInt(Mid(txt担当From.Text, 1, 5)) '16/05/27 TD7769対応 add
                 '担当名称を取得、表示
-                lbl担当NmFrom.Text = fncTanto_Nm_Get(lngCD) '16/05/27 TD7769対応 change
+                lbl担当NmFrom.Text = fncTanto_Nm_Get(intCD) '16/05/27 TD7769対応 change
                 '16/07/01 TD7769対応
                 If txt担当From.Text = "0" Then
                     lbl担当NmFrom.Text = ""
@@ -251,10 +251,10 @@ Err_Renamed:
                 txt担当To.Focus()
                 mblnERR_On = True
             Else
-                Dim lngCD As Integer
-                lngCD = CInt(Mid(txt担当To.Text, 1, 5)) '16/05/27 TD7769対応 add
+                Dim intCD As Integer
+                intCD = CInt(Mid(txt担当To.Text, 1, 5)) '16/05/27 TD7769対応 add
                 '担当名称を取得、表示
-                lbl担当NmTo.Text = fncTanto_Nm_Get(lngCD) '16/05/27 TD7769対応 change
+                lbl担当NmTo.Text = fncTanto_Nm_Get(intCD) '16/05/27 TD7769対応 change
                 '16/07/01 TD7769対応
                 If txt担当To.Text = "99999" Then
                     lbl担当NmTo.Text = ""

@@ -489,9 +489,9 @@ NO_CHECK:
     ''' </summary>
     Private Function fncKmf_Nm_Get(ByVal lngCd As Long) As String
         Dim blnFind As Boolean
-        Dim lngKaisya As Long
+        Dim lng顧客Cd As Long
 
-        lngKaisya = 0
+        lng顧客Cd = 0
 
         ' A fresh one-element array keeps a result from an earlier call from feeding into this
         ' one.
@@ -500,7 +500,7 @@ NO_CHECK:
             .mintKaisya = gintIni会社
             blnFind = .fncGetByCCD(lngCd)
             If blnFind = True Then
-                lngKaisya = .mudtKMF(0).mlngCD
+                lng顧客Cd = .mudtKMF(0).mlngCD
             End If
         End With
 
@@ -509,7 +509,7 @@ NO_CHECK:
         gobjKmf.mudtKMF = New clsKMF.mclsKMF.Data(0) {}
         With gobjKmf
             .mudtKMF(0).mintKAISYA = gintIni会社
-            .mudtKMF(0).mlngCD = lngKaisya
+            .mudtKMF(0).mlngCD = lng顧客Cd
             blnFind = .fnc顧客_get()
             If blnFind = True Then
                 fncKmf_Nm_Get = .mudtKMF(0).mstrNM
@@ -523,7 +523,7 @@ NO_CHECK:
     Private Sub txt顧客From_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt顧客From.LostFocus
         'マウスクリック時の処理
         '------------------------------------------------------------------------------------
-        Dim KaisyaCd As Long
+        Dim lng顧客Cd As Long
 
         mblnERR_On = False
         mconCONTROL = Me.ActiveControl
@@ -541,8 +541,8 @@ NO_CHECK:
             Else
                 ' Thirteen digits go beyond Integer, so this parses as Long. For example,
                 ' 9999999999999 fits.
-                KaisyaCd = CLng(Mid(txt顧客From.Text, 1, 13))
-                lbl顧客NmFrom.Text = fncKmf_Nm_Get(KaisyaCd)
+                lng顧客Cd = CLng(Mid(txt顧客From.Text, 1, 13))
+                lbl顧客NmFrom.Text = fncKmf_Nm_Get(lng顧客Cd)
                 If txt顧客From.Text = "0" Then lbl顧客NmFrom.Text = ""
             End If
         End If
@@ -560,7 +560,7 @@ NO_CHECK:
     Private Sub txt顧客To_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt顧客To.LostFocus
         'マウスクリック時の処理
         '------------------------------------------------------------------------------------
-        Dim KaisyaCd As Long
+        Dim lng顧客Cd As Long
 
         mblnERR_On = False
         mconCONTROL = Me.ActiveControl
@@ -577,8 +577,8 @@ NO_CHECK:
                 txt顧客To.Focus()
                 mblnERR_On = True
             Else
-                KaisyaCd = CLng(Mid(txt顧客To.Text, 1, 13))
-                lbl顧客NmTo.Text = fncKmf_Nm_Get(KaisyaCd)
+                lng顧客Cd = CLng(Mid(txt顧客To.Text, 1, 13))
+                lbl顧客NmTo.Text = fncKmf_Nm_Get(lng顧客Cd)
                 ' A To of thirteen 9s is the open upper bound, so no name is shown for it.
                 If txt顧客To.Text = "9999999999999" Then lbl顧客NmTo.Text = ""
             End If
