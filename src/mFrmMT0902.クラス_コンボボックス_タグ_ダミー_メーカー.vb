@@ -665,14 +665,8 @@ Partial Public Class mFrmMT0902
     End Sub
 
     Private Sub subメモ設定(ByVal intTag As Integer)
-        '押された項目のインデックス
-        Dim intIdx As Integer = 0
-
-        'フォーカス項目のインデックスを取得
-        intIdx = intTag
-
         '押されたタグのメモを表示
-        Select Case intIdx
+        Select Case intTag
             Case C_日付_From, C_日付_To
                 lblMemo1.Text = gudt項目Data(C_日付).mstrMemo1
             Case C_時間_From, C_時間_To
