@@ -148,7 +148,7 @@ Partial Public Class mFrmMT0902
         strSORT = "TENPO , KYAKU , DDATE , DENP"
         '
         For i = 0 To gDBTableT.Rows.Count - 1
-            hit行 = DirectCast(gDBTableT.Rows(i), DataRow)
+            hit行 = gDBTableT.Rows(i)
             ' Only rows whose KUBN equals C_ダミー3 (30) are kept. A DBNull or non-numeric KUBN
             ' throws here instead of being skipped.
             If CType(hit行("KUBN"), Integer) = C_ダミー3 Then

@@ -503,14 +503,14 @@ Partial Public Class mFrmMT0902
          ElseIf e.KeyCode = Keys.PageUp Then
             ' PageUp goes to mTxtBox. If mTxtBox is disabled, it goes to the next tab stop after
             ' it.
-            If CType(mTxtBox, Control).Enabled = True Then
-               CType(mTxtBox, Control).Focus()
+            If mTxtBox.Enabled = True Then
+               mTxtBox.Focus()
             Else
-               SelectNextControl(CType(mTxtBox, Control), True, True, True, True)
+               SelectNextControl(mTxtBox, True, True, True, True)
             End If
          ElseIf e.KeyCode = Keys.PageDown Then
             ' PageDown goes to the tab stop before mTxtBox, wrapping round if needed.
-            SelectNextControl(CType(mTxtBox, Control), False, True, True, True)
+            SelectNextControl(mTxtBox, False, True, True, True)
          End If
       End If
 
