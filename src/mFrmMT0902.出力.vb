@@ -204,23 +204,23 @@ Partial Public Class mFrmMT0902
     Private Sub subChangeState(ByVal mode As Integer)
         '
         If mode = 0 Then  '次の思考から
-            ' Fkey(3) is False for mode 0 and True for any other mode, including negatives.
-            Fkey(3) = False 'DISABLE
+            ' Fkey(F中止) is False for mode 0 and True for any other mode, including negatives.
+            Fkey(F中止) = False 'DISABLE
         Else  '当日の場合
-            Fkey(3) = True
+            Fkey(F中止) = True
         End If
         '
         '抽出がない場合は次データ検索を非表示
         If mbln有効(0) = False Then  '選択できるデータがない or 選択をキャンセルされた
-            Fkey(5) = True
-            Fkey(6) = True
-            Fkey(7) = True
-            Fkey(8) = True
+            Fkey(F印刷) = True
+            Fkey(F即印刷) = True
+            Fkey(FＰＤＦ) = True
+            Fkey(FＣＳＶ) = True
         Else
-            Fkey(5) = False
-            Fkey(6) = False
-            Fkey(7) = False
-            Fkey(8) = False
+            Fkey(F印刷) = False
+            Fkey(F即印刷) = False
+            Fkey(FＰＤＦ) = False
+            Fkey(FＣＳＶ) = False
         End If
         '
         Call subFkey_Function()
@@ -631,7 +631,7 @@ Partial Public Class mFrmMT0902
             Select Case intI 'ｆ番号
 
                 ' Only f1, f3 and f13 turn NnsExitCheck off, and only on the focused box.
-                Case 1, 3, 13 'ファンクションボタンが押されている場合
+                Case F終了, F中止, F担当 'ファンクションボタンが押されている場合
 
                     ' Tags 1 to 60 pair From (odd) and To (even) boxes in this order. A Tag of
                     ' Nothing becomes 0 and matches no case, and a non-numeric Tag throws. A new

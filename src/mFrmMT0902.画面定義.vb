@@ -100,53 +100,53 @@ Partial Public Class mFrmMT0902
       CntHP.mcntHP_Disp()
 
       CntFP.mcntFPintF_FUNC(0) = True
-      CntFP.mcntFPintF_FUNC(1) = True
-      CntFP.mcntFPstrL_NAME(1) = "F1"
-      CntFP.mcntFPstrB_NAME(1) = "終了"
-      CntFP.mcntFPcolBColor(1) = Color.LightCoral
-      CntFP.mcntFPcolFColor(1) = Color.Black
+      CntFP.mcntFPintF_FUNC(F終了) = True
+      CntFP.mcntFPstrL_NAME(F終了) = "F1"
+      CntFP.mcntFPstrB_NAME(F終了) = "終了"
+      CntFP.mcntFPcolBColor(F終了) = Color.LightCoral
+      CntFP.mcntFPcolFColor(F終了) = Color.Black
 
-      CntFP.mcntFPintF_FUNC(3) = False
-      CntFP.mcntFPstrL_NAME(3) = "F3"
-      CntFP.mcntFPstrB_NAME(3) = "中止"
-      CntFP.mcntFPcolBColor(3) = Color.LightPink
-      CntFP.mcntFPcolFColor(3) = Color.Red
+      CntFP.mcntFPintF_FUNC(F中止) = False
+      CntFP.mcntFPstrL_NAME(F中止) = "F3"
+      CntFP.mcntFPstrB_NAME(F中止) = "中止"
+      CntFP.mcntFPcolBColor(F中止) = Color.LightPink
+      CntFP.mcntFPcolFColor(F中止) = Color.Red
 
-      CntFP.mcntFPintF_FUNC(5) = True
-      CntFP.mcntFPstrL_NAME(5) = "F5"
-      CntFP.mcntFPstrB_NAME(5) = "表示"
-      CntFP.mcntFPcolBColor(5) = gcolB表示
-      CntFP.mcntFPcolFColor(5) = gcolF表示
+      CntFP.mcntFPintF_FUNC(F印刷) = True
+      CntFP.mcntFPstrL_NAME(F印刷) = "F5"
+      CntFP.mcntFPstrB_NAME(F印刷) = "表示"
+      CntFP.mcntFPcolBColor(F印刷) = gcolB表示
+      CntFP.mcntFPcolFColor(F印刷) = gcolF表示
 
-      CntFP.mcntFPintF_FUNC(6) = True
-      CntFP.mcntFPstrL_NAME(6) = "F6"
-      CntFP.mcntFPstrB_NAME(6) = "即印字"
-      CntFP.mcntFPcolBColor(6) = gcolB即印字
-      CntFP.mcntFPcolFColor(6) = gcolF即印字
+      CntFP.mcntFPintF_FUNC(F即印刷) = True
+      CntFP.mcntFPstrL_NAME(F即印刷) = "F6"
+      CntFP.mcntFPstrB_NAME(F即印刷) = "即印字"
+      CntFP.mcntFPcolBColor(F即印刷) = gcolB即印字
+      CntFP.mcntFPcolFColor(F即印刷) = gcolF即印字
 
-      CntFP.mcntFPintF_FUNC(7) = True
-      CntFP.mcntFPstrL_NAME(7) = "F7"
-      CntFP.mcntFPstrB_NAME(7) = "ＰＤＦ"
-      CntFP.mcntFPcolBColor(7) = gcolBＰＤＦ
-      CntFP.mcntFPcolFColor(7) = gcolFＰＤＦ
+      CntFP.mcntFPintF_FUNC(FＰＤＦ) = True
+      CntFP.mcntFPstrL_NAME(FＰＤＦ) = "F7"
+      CntFP.mcntFPstrB_NAME(FＰＤＦ) = "ＰＤＦ"
+      CntFP.mcntFPcolBColor(FＰＤＦ) = gcolBＰＤＦ
+      CntFP.mcntFPcolFColor(FＰＤＦ) = gcolFＰＤＦ
 
-      CntFP.mcntFPintF_FUNC(8) = True
-      CntFP.mcntFPstrL_NAME(8) = "F8"
-      CntFP.mcntFPstrB_NAME(8) = "ＣＳＶ"
-      CntFP.mcntFPcolBColor(8) = gcolBＣＳＶ
-      CntFP.mcntFPcolFColor(8) = gcolFＣＳＶ
+      CntFP.mcntFPintF_FUNC(FＣＳＶ) = True
+      CntFP.mcntFPstrL_NAME(FＣＳＶ) = "F8"
+      CntFP.mcntFPstrB_NAME(FＣＳＶ) = "ＣＳＶ"
+      CntFP.mcntFPcolBColor(FＣＳＶ) = gcolBＣＳＶ
+      CntFP.mcntFPcolFColor(FＣＳＶ) = gcolFＣＳＶ
 
-      CntFP.mcntFPintF_FUNC(13) = False
-      CntFP.mcntFPstrL_NAME(13) = "F1 "
-      CntFP.mcntFPstrB_NAME(13) = "担当者"
-      CntFP.mcntFPcolBColor(13) = Color.LightGray
-      CntFP.mcntFPcolFColor(13) = Color.Black
+      CntFP.mcntFPintF_FUNC(F担当) = False
+      CntFP.mcntFPstrL_NAME(F担当) = "F1 "
+      CntFP.mcntFPstrB_NAME(F担当) = "担当者"
+      CntFP.mcntFPcolBColor(F担当) = Color.LightGray
+      CntFP.mcntFPcolFColor(F担当) = Color.Black
 
-      CntFP.mcntFPintF_FUNC(17) = False
-      CntFP.mcntFPstrL_NAME(17) = "F5 "
-      CntFP.mcntFPstrB_NAME(17) = "設定"
-      CntFP.mcntFPcolBColor(17) = Color.LightGray
-      CntFP.mcntFPcolFColor(17) = Color.Black
+      CntFP.mcntFPintF_FUNC(F設定) = False
+      CntFP.mcntFPstrL_NAME(F設定) = "F5 "
+      CntFP.mcntFPstrB_NAME(F設定) = "設定"
+      CntFP.mcntFPcolBColor(F設定) = Color.LightGray
+      CntFP.mcntFPcolFColor(F設定) = Color.Black
 
       ' Only keys 1 to C_年月 are saved. subFkey_Function restores only this range, so a flag set
       ' above it is not put back.
