@@ -12,257 +12,257 @@ Partial Public Class mFrmMT0902
     Private Sub sub検索条件設定()
 
         '日付基本
-        If gudt項目Data(1).mintFlag = 1 Then
+        If gudt項目Data(C_日付).mintFlag = 1 Then
             ' An active date item always sets blnWhereFlag, whatever range was entered; there is
             ' no default range that turns it off. The slashes are removed so that only the digits
             ' are stored.
-            If gudt項目Data(1).mintToTxtFlag = 1 Then
-                gPara基本(1).blnWhereFlag = True
-                gPara基本(1).lngFrom = Replace(txt日付From.Text, "/", "")
-                gPara基本(1).lngTo = Replace(txt日付To.Text, "/", "")
-                gPara基本合計(1).blnWhereFlag = True
-                gPara基本合計(1).lngFrom = Replace(txt日付From.Text, "/", "")
-                gPara基本合計(1).lngTo = Replace(txt日付To.Text, "/", "")
-                gPara基本明細(1).blnWhereFlag = True
-                gPara基本明細(1).lngFrom = Replace(txt日付From.Text, "/", "")
-                gPara基本明細(1).lngTo = Replace(txt日付To.Text, "/", "")
+            If gudt項目Data(C_日付).mintToTxtFlag = 1 Then
+                gPara基本(C_日付).blnWhereFlag = True
+                gPara基本(C_日付).lngFrom = Replace(txt日付From.Text, "/", "")
+                gPara基本(C_日付).lngTo = Replace(txt日付To.Text, "/", "")
+                gPara基本合計(C_日付).blnWhereFlag = True
+                gPara基本合計(C_日付).lngFrom = Replace(txt日付From.Text, "/", "")
+                gPara基本合計(C_日付).lngTo = Replace(txt日付To.Text, "/", "")
+                gPara基本明細(C_日付).blnWhereFlag = True
+                gPara基本明細(C_日付).lngFrom = Replace(txt日付From.Text, "/", "")
+                gPara基本明細(C_日付).lngTo = Replace(txt日付To.Text, "/", "")
             Else
                 ' Without a To date, the From date fills both bounds, which limits the search to
                 ' that single date.
-                gPara基本(1).blnWhereFlag = True
-                gPara基本(1).lngFrom = Replace(txt日付From.Text, "/", "")
-                gPara基本(1).lngTo = Replace(txt日付From.Text, "/", "")
-                gPara基本合計(1).blnWhereFlag = True
-                gPara基本合計(1).lngFrom = Replace(txt日付From.Text, "/", "")
-                gPara基本合計(1).lngTo = Replace(txt日付From.Text, "/", "")
-                gPara基本明細(1).blnWhereFlag = True
-                gPara基本明細(1).lngFrom = Replace(txt日付From.Text, "/", "")
-                gPara基本明細(1).lngTo = Replace(txt日付From.Text, "/", "")
+                gPara基本(C_日付).blnWhereFlag = True
+                gPara基本(C_日付).lngFrom = Replace(txt日付From.Text, "/", "")
+                gPara基本(C_日付).lngTo = Replace(txt日付From.Text, "/", "")
+                gPara基本合計(C_日付).blnWhereFlag = True
+                gPara基本合計(C_日付).lngFrom = Replace(txt日付From.Text, "/", "")
+                gPara基本合計(C_日付).lngTo = Replace(txt日付From.Text, "/", "")
+                gPara基本明細(C_日付).blnWhereFlag = True
+                gPara基本明細(C_日付).lngFrom = Replace(txt日付From.Text, "/", "")
+                gPara基本明細(C_日付).lngTo = Replace(txt日付From.Text, "/", "")
             End If
         End If
 
         '時間
-        If gudt項目Data(2).mintFlag = 1 Then
-            If gudt項目Data(2).mintToTxtFlag = 1 Then
-                gPara基本(2).blnWhereFlag = True
+        If gudt項目Data(C_時間).mintFlag = 1 Then
+            If gudt項目Data(C_時間).mintToTxtFlag = 1 Then
+                gPara基本(C_時間).blnWhereFlag = True
                 ' Colons are stripped, so "09:30" is stored from "0930". As with the date, an
                 ' active time item always sets the filter.
-                gPara基本(2).lngFrom = Replace(txt時間From.Text, ":", "")
-                gPara基本(2).lngTo = Replace(txt時間To.Text, ":", "")
-                gPara基本合計(2).blnWhereFlag = True
-                gPara基本合計(2).lngFrom = Replace(txt時間From.Text, ":", "")
-                gPara基本合計(2).lngTo = Replace(txt時間To.Text, ":", "")
-                gPara基本明細(2).blnWhereFlag = True
-                gPara基本明細(2).lngFrom = Replace(txt時間From.Text, ":", "")
-                gPara基本明細(2).lngTo = Replace(txt時間To.Text, ":", "")
+                gPara基本(C_時間).lngFrom = Replace(txt時間From.Text, ":", "")
+                gPara基本(C_時間).lngTo = Replace(txt時間To.Text, ":", "")
+                gPara基本合計(C_時間).blnWhereFlag = True
+                gPara基本合計(C_時間).lngFrom = Replace(txt時間From.Text, ":", "")
+                gPara基本合計(C_時間).lngTo = Replace(txt時間To.Text, ":", "")
+                gPara基本明細(C_時間).blnWhereFlag = True
+                gPara基本明細(C_時間).lngFrom = Replace(txt時間From.Text, ":", "")
+                gPara基本明細(C_時間).lngTo = Replace(txt時間To.Text, ":", "")
             Else
-                gPara基本(2).blnWhereFlag = True
-                gPara基本(2).lngFrom = Replace(txt時間From.Text, ":", "")
-                gPara基本(2).lngTo = Replace(txt時間From.Text, ":", "")
-                gPara基本合計(2).blnWhereFlag = True
-                gPara基本合計(2).lngFrom = Replace(txt時間From.Text, ":", "")
-                gPara基本合計(2).lngTo = Replace(txt時間From.Text, ":", "")
-                gPara基本明細(2).blnWhereFlag = True
-                gPara基本明細(2).lngFrom = Replace(txt時間From.Text, ":", "")
-                gPara基本明細(2).lngTo = Replace(txt時間From.Text, ":", "")
+                gPara基本(C_時間).blnWhereFlag = True
+                gPara基本(C_時間).lngFrom = Replace(txt時間From.Text, ":", "")
+                gPara基本(C_時間).lngTo = Replace(txt時間From.Text, ":", "")
+                gPara基本合計(C_時間).blnWhereFlag = True
+                gPara基本合計(C_時間).lngFrom = Replace(txt時間From.Text, ":", "")
+                gPara基本合計(C_時間).lngTo = Replace(txt時間From.Text, ":", "")
+                gPara基本明細(C_時間).blnWhereFlag = True
+                gPara基本明細(C_時間).lngFrom = Replace(txt時間From.Text, ":", "")
+                gPara基本明細(C_時間).lngTo = Replace(txt時間From.Text, ":", "")
             End If
         End If
 
         '店舗
-        If gudt項目Data(3).mintFlag = 1 Then
-            If gudt項目Data(3).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_店舗).mintFlag = 1 Then
+            If gudt項目Data(C_店舗).mintToTxtFlag = 1 Then
                 ' VB's And does not short-circuit, so both boxes are converted before the results
                 ' are combined. An empty or non-numeric text in either box makes CLng throw here,
                 ' even when the other box already rules out the default. Only the exact pair 0 and
                 ' 99999 counts as the full range; 0 to 99998 still sets a filter.
                 If CLng(txt店舗From.Text) = 0 And CLng(txt店舗To.Text) = 99999 Then
-                    gPara基本(3).blnWhereFlag = False
-                    gPara基本合計(3).blnWhereFlag = False
-                    gPara基本明細(3).blnWhereFlag = False
+                    gPara基本(C_店舗).blnWhereFlag = False
+                    gPara基本合計(C_店舗).blnWhereFlag = False
+                    gPara基本明細(C_店舗).blnWhereFlag = False
                 Else
-                    gPara基本(3).blnWhereFlag = True
-                    gPara基本合計(3).blnWhereFlag = True
-                    gPara基本明細(3).blnWhereFlag = True
+                    gPara基本(C_店舗).blnWhereFlag = True
+                    gPara基本合計(C_店舗).blnWhereFlag = True
+                    gPara基本明細(C_店舗).blnWhereFlag = True
                 End If
                 ' The bounds are copied whether or not the flag was just cleared, so the entry
                 ' always mirrors the boxes and the flag alone decides if a filter applies. From
                 ' and To are copied as typed; nothing here reorders them.
-                gPara基本(3).lngFrom = txt店舗From.Text
-                gPara基本(3).lngTo = txt店舗To.Text
-                gPara基本合計(3).lngFrom = txt店舗From.Text
-                gPara基本合計(3).lngTo = txt店舗To.Text
-                gPara基本明細(3).lngFrom = txt店舗From.Text
-                gPara基本明細(3).lngTo = txt店舗To.Text
+                gPara基本(C_店舗).lngFrom = txt店舗From.Text
+                gPara基本(C_店舗).lngTo = txt店舗To.Text
+                gPara基本合計(C_店舗).lngFrom = txt店舗From.Text
+                gPara基本合計(C_店舗).lngTo = txt店舗To.Text
+                gPara基本明細(C_店舗).lngFrom = txt店舗From.Text
+                gPara基本明細(C_店舗).lngTo = txt店舗To.Text
 
             Else
                 ' With no To box in use, the From value is written to both bounds, so the range
                 ' matches that single code only. The full-range check is skipped on this path, so
                 ' a From of 0 still adds a filter that matches 0.
-                gPara基本(3).blnWhereFlag = True
-                gPara基本(3).lngFrom = txt店舗From.Text
-                gPara基本(3).lngTo = txt店舗From.Text
-                gPara基本合計(3).blnWhereFlag = True
-                gPara基本合計(3).lngFrom = txt店舗From.Text
-                gPara基本合計(3).lngTo = txt店舗From.Text
-                gPara基本明細(3).blnWhereFlag = True
-                gPara基本明細(3).lngFrom = txt店舗From.Text
-                gPara基本明細(3).lngTo = txt店舗From.Text
+                gPara基本(C_店舗).blnWhereFlag = True
+                gPara基本(C_店舗).lngFrom = txt店舗From.Text
+                gPara基本(C_店舗).lngTo = txt店舗From.Text
+                gPara基本合計(C_店舗).blnWhereFlag = True
+                gPara基本合計(C_店舗).lngFrom = txt店舗From.Text
+                gPara基本合計(C_店舗).lngTo = txt店舗From.Text
+                gPara基本明細(C_店舗).blnWhereFlag = True
+                gPara基本明細(C_店舗).lngFrom = txt店舗From.Text
+                gPara基本明細(C_店舗).lngTo = txt店舗From.Text
             End If
         End If
 
         '大分類
-        If gudt項目Data(4).mintFlag = 1 Then
-            If gudt項目Data(4).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_大分).mintFlag = 1 Then
+            If gudt項目Data(C_大分).mintToTxtFlag = 1 Then
                 ' Only gPara基本 and gPara基本明細 are set for this item, and its gPara基本合計 entry is
                 ' left as it was. The same holds for 分類, 部門, メーカー, クラス, 商品, 酒級, 棚番号 and 端末番号.
                 If CLng(txt大分類From.Text) = 0 And CLng(txt大分類To.Text) = 9999 Then
-                    gPara基本(4).blnWhereFlag = False
-                    gPara基本明細(4).blnWhereFlag = False
+                    gPara基本(C_大分).blnWhereFlag = False
+                    gPara基本明細(C_大分).blnWhereFlag = False
                 Else
-                    gPara基本(4).blnWhereFlag = True
-                    gPara基本明細(4).blnWhereFlag = True
+                    gPara基本(C_大分).blnWhereFlag = True
+                    gPara基本明細(C_大分).blnWhereFlag = True
                 End If
-                gPara基本(4).lngFrom = txt大分類From.Text
-                gPara基本(4).lngTo = txt大分類To.Text
-                gPara基本明細(4).lngFrom = txt大分類From.Text
-                gPara基本明細(4).lngTo = txt大分類To.Text
+                gPara基本(C_大分).lngFrom = txt大分類From.Text
+                gPara基本(C_大分).lngTo = txt大分類To.Text
+                gPara基本明細(C_大分).lngFrom = txt大分類From.Text
+                gPara基本明細(C_大分).lngTo = txt大分類To.Text
             Else
-                gPara基本(4).blnWhereFlag = True
-                gPara基本(4).lngFrom = txt大分類From.Text
-                gPara基本(4).lngTo = txt大分類From.Text
-                gPara基本明細(4).blnWhereFlag = True
-                gPara基本明細(4).lngFrom = txt大分類From.Text
-                gPara基本明細(4).lngTo = txt大分類From.Text
+                gPara基本(C_大分).blnWhereFlag = True
+                gPara基本(C_大分).lngFrom = txt大分類From.Text
+                gPara基本(C_大分).lngTo = txt大分類From.Text
+                gPara基本明細(C_大分).blnWhereFlag = True
+                gPara基本明細(C_大分).lngFrom = txt大分類From.Text
+                gPara基本明細(C_大分).lngTo = txt大分類From.Text
             End If
         End If
 
         '分類
-        If gudt項目Data(5).mintFlag = 1 Then
-            If gudt項目Data(5).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_分類).mintFlag = 1 Then
+            If gudt項目Data(C_分類).mintToTxtFlag = 1 Then
                 If CLng(txt分類From.Text) = 0 And CLng(txt分類To.Text) = 9999 Then
-                    gPara基本(5).blnWhereFlag = False
-                    gPara基本明細(5).blnWhereFlag = False
+                    gPara基本(C_分類).blnWhereFlag = False
+                    gPara基本明細(C_分類).blnWhereFlag = False
                 Else
-                    gPara基本(5).blnWhereFlag = True
-                    gPara基本明細(5).blnWhereFlag = True
+                    gPara基本(C_分類).blnWhereFlag = True
+                    gPara基本明細(C_分類).blnWhereFlag = True
                 End If
-                gPara基本(5).lngFrom = txt分類From.Text
-                gPara基本(5).lngTo = txt分類To.Text
-                gPara基本明細(5).lngFrom = txt分類From.Text
-                gPara基本明細(5).lngTo = txt分類To.Text
+                gPara基本(C_分類).lngFrom = txt分類From.Text
+                gPara基本(C_分類).lngTo = txt分類To.Text
+                gPara基本明細(C_分類).lngFrom = txt分類From.Text
+                gPara基本明細(C_分類).lngTo = txt分類To.Text
             Else
-                gPara基本(5).blnWhereFlag = True
-                gPara基本(5).lngFrom = txt分類From.Text
-                gPara基本(5).lngTo = txt分類From.Text
-                gPara基本明細(5).blnWhereFlag = True
-                gPara基本明細(5).lngFrom = txt分類From.Text
-                gPara基本明細(5).lngTo = txt分類From.Text
+                gPara基本(C_分類).blnWhereFlag = True
+                gPara基本(C_分類).lngFrom = txt分類From.Text
+                gPara基本(C_分類).lngTo = txt分類From.Text
+                gPara基本明細(C_分類).blnWhereFlag = True
+                gPara基本明細(C_分類).lngFrom = txt分類From.Text
+                gPara基本明細(C_分類).lngTo = txt分類From.Text
             End If
         End If
 
         '部門
-        If gudt項目Data(6).mintFlag = 1 Then
-            If gudt項目Data(6).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_部門).mintFlag = 1 Then
+            If gudt項目Data(C_部門).mintToTxtFlag = 1 Then
                 If CLng(txt部門From.Text) = 0 And CLng(txt部門To.Text) = 9999 Then
-                    gPara基本(6).blnWhereFlag = False
-                    gPara基本明細(6).blnWhereFlag = False
+                    gPara基本(C_部門).blnWhereFlag = False
+                    gPara基本明細(C_部門).blnWhereFlag = False
                 Else
-                    gPara基本(6).blnWhereFlag = True
-                    gPara基本明細(6).blnWhereFlag = True
+                    gPara基本(C_部門).blnWhereFlag = True
+                    gPara基本明細(C_部門).blnWhereFlag = True
                 End If
-                gPara基本(6).lngFrom = txt部門From.Text
-                gPara基本(6).lngTo = txt部門To.Text
-                gPara基本明細(6).lngFrom = txt部門From.Text
-                gPara基本明細(6).lngTo = txt部門To.Text
+                gPara基本(C_部門).lngFrom = txt部門From.Text
+                gPara基本(C_部門).lngTo = txt部門To.Text
+                gPara基本明細(C_部門).lngFrom = txt部門From.Text
+                gPara基本明細(C_部門).lngTo = txt部門To.Text
             Else
-                gPara基本(6).blnWhereFlag = True
-                gPara基本(6).lngFrom = txt部門From.Text
-                gPara基本(6).lngTo = txt部門From.Text
-                gPara基本明細(6).blnWhereFlag = True
-                gPara基本明細(6).lngFrom = txt部門From.Text
-                gPara基本明細(6).lngTo = txt部門From.Text
+                gPara基本(C_部門).blnWhereFlag = True
+                gPara基本(C_部門).lngFrom = txt部門From.Text
+                gPara基本(C_部門).lngTo = txt部門From.Text
+                gPara基本明細(C_部門).blnWhereFlag = True
+                gPara基本明細(C_部門).lngFrom = txt部門From.Text
+                gPara基本明細(C_部門).lngTo = txt部門From.Text
             End If
         End If
 
         '仕入先
-        If gudt項目Data(7).mintFlag = 1 Then
-            If gudt項目Data(7).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_仕入).mintFlag = 1 Then
+            If gudt項目Data(C_仕入).mintToTxtFlag = 1 Then
                 ' Each item has its own upper limit for the full range: 999999 here, 99999 for
                 ' stores, 9999 for categories. A block copied to another item needs its limit
                 ' changed to match.
                 If CLng(txt仕入From.Text) = 0 And CLng(txt仕入To.Text) = 999999 Then
-                    gPara基本(7).blnWhereFlag = False
-                    gPara基本合計(7).blnWhereFlag = False
-                    gPara基本明細(7).blnWhereFlag = False
+                    gPara基本(C_仕入).blnWhereFlag = False
+                    gPara基本合計(C_仕入).blnWhereFlag = False
+                    gPara基本明細(C_仕入).blnWhereFlag = False
                 Else
-                    gPara基本(7).blnWhereFlag = True
-                    gPara基本合計(7).blnWhereFlag = True
-                    gPara基本明細(7).blnWhereFlag = True
+                    gPara基本(C_仕入).blnWhereFlag = True
+                    gPara基本合計(C_仕入).blnWhereFlag = True
+                    gPara基本明細(C_仕入).blnWhereFlag = True
                 End If
-                gPara基本(7).lngFrom = txt仕入From.Text
-                gPara基本(7).lngTo = txt仕入To.Text
-                gPara基本合計(7).lngFrom = txt仕入From.Text
-                gPara基本合計(7).lngTo = txt仕入To.Text
-                gPara基本明細(7).lngFrom = txt仕入From.Text
-                gPara基本明細(7).lngTo = txt仕入To.Text
+                gPara基本(C_仕入).lngFrom = txt仕入From.Text
+                gPara基本(C_仕入).lngTo = txt仕入To.Text
+                gPara基本合計(C_仕入).lngFrom = txt仕入From.Text
+                gPara基本合計(C_仕入).lngTo = txt仕入To.Text
+                gPara基本明細(C_仕入).lngFrom = txt仕入From.Text
+                gPara基本明細(C_仕入).lngTo = txt仕入To.Text
             Else
-                gPara基本(7).blnWhereFlag = True
-                gPara基本(7).lngFrom = txt仕入From.Text
-                gPara基本(7).lngTo = txt仕入From.Text
-                gPara基本合計(7).blnWhereFlag = True
-                gPara基本合計(7).lngFrom = txt仕入From.Text
-                gPara基本合計(7).lngTo = txt仕入From.Text
-                gPara基本明細(7).blnWhereFlag = True
-                gPara基本明細(7).lngFrom = txt仕入From.Text
-                gPara基本明細(7).lngTo = txt仕入From.Text
+                gPara基本(C_仕入).blnWhereFlag = True
+                gPara基本(C_仕入).lngFrom = txt仕入From.Text
+                gPara基本(C_仕入).lngTo = txt仕入From.Text
+                gPara基本合計(C_仕入).blnWhereFlag = True
+                gPara基本合計(C_仕入).lngFrom = txt仕入From.Text
+                gPara基本合計(C_仕入).lngTo = txt仕入From.Text
+                gPara基本明細(C_仕入).blnWhereFlag = True
+                gPara基本明細(C_仕入).lngFrom = txt仕入From.Text
+                gPara基本明細(C_仕入).lngTo = txt仕入From.Text
             End If
         End If
 
         'メーカー
-        If gudt項目Data(8).mintFlag = 1 Then
-            If gudt項目Data(8).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_メーカー).mintFlag = 1 Then
+            If gudt項目Data(C_メーカー).mintToTxtFlag = 1 Then
                 If CLng(txtメーカーFrom.Text) = 0 And CLng(txtメーカーTo.Text) = 999999999 Then
-                    gPara基本(8).blnWhereFlag = False
-                    gPara基本明細(8).blnWhereFlag = False
+                    gPara基本(C_メーカー).blnWhereFlag = False
+                    gPara基本明細(C_メーカー).blnWhereFlag = False
                 Else
-                    gPara基本(8).blnWhereFlag = True
-                    gPara基本明細(8).blnWhereFlag = True
+                    gPara基本(C_メーカー).blnWhereFlag = True
+                    gPara基本明細(C_メーカー).blnWhereFlag = True
                 End If
-                gPara基本(8).lngFrom = txtメーカーFrom.Text
-                gPara基本(8).lngTo = txtメーカーTo.Text
-                gPara基本明細(8).lngFrom = txtメーカーFrom.Text
-                gPara基本明細(8).lngTo = txtメーカーTo.Text
+                gPara基本(C_メーカー).lngFrom = txtメーカーFrom.Text
+                gPara基本(C_メーカー).lngTo = txtメーカーTo.Text
+                gPara基本明細(C_メーカー).lngFrom = txtメーカーFrom.Text
+                gPara基本明細(C_メーカー).lngTo = txtメーカーTo.Text
             Else
-                gPara基本(8).blnWhereFlag = True
-                gPara基本(8).lngFrom = txtメーカーFrom.Text
-                gPara基本(8).lngTo = txtメーカーFrom.Text
-                gPara基本明細(8).blnWhereFlag = True
-                gPara基本明細(8).lngFrom = txtメーカーFrom.Text
-                gPara基本明細(8).lngTo = txtメーカーFrom.Text
+                gPara基本(C_メーカー).blnWhereFlag = True
+                gPara基本(C_メーカー).lngFrom = txtメーカーFrom.Text
+                gPara基本(C_メーカー).lngTo = txtメーカーFrom.Text
+                gPara基本明細(C_メーカー).blnWhereFlag = True
+                gPara基本明細(C_メーカー).lngFrom = txtメーカーFrom.Text
+                gPara基本明細(C_メーカー).lngTo = txtメーカーFrom.Text
             End If
         End If
 
         'クラス
-        If gudt項目Data(9).mintFlag = 1 Then
-            If gudt項目Data(9).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_クラス).mintFlag = 1 Then
+            If gudt項目Data(C_クラス).mintToTxtFlag = 1 Then
                 If CLng(txtクラスFrom.Text) = 0 And CLng(txtクラスTo.Text) = 9999 Then
-                    gPara基本(9).blnWhereFlag = False
-                    gPara基本明細(9).blnWhereFlag = False
+                    gPara基本(C_クラス).blnWhereFlag = False
+                    gPara基本明細(C_クラス).blnWhereFlag = False
                 Else
-                    gPara基本(9).blnWhereFlag = True
-                    gPara基本明細(9).blnWhereFlag = True
+                    gPara基本(C_クラス).blnWhereFlag = True
+                    gPara基本明細(C_クラス).blnWhereFlag = True
                 End If
-                gPara基本(9).lngFrom = txtクラスFrom.Text
-                gPara基本(9).lngTo = txtクラスTo.Text
-                gPara基本明細(9).lngFrom = txtクラスFrom.Text
-                gPara基本明細(9).lngTo = txtクラスTo.Text
+                gPara基本(C_クラス).lngFrom = txtクラスFrom.Text
+                gPara基本(C_クラス).lngTo = txtクラスTo.Text
+                gPara基本明細(C_クラス).lngFrom = txtクラスFrom.Text
+                gPara基本明細(C_クラス).lngTo = txtクラスTo.Text
             Else
-                gPara基本(9).blnWhereFlag = True
-                gPara基本(9).lngFrom = txtクラスFrom.Text
-                gPara基本(9).lngTo = txtクラスFrom.Text
-                gPara基本明細(9).blnWhereFlag = True
-                gPara基本明細(9).lngFrom = txtクラスFrom.Text
-                gPara基本明細(9).lngTo = txtクラスFrom.Text
+                gPara基本(C_クラス).blnWhereFlag = True
+                gPara基本(C_クラス).lngFrom = txtクラスFrom.Text
+                gPara基本(C_クラス).lngTo = txtクラスFrom.Text
+                gPara基本明細(C_クラス).blnWhereFlag = True
+                gPara基本明細(C_クラス).lngFrom = txtクラスFrom.Text
+                gPara基本明細(C_クラス).lngTo = txtクラスFrom.Text
             End If
         End If
 
@@ -357,33 +357,33 @@ Partial Public Class mFrmMT0902
         End If
 
         '客層
-        If gudt項目Data(13).mintFlag = 1 Then
-            If gudt項目Data(13).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_客層).mintFlag = 1 Then
+            If gudt項目Data(C_客層).mintToTxtFlag = 1 Then
                 If CLng(txt客層From.Text) = 0 And CLng(txt客層To.Text) = 999 Then
-                    gPara基本(13).blnWhereFlag = False
-                    gPara基本合計(13).blnWhereFlag = False
-                    gPara基本明細(13).blnWhereFlag = False
+                    gPara基本(C_客層).blnWhereFlag = False
+                    gPara基本合計(C_客層).blnWhereFlag = False
+                    gPara基本明細(C_客層).blnWhereFlag = False
                 Else
-                    gPara基本(13).blnWhereFlag = True
-                    gPara基本合計(13).blnWhereFlag = True
-                    gPara基本明細(13).blnWhereFlag = True
+                    gPara基本(C_客層).blnWhereFlag = True
+                    gPara基本合計(C_客層).blnWhereFlag = True
+                    gPara基本明細(C_客層).blnWhereFlag = True
                 End If
-                gPara基本(13).lngFrom = txt客層From.Text
-                gPara基本(13).lngTo = txt客層To.Text
-                gPara基本合計(13).lngFrom = txt客層From.Text
-                gPara基本合計(13).lngTo = txt客層To.Text
-                gPara基本明細(13).lngFrom = txt客層From.Text
-                gPara基本明細(13).lngTo = txt客層To.Text
+                gPara基本(C_客層).lngFrom = txt客層From.Text
+                gPara基本(C_客層).lngTo = txt客層To.Text
+                gPara基本合計(C_客層).lngFrom = txt客層From.Text
+                gPara基本合計(C_客層).lngTo = txt客層To.Text
+                gPara基本明細(C_客層).lngFrom = txt客層From.Text
+                gPara基本明細(C_客層).lngTo = txt客層To.Text
             Else
-                gPara基本(13).blnWhereFlag = True
-                gPara基本(13).lngFrom = txt客層From.Text
-                gPara基本(13).lngTo = txt客層From.Text
-                gPara基本合計(13).blnWhereFlag = True
-                gPara基本合計(13).lngFrom = txt客層From.Text
-                gPara基本合計(13).lngTo = txt客層From.Text
-                gPara基本明細(13).blnWhereFlag = True
-                gPara基本明細(13).lngFrom = txt客層From.Text
-                gPara基本明細(13).lngTo = txt客層From.Text
+                gPara基本(C_客層).blnWhereFlag = True
+                gPara基本(C_客層).lngFrom = txt客層From.Text
+                gPara基本(C_客層).lngTo = txt客層From.Text
+                gPara基本合計(C_客層).blnWhereFlag = True
+                gPara基本合計(C_客層).lngFrom = txt客層From.Text
+                gPara基本合計(C_客層).lngTo = txt客層From.Text
+                gPara基本明細(C_客層).blnWhereFlag = True
+                gPara基本明細(C_客層).lngFrom = txt客層From.Text
+                gPara基本明細(C_客層).lngTo = txt客層From.Text
             End If
         End If
 
@@ -438,50 +438,50 @@ Partial Public Class mFrmMT0902
         End If
 
         '棚番号
-        If gudt項目Data(16).mintFlag = 1 Then
-            If gudt項目Data(16).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_棚番号).mintFlag = 1 Then
+            If gudt項目Data(C_棚番号).mintToTxtFlag = 1 Then
                 If CLng(txt棚番号From.Text) = 0 And CLng(txt棚番号To.Text) = 99999999 Then
-                    gPara基本(16).blnWhereFlag = False
-                    gPara基本明細(16).blnWhereFlag = False
+                    gPara基本(C_棚番号).blnWhereFlag = False
+                    gPara基本明細(C_棚番号).blnWhereFlag = False
                 Else
-                    gPara基本(16).blnWhereFlag = True
-                    gPara基本明細(16).blnWhereFlag = True
+                    gPara基本(C_棚番号).blnWhereFlag = True
+                    gPara基本明細(C_棚番号).blnWhereFlag = True
                 End If
-                gPara基本(16).lngFrom = txt棚番号From.Text
-                gPara基本(16).lngTo = txt棚番号To.Text
-                gPara基本明細(16).lngFrom = txt棚番号From.Text
-                gPara基本明細(16).lngTo = txt棚番号To.Text
+                gPara基本(C_棚番号).lngFrom = txt棚番号From.Text
+                gPara基本(C_棚番号).lngTo = txt棚番号To.Text
+                gPara基本明細(C_棚番号).lngFrom = txt棚番号From.Text
+                gPara基本明細(C_棚番号).lngTo = txt棚番号To.Text
             Else
-                gPara基本(16).blnWhereFlag = True
-                gPara基本(16).lngFrom = txt棚番号From.Text
-                gPara基本(16).lngTo = txt棚番号From.Text
-                gPara基本明細(16).blnWhereFlag = True
-                gPara基本明細(16).lngFrom = txt棚番号From.Text
-                gPara基本明細(16).lngTo = txt棚番号From.Text
+                gPara基本(C_棚番号).blnWhereFlag = True
+                gPara基本(C_棚番号).lngFrom = txt棚番号From.Text
+                gPara基本(C_棚番号).lngTo = txt棚番号From.Text
+                gPara基本明細(C_棚番号).blnWhereFlag = True
+                gPara基本明細(C_棚番号).lngFrom = txt棚番号From.Text
+                gPara基本明細(C_棚番号).lngTo = txt棚番号From.Text
             End If
         End If
 
         '端末番号
-        If gudt項目Data(17).mintFlag = 1 Then
-            If gudt項目Data(17).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_端末番号).mintFlag = 1 Then
+            If gudt項目Data(C_端末番号).mintToTxtFlag = 1 Then
                 If CLng(txt端末番号From.Text) = 0 And CLng(txt端末番号To.Text) = 9999 Then
-                    gPara基本(17).blnWhereFlag = False
-                    gPara基本明細(17).blnWhereFlag = False
+                    gPara基本(C_端末番号).blnWhereFlag = False
+                    gPara基本明細(C_端末番号).blnWhereFlag = False
                 Else
-                    gPara基本(17).blnWhereFlag = True
-                    gPara基本明細(17).blnWhereFlag = True
+                    gPara基本(C_端末番号).blnWhereFlag = True
+                    gPara基本明細(C_端末番号).blnWhereFlag = True
                 End If
-                gPara基本(17).lngFrom = txt端末番号From.Text
-                gPara基本(17).lngTo = txt端末番号To.Text
-                gPara基本明細(17).lngFrom = txt端末番号From.Text
-                gPara基本明細(17).lngTo = txt端末番号To.Text
+                gPara基本(C_端末番号).lngFrom = txt端末番号From.Text
+                gPara基本(C_端末番号).lngTo = txt端末番号To.Text
+                gPara基本明細(C_端末番号).lngFrom = txt端末番号From.Text
+                gPara基本明細(C_端末番号).lngTo = txt端末番号To.Text
             Else
-                gPara基本(17).blnWhereFlag = True
-                gPara基本(17).lngFrom = txt端末番号From.Text
-                gPara基本(17).lngTo = txt端末番号From.Text
-                gPara基本明細(17).blnWhereFlag = True
-                gPara基本明細(17).lngFrom = txt端末番号From.Text
-                gPara基本明細(17).lngTo = txt端末番号From.Text
+                gPara基本(C_端末番号).blnWhereFlag = True
+                gPara基本(C_端末番号).lngFrom = txt端末番号From.Text
+                gPara基本(C_端末番号).lngTo = txt端末番号From.Text
+                gPara基本明細(C_端末番号).blnWhereFlag = True
+                gPara基本明細(C_端末番号).lngFrom = txt端末番号From.Text
+                gPara基本明細(C_端末番号).lngTo = txt端末番号From.Text
             End If
         End If
 
@@ -522,21 +522,21 @@ Partial Public Class mFrmMT0902
         End If
 
         '伝票番号
-        If gudt項目Data(20).mintFlag = 1 Then
-            If gudt項目Data(20).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_伝票番号).mintFlag = 1 Then
+            If gudt項目Data(C_伝票番号).mintToTxtFlag = 1 Then
                 ' The slip number counts 0 to 99999999 as the full range, and only that exact pair
                 ' turns the filter off.
                 If CLng(txt伝票番号From.Text) = 0 And CLng(txt伝票番号To.Text) = 99999999 Then
-                    gPara基本(20).blnWhereFlag = False
+                    gPara基本(C_伝票番号).blnWhereFlag = False
                 Else
-                    gPara基本(20).blnWhereFlag = True
+                    gPara基本(C_伝票番号).blnWhereFlag = True
                 End If
-                gPara基本(20).lngFrom = txt伝票番号From.Text
-                gPara基本(20).lngTo = txt伝票番号To.Text
+                gPara基本(C_伝票番号).lngFrom = txt伝票番号From.Text
+                gPara基本(C_伝票番号).lngTo = txt伝票番号To.Text
             Else
-                gPara基本(20).blnWhereFlag = True
-                gPara基本(20).lngFrom = txt伝票番号From.Text
-                gPara基本(20).lngTo = txt伝票番号From.Text
+                gPara基本(C_伝票番号).blnWhereFlag = True
+                gPara基本(C_伝票番号).lngFrom = txt伝票番号From.Text
+                gPara基本(C_伝票番号).lngTo = txt伝票番号From.Text
             End If
         End If
 

@@ -9,27 +9,27 @@ Partial Public Class mFrmMT0902
       ' From boxes take slots 1 to 30 and To boxes slots 31 to 60, so each To box sits at its From
       ' slot plus 30. The C_ constants share this numbering with the plain numbers, and the
       ' definition loaders and header mapping use the same slots.
-      cntTextBox(1) = txt日付From
-      cntTextBox(2) = txt時間From
-      cntTextBox(3) = txt店舗From
-      cntTextBox(4) = txt大分類From
-      cntTextBox(5) = txt分類From
-      cntTextBox(6) = txt部門From
-      cntTextBox(7) = txt仕入From
-      cntTextBox(8) = txtメーカーFrom
-      cntTextBox(9) = txtクラスFrom
+      cntTextBox(C_日付) = txt日付From
+      cntTextBox(C_時間) = txt時間From
+      cntTextBox(C_店舗) = txt店舗From
+      cntTextBox(C_大分) = txt大分類From
+      cntTextBox(C_分類) = txt分類From
+      cntTextBox(C_部門) = txt部門From
+      cntTextBox(C_仕入) = txt仕入From
+      cntTextBox(C_メーカー) = txtメーカーFrom
+      cntTextBox(C_クラス) = txtクラスFrom
       cntTextBox(C_商品) = txt商品From
       cntTextBox(C_担当) = txt担当From
       cntTextBox(C_顧客) = txt顧客From
-      cntTextBox(13) = txt客層From
+      cntTextBox(C_客層) = txt客層From
       cntTextBox(C_酒級) = txt酒級From
       cntTextBox(C_レジ番号) = txtレジ番号From
-      cntTextBox(16) = txt棚番号From
-      cntTextBox(17) = txt端末番号From
+      cntTextBox(C_棚番号) = txt棚番号From
+      cntTextBox(C_端末番号) = txt端末番号From
       cntTextBox(C_区分) = txt区分From
       cntTextBox(C_振替区分) = txt振替区分From
 
-      cntTextBox(20) = txt伝票番号From
+      cntTextBox(C_伝票番号) = txt伝票番号From
       cntTextBox(C_特売) = txt特売From
       cntTextBox(C_委託) = txt委託From
       cntTextBox(C_移動先店舗) = txt移動先店舗From
@@ -262,31 +262,31 @@ Partial Public Class mFrmMT0902
       sub各項目定義変換処理(strData, 0)
 
       strData = Split(mXml画面定義.Xml日付, ",")
-      sub各項目定義変換処理(strData, 1)
+      sub各項目定義変換処理(strData, C_日付)
 
       strData = Split(mXml画面定義.Xml時間, ",")
-      sub各項目定義変換処理(strData, 2)
+      sub各項目定義変換処理(strData, C_時間)
 
       strData = Split(mXml画面定義.Xml店舗, ",")
-      sub各項目定義変換処理(strData, 3)
+      sub各項目定義変換処理(strData, C_店舗)
 
       strData = Split(mXml画面定義.Xml大分類, ",")
-      sub各項目定義変換処理(strData, 4)
+      sub各項目定義変換処理(strData, C_大分)
 
       strData = Split(mXml画面定義.Xml分類, ",")
-      sub各項目定義変換処理(strData, 5)
+      sub各項目定義変換処理(strData, C_分類)
 
       strData = Split(mXml画面定義.Xml部門, ",")
-      sub各項目定義変換処理(strData, 6)
+      sub各項目定義変換処理(strData, C_部門)
 
       strData = Split(mXml画面定義.Xml仕入, ",")
-      sub各項目定義変換処理(strData, 7)
+      sub各項目定義変換処理(strData, C_仕入)
 
       strData = Split(mXml画面定義.Xmlメーカー, ",")
-      sub各項目定義変換処理(strData, 8)
+      sub各項目定義変換処理(strData, C_メーカー)
 
       strData = Split(mXml画面定義.Xmlクラス, ",")
-      sub各項目定義変換処理(strData, 9)
+      sub各項目定義変換処理(strData, C_クラス)
 
       strData = Split(mXml画面定義.Xml商品, ",")
       sub各項目定義変換処理(strData, C_商品)
@@ -298,7 +298,7 @@ Partial Public Class mFrmMT0902
       sub各項目定義変換処理(strData, C_顧客)
 
       strData = Split(mXml画面定義.Xml客層, ",")
-      sub各項目定義変換処理(strData, 13)
+      sub各項目定義変換処理(strData, C_客層)
 
 
       strData = Split(mXml画面定義.Xml酒級, ",")
@@ -308,10 +308,10 @@ Partial Public Class mFrmMT0902
       sub各項目定義変換処理(strData, C_レジ番号)
 
       strData = Split(mXml画面定義.Xml棚番号, ",")
-      sub各項目定義変換処理(strData, 16)
+      sub各項目定義変換処理(strData, C_棚番号)
 
       strData = Split(mXml画面定義.Xml端末番号, ",")
-      sub各項目定義変換処理(strData, 17)
+      sub各項目定義変換処理(strData, C_端末番号)
 
       strData = Split(mXml画面定義.Xml区分, ",")
       sub各項目定義変換処理(strData, C_区分)
@@ -320,7 +320,7 @@ Partial Public Class mFrmMT0902
       sub各項目定義変換処理(strData, C_振替区分)
 
       strData = Split(mXml画面定義.Xml伝票番号, ",")
-      sub各項目定義変換処理(strData, 20)
+      sub各項目定義変換処理(strData, C_伝票番号)
 
       strData = Split(mXml画面定義.Xml特売, ",")
       sub各項目定義変換処理(strData, C_特売)

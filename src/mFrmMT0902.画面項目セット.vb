@@ -28,7 +28,7 @@ Partial Public Class mFrmMT0902
             ' a criterion to another index in the settings means moving its case too, because the
             ' control names are hard-coded per case.
             Select Case lngCount
-                Case 1 '日付
+                Case C_日付 '日付
                     ' Any mintFlag other than M_Lng_ON skips the whole criterion. Its controls are
                     ' neither positioned nor shown, keep their prior state, and get no tab index
                     ' from the settings.
@@ -151,7 +151,7 @@ Partial Public Class mFrmMT0902
                     txt日付From.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
                     txt日付To.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
 
-                Case 2 '時間
+                Case C_時間 '時間
                     ' The time criterion follows the same layout, tab, visibility and note rules
                     ' as the date criterion.
                     If gudt項目Data(lngCount).mintFlag <> M_Lng_ON Then Continue For
@@ -239,7 +239,7 @@ Partial Public Class mFrmMT0902
                     txt時間To.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
 
 
-                Case 3 '店舗
+                Case C_店舗 '店舗
                     ' The store criterion is the only one whose handling depends on gintIni処理店舗
                     ' beyond choosing mTxtBox.
                     If gudt項目Data(lngCount).mintFlag <> M_Lng_ON Then Continue For
@@ -369,7 +369,7 @@ Partial Public Class mFrmMT0902
                     txt店舗From.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
                     txt店舗To.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
 
-                Case 4 '大分類
+                Case C_大分 '大分類
                     ' From here on, most criteria write their stored defaults into both boxes.
                     If gudt項目Data(lngCount).mintFlag <> M_Lng_ON Then Continue For
                     lbl大分類.Left = gudt項目Data(lngCount).mintPosX
@@ -456,7 +456,7 @@ Partial Public Class mFrmMT0902
                     txt大分類From.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
                     txt大分類To.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
 
-                Case 5 '分類
+                Case C_分類 '分類
                     ' The category criterion follows the large-category one step for step,
                     ' including the default text.
                     If gudt項目Data(lngCount).mintFlag <> M_Lng_ON Then Continue For
@@ -542,7 +542,7 @@ Partial Public Class mFrmMT0902
                     txt分類From.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
                     txt分類To.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
 
-                Case 6 '部門
+                Case C_部門 '部門
                     ' The department criterion follows the same pattern as the category ones.
                     If gudt項目Data(lngCount).mintFlag <> M_Lng_ON Then Continue For
                     lbl部門.Left = gudt項目Data(lngCount).mintPosX
@@ -626,7 +626,7 @@ Partial Public Class mFrmMT0902
                     txt部門From.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
                     txt部門To.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
 
-                Case 7 '仕入
+                Case C_仕入 '仕入
                     ' The supplier criterion follows the same pattern, with defaults written.
                     If gudt項目Data(lngCount).mintFlag <> M_Lng_ON Then Continue For
                     lbl仕入.Left = gudt項目Data(lngCount).mintPosX
@@ -710,7 +710,7 @@ Partial Public Class mFrmMT0902
                     txt仕入From.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
                     txt仕入To.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
 
-                Case 8 'メーカー
+                Case C_メーカー 'メーカー
                     ' The maker criterion follows the same pattern, with defaults written.
                     If gudt項目Data(lngCount).mintFlag <> M_Lng_ON Then Continue For
                     lblメーカー.Left = gudt項目Data(lngCount).mintPosX
@@ -794,7 +794,7 @@ Partial Public Class mFrmMT0902
                     txtメーカーFrom.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
                     txtメーカーTo.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
 
-                Case 9 'クラス
+                Case C_クラス 'クラス
                     ' This criterion follows the same pattern, with defaults written.
                     If gudt項目Data(lngCount).mintFlag <> M_Lng_ON Then Continue For
                     lblクラス.Left = gudt項目Data(lngCount).mintPosX
@@ -878,7 +878,7 @@ Partial Public Class mFrmMT0902
                     txtクラスFrom.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
                     txtクラスTo.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
 
-                Case 10 '商品
+                Case C_商品 '商品
                     ' The product criterion follows the same pattern, except that its combos are
                     ' turned off at the end of the case.
                     If gudt項目Data(lngCount).mintFlag <> M_Lng_ON Then Continue For
@@ -975,7 +975,7 @@ Partial Public Class mFrmMT0902
                     cbo商品To.Enabled = False
                     cbo商品To.Visible = False
 
-                Case 11 '担当者
+                Case C_担当 '担当者
                     ' The staff criterion is the only one that also gets a numeric ceiling, set at
                     ' the end of the case.
                     If gudt項目Data(lngCount).mintFlag <> M_Lng_ON Then Continue For
@@ -1072,7 +1072,7 @@ Partial Public Class mFrmMT0902
                     ' range accept the same largest value.
                     txt担当To.NnsMaxValue = (10 ^ gudt項目Data(lngCount).mintNnsMaxByte) - 1
 
-                Case 12 '顧客
+                Case C_顧客 '顧客
                     ' The customer criterion follows the same pattern, except that its combos are
                     ' turned off at the end of the case.
                     If gudt項目Data(lngCount).mintFlag <> M_Lng_ON Then Continue For
@@ -1167,7 +1167,7 @@ Partial Public Class mFrmMT0902
                     cbo顧客To.Enabled = False
                     cbo顧客To.Visible = False
 
-                Case 13 '客層
+                Case C_客層 '客層
                     ' This criterion follows the general pattern with defaults written.
                     If gudt項目Data(lngCount).mintFlag <> M_Lng_ON Then Continue For
                     lbl客層.Left = gudt項目Data(lngCount).mintPosX
@@ -1251,7 +1251,7 @@ Partial Public Class mFrmMT0902
                     txt客層From.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
                     txt客層To.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
 
-                Case 14 '酒級
+                Case C_酒級 '酒級
                     ' This criterion follows the general pattern with defaults written.
                     If gudt項目Data(lngCount).mintFlag <> M_Lng_ON Then Continue For
                     lbl酒級.Left = gudt項目Data(lngCount).mintPosX
@@ -1335,7 +1335,7 @@ Partial Public Class mFrmMT0902
                     txt酒級From.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
                     txt酒級To.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
 
-                Case 15 'レジ番号
+                Case C_レジ番号 'レジ番号
                     ' The register criterion follows the general pattern with defaults written.
                     If gudt項目Data(lngCount).mintFlag <> M_Lng_ON Then Continue For
                     lblレジ番号.Left = gudt項目Data(lngCount).mintPosX
@@ -1419,7 +1419,7 @@ Partial Public Class mFrmMT0902
                     txtレジ番号From.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
                     txtレジ番号To.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
 
-                Case 16 '棚番号
+                Case C_棚番号 '棚番号
                     ' This criterion follows the general pattern with defaults written.
                     If gudt項目Data(lngCount).mintFlag <> M_Lng_ON Then Continue For
                     lbl棚番号.Left = gudt項目Data(lngCount).mintPosX
@@ -1503,7 +1503,7 @@ Partial Public Class mFrmMT0902
                     txt棚番号From.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
                     txt棚番号To.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
 
-                Case 17 '端末番号
+                Case C_端末番号 '端末番号
                     ' This criterion follows the general pattern with defaults written.
                     If gudt項目Data(lngCount).mintFlag <> M_Lng_ON Then Continue For
                     lbl端末番号.Left = gudt項目Data(lngCount).mintPosX
@@ -1587,7 +1587,7 @@ Partial Public Class mFrmMT0902
                     txt端末番号From.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
                     txt端末番号To.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
 
-                Case 18 '区分
+                Case C_区分 '区分
                     ' This criterion follows the general pattern with defaults written.
                     If gudt項目Data(lngCount).mintFlag <> M_Lng_ON Then Continue For
                     lbl区分.Left = gudt項目Data(lngCount).mintPosX
@@ -1671,7 +1671,7 @@ Partial Public Class mFrmMT0902
                     txt区分From.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
                     txt区分To.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
 
-                Case 19 '振替区分
+                Case C_振替区分 '振替区分
                     ' This criterion follows the general pattern with defaults written.
                     If gudt項目Data(lngCount).mintFlag <> M_Lng_ON Then Continue For
                     lbl振替区分.Left = gudt項目Data(lngCount).mintPosX
@@ -1755,7 +1755,7 @@ Partial Public Class mFrmMT0902
                     txt振替区分From.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
                     txt振替区分To.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
 
-                Case 20 '伝票番号
+                Case C_伝票番号 '伝票番号
                     ' This criterion positions its combos like the others, but sets their
                     ' visibility differently below.
                     If gudt項目Data(lngCount).mintFlag <> M_Lng_ON Then Continue For
@@ -1840,7 +1840,7 @@ Partial Public Class mFrmMT0902
                     txt伝票番号From.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
                     txt伝票番号To.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
 
-                Case 21 '特売
+                Case C_特売 '特売
                     ' This criterion follows the general pattern with defaults written.
                     If gudt項目Data(lngCount).mintFlag <> M_Lng_ON Then Continue For
                     lbl特売.Left = gudt項目Data(lngCount).mintPosX
@@ -1924,7 +1924,7 @@ Partial Public Class mFrmMT0902
                     txt特売From.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
                     txt特売To.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
 
-                Case 22 '委託
+                Case C_委託 '委託
                     ' This criterion follows the general pattern with defaults written.
                     If gudt項目Data(lngCount).mintFlag <> M_Lng_ON Then Continue For
                     lbl委託.Left = gudt項目Data(lngCount).mintPosX
@@ -2008,7 +2008,7 @@ Partial Public Class mFrmMT0902
                     txt委託From.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
                     txt委託To.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
 
-                Case 23 '移動先店舗
+                Case C_移動先店舗 '移動先店舗
                     ' This store criterion is not affected by gintIni処理店舗 except in choosing
                     ' mTxtBox. It stays editable and takes its own defaults.
                     If gudt項目Data(lngCount).mintFlag <> M_Lng_ON Then Continue For
@@ -2093,7 +2093,7 @@ Partial Public Class mFrmMT0902
                     txt移動先店舗From.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
                     txt移動先店舗To.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
 
-                Case 24 '年月
+                Case C_年月 '年月
                     ' Like the date and time ranges, this criterion gets no default text.
                     If gudt項目Data(lngCount).mintFlag <> M_Lng_ON Then Continue For
                     lbl年月.Left = gudt項目Data(lngCount).mintPosX
@@ -2174,7 +2174,7 @@ Partial Public Class mFrmMT0902
                     txt年月From.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
                     txt年月To.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
 
-                Case 25 '伝票日付
+                Case C_伝票日付 '伝票日付
                     ' This date criterion gets no default text and treats its combos differently
                     ' below.
                     If gudt項目Data(lngCount).mintFlag <> M_Lng_ON Then Continue For
@@ -2256,7 +2256,7 @@ Partial Public Class mFrmMT0902
                     txt伝票日付From.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
                     txt伝票日付To.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
 
-                Case 26 '入荷日付
+                Case C_入荷日付 '入荷日付
                     ' This date criterion gets no default text.
                     If gudt項目Data(lngCount).mintFlag <> M_Lng_ON Then Continue For
                     lbl入荷日付.Left = gudt項目Data(lngCount).mintPosX
@@ -2337,7 +2337,7 @@ Partial Public Class mFrmMT0902
                     txt入荷日付From.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
                     txt入荷日付To.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
 
-                Case 27 '発注日付
+                Case C_発注日付 '発注日付
                     ' This date criterion gets no default text.
                     If gudt項目Data(lngCount).mintFlag <> M_Lng_ON Then Continue For
                     lbl発注日付.Left = gudt項目Data(lngCount).mintPosX
@@ -2418,7 +2418,7 @@ Partial Public Class mFrmMT0902
                     txt発注日付From.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
                     txt発注日付To.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
 
-                Case 28 'ダミー1
+                Case C_ダミー1 'ダミー1
                     ' This criterion follows the general layout with no default text. Its caption
                     ' and whether it shows come entirely from the settings.
                     If gudt項目Data(lngCount).mintFlag <> M_Lng_ON Then Continue For
@@ -2500,7 +2500,7 @@ Partial Public Class mFrmMT0902
                     txtダミー1From.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
                     txtダミー1To.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
 
-                Case 29 'ダミー2
+                Case C_ダミー2 'ダミー2
                     ' Same handling as the criterion before: layout from the settings, no default
                     ' text.
                     If gudt項目Data(lngCount).mintFlag <> M_Lng_ON Then Continue For
@@ -2582,7 +2582,7 @@ Partial Public Class mFrmMT0902
                     txtダミー2From.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
                     txtダミー2To.MaxLength = gudt項目Data(lngCount).mintNnsMaxByte
 
-                Case 30 'ダミー3
+                Case C_ダミー3 'ダミー3
                     ' Same handling again: layout from the settings, no default text.
                     If gudt項目Data(lngCount).mintFlag <> M_Lng_ON Then Continue For
                     lblダミー3.Left = gudt項目Data(lngCount).mintPosX
