@@ -637,13 +637,13 @@ Partial Public Class mFrmMT0902
                     ' Nothing becomes 0 and matches no case, and a non-numeric Tag throws. A new
                     ' box needs a case here and a line in the key-up list.
                     Select Case CType(Me.ActiveControl.Tag, Integer)
-                        Case 1
+                        Case C_日付_From
                             txt日付From.NnsExitCheck = False
-                        Case 2
+                        Case C_日付_To
                             txt日付To.NnsExitCheck = False
-                        Case 3
+                        Case C_時間_From
                             txt時間From.NnsExitCheck = False
-                        Case 4
+                        Case C_時間_To
                             txt時間To.NnsExitCheck = False
                         Case 5
                             txt店舗From.NnsExitCheck = False
@@ -665,37 +665,37 @@ Partial Public Class mFrmMT0902
                             txt仕入From.NnsExitCheck = False
                         Case 14
                             txt仕入To.NnsExitCheck = False
-                        Case 15
+                        Case C_メーカー_From
                             txtメーカーFrom.NnsExitCheck = False
-                        Case 16
+                        Case C_メーカー_To
                             txtメーカーTo.NnsExitCheck = False
-                        Case 17
+                        Case C_クラス_From
                             txtクラスFrom.NnsExitCheck = False
-                        Case 18
+                        Case C_クラス_To
                             txtクラスTo.NnsExitCheck = False
-                        Case 19
+                        Case C_商品_From
                             txt商品From.NnsExitCheck = False
-                        Case 20
+                        Case C_商品_To
                             txt商品To.NnsExitCheck = False
                         Case 21
                             txt担当From.NnsExitCheck = False
                         Case 22
                             txt担当To.NnsExitCheck = False
-                        Case 23
+                        Case C_顧客_From
                             txt顧客From.NnsExitCheck = False
-                        Case 24
+                        Case C_顧客_To
                             txt顧客To.NnsExitCheck = False
                         Case 25
                             txt客層From.NnsExitCheck = False
                         Case 26
                             txt客層To.NnsExitCheck = False
-                        Case 27
+                        Case C_酒級_From
                             txt酒級From.NnsExitCheck = False
-                        Case 28
+                        Case C_酒級_To
                             txt酒級To.NnsExitCheck = False
-                        Case 29
+                        Case C_レジ番号_From
                             txtレジ番号From.NnsExitCheck = False
-                        Case 30
+                        Case C_レジ番号_To
                             txtレジ番号To.NnsExitCheck = False
                         Case 31
                             txt棚番号From.NnsExitCheck = False
@@ -705,57 +705,57 @@ Partial Public Class mFrmMT0902
                             txt端末番号From.NnsExitCheck = False
                         Case 34
                             txt端末番号To.NnsExitCheck = False
-                        Case 35
+                        Case C_区分_From
                             txt区分From.NnsExitCheck = False
-                        Case 36
+                        Case C_区分_To
                             txt区分To.NnsExitCheck = False
-                        Case 37
+                        Case C_振替区分_From
                             txt振替区分From.NnsExitCheck = False
-                        Case 38
+                        Case C_振替区分_To
                             txt振替区分To.NnsExitCheck = False
                         Case 39
                             txt伝票番号From.NnsExitCheck = False
                         Case 40
                             txt伝票番号To.NnsExitCheck = False
-                        Case 41
+                        Case C_特売_From
                             txt特売From.NnsExitCheck = False
-                        Case 42
+                        Case C_特売_To
                             txt特売To.NnsExitCheck = False
-                        Case 43
+                        Case C_委託_From
                             txt委託From.NnsExitCheck = False
-                        Case 44
+                        Case C_委託_To
                             txt委託To.NnsExitCheck = False
-                        Case 45
+                        Case C_移動先店舗_From
                             txt移動先店舗From.NnsExitCheck = False
-                        Case 46
+                        Case C_移動先店舗_To
                             txt移動先店舗To.NnsExitCheck = False
-                        Case 47
+                        Case C_年月_From
                             txt年月From.NnsExitCheck = False
-                        Case 48
+                        Case C_年月_To
                             txt年月To.NnsExitCheck = False
-                        Case 49
+                        Case C_伝票日付_From
                             txt伝票日付From.NnsExitCheck = False
-                        Case 50
+                        Case C_伝票日付_To
                             txt伝票日付To.NnsExitCheck = False
-                        Case 51
+                        Case C_入荷日付_From
                             txt入荷日付From.NnsExitCheck = False
-                        Case 52
+                        Case C_入荷日付_To
                             txt入荷日付To.NnsExitCheck = False
-                        Case 53
+                        Case C_発注日付_From
                             txt発注日付From.NnsExitCheck = False
-                        Case 54
+                        Case C_発注日付_To
                             txt発注日付To.NnsExitCheck = False
-                        Case 55
+                        Case C_ダミー1_From
                             txtダミー1From.NnsExitCheck = False
-                        Case 56
+                        Case C_ダミー1_To
                             txtダミー1To.NnsExitCheck = False
-                        Case 57
+                        Case C_ダミー2_From
                             txtダミー2From.NnsExitCheck = False
-                        Case 58
+                        Case C_ダミー2_To
                             txtダミー2To.NnsExitCheck = False
-                        Case 59
+                        Case C_ダミー3_From
                             txtダミー3From.NnsExitCheck = False
-                        Case 60
+                        Case C_ダミー3_To
                             txtダミー3To.NnsExitCheck = False
 
                     End Select
