@@ -12,11 +12,11 @@ Partial Public Class mFrmMT0902
     Private Sub sub検索条件設定()
 
         '日付基本
-        If gudt項目Data(C_日付).mintFlag = 1 Then
+        If gudt項目Data(C_日付).mintFlag = M_Lng_ON Then
             ' An active date item always sets blnWhereFlag, whatever range was entered; there is
             ' no default range that turns it off. The slashes are removed so that only the digits
             ' are stored.
-            If gudt項目Data(C_日付).mintToTxtFlag = 1 Then
+            If gudt項目Data(C_日付).mintToTxtFlag = M_Lng_ON Then
                 gPara基本(C_日付).blnWhereFlag = True
                 gPara基本(C_日付).lngFrom = Replace(txt日付From.Text, "/", "")
                 gPara基本(C_日付).lngTo = Replace(txt日付To.Text, "/", "")
@@ -42,8 +42,8 @@ Partial Public Class mFrmMT0902
         End If
 
         '時間
-        If gudt項目Data(C_時間).mintFlag = 1 Then
-            If gudt項目Data(C_時間).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_時間).mintFlag = M_Lng_ON Then
+            If gudt項目Data(C_時間).mintToTxtFlag = M_Lng_ON Then
                 gPara基本(C_時間).blnWhereFlag = True
                 ' Colons are stripped, so "09:30" is stored from "0930". As with the date, an
                 ' active time item always sets the filter.
@@ -69,8 +69,8 @@ Partial Public Class mFrmMT0902
         End If
 
         '店舗
-        If gudt項目Data(C_店舗).mintFlag = 1 Then
-            If gudt項目Data(C_店舗).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_店舗).mintFlag = M_Lng_ON Then
+            If gudt項目Data(C_店舗).mintToTxtFlag = M_Lng_ON Then
                 ' VB's And does not short-circuit, so both boxes are converted before the results
                 ' are combined. An empty or non-numeric text in either box makes CLng throw here,
                 ' even when the other box already rules out the default. Only the exact pair 0 and
@@ -111,8 +111,8 @@ Partial Public Class mFrmMT0902
         End If
 
         '大分類
-        If gudt項目Data(C_大分).mintFlag = 1 Then
-            If gudt項目Data(C_大分).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_大分).mintFlag = M_Lng_ON Then
+            If gudt項目Data(C_大分).mintToTxtFlag = M_Lng_ON Then
                 ' Only gPara基本 and gPara基本明細 are set for this item, and its gPara基本合計 entry is
                 ' left as it was. The same holds for 分類, 部門, メーカー, クラス, 商品, 酒級, 棚番号 and 端末番号.
                 If CLng(txt大分類From.Text) = 0 And CLng(txt大分類To.Text) = 9999 Then
@@ -137,8 +137,8 @@ Partial Public Class mFrmMT0902
         End If
 
         '分類
-        If gudt項目Data(C_分類).mintFlag = 1 Then
-            If gudt項目Data(C_分類).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_分類).mintFlag = M_Lng_ON Then
+            If gudt項目Data(C_分類).mintToTxtFlag = M_Lng_ON Then
                 If CLng(txt分類From.Text) = 0 And CLng(txt分類To.Text) = 9999 Then
                     gPara基本(C_分類).blnWhereFlag = False
                     gPara基本明細(C_分類).blnWhereFlag = False
@@ -161,8 +161,8 @@ Partial Public Class mFrmMT0902
         End If
 
         '部門
-        If gudt項目Data(C_部門).mintFlag = 1 Then
-            If gudt項目Data(C_部門).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_部門).mintFlag = M_Lng_ON Then
+            If gudt項目Data(C_部門).mintToTxtFlag = M_Lng_ON Then
                 If CLng(txt部門From.Text) = 0 And CLng(txt部門To.Text) = 9999 Then
                     gPara基本(C_部門).blnWhereFlag = False
                     gPara基本明細(C_部門).blnWhereFlag = False
@@ -185,8 +185,8 @@ Partial Public Class mFrmMT0902
         End If
 
         '仕入先
-        If gudt項目Data(C_仕入).mintFlag = 1 Then
-            If gudt項目Data(C_仕入).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_仕入).mintFlag = M_Lng_ON Then
+            If gudt項目Data(C_仕入).mintToTxtFlag = M_Lng_ON Then
                 ' Each item has its own upper limit for the full range: 999999 here, 99999 for
                 ' stores, 9999 for categories. A block copied to another item needs its limit
                 ' changed to match.
@@ -219,8 +219,8 @@ Partial Public Class mFrmMT0902
         End If
 
         'メーカー
-        If gudt項目Data(C_メーカー).mintFlag = 1 Then
-            If gudt項目Data(C_メーカー).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_メーカー).mintFlag = M_Lng_ON Then
+            If gudt項目Data(C_メーカー).mintToTxtFlag = M_Lng_ON Then
                 If CLng(txtメーカーFrom.Text) = 0 And CLng(txtメーカーTo.Text) = 999999999 Then
                     gPara基本(C_メーカー).blnWhereFlag = False
                     gPara基本明細(C_メーカー).blnWhereFlag = False
@@ -243,8 +243,8 @@ Partial Public Class mFrmMT0902
         End If
 
         'クラス
-        If gudt項目Data(C_クラス).mintFlag = 1 Then
-            If gudt項目Data(C_クラス).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_クラス).mintFlag = M_Lng_ON Then
+            If gudt項目Data(C_クラス).mintToTxtFlag = M_Lng_ON Then
                 If CLng(txtクラスFrom.Text) = 0 And CLng(txtクラスTo.Text) = 9999 Then
                     gPara基本(C_クラス).blnWhereFlag = False
                     gPara基本明細(C_クラス).blnWhereFlag = False
@@ -267,8 +267,8 @@ Partial Public Class mFrmMT0902
         End If
 
         '商品
-        If gudt項目Data(C_商品).mintFlag = 1 Then
-            If gudt項目Data(C_商品).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_商品).mintFlag = M_Lng_ON Then
+            If gudt項目Data(C_商品).mintToTxtFlag = M_Lng_ON Then
                 ' The 13-digit upper bound is beyond the Integer range, so the comparison has to
                 ' be done in Long through CLng. 顧客 uses the same bound.
                 If CLng(txt商品From.Text) = 0 And CLng(txt商品To.Text) = 9999999999999 Then
@@ -293,8 +293,8 @@ Partial Public Class mFrmMT0902
         End If
 
         '担当
-        If gudt項目Data(C_担当).mintFlag = 1 Then
-            If gudt項目Data(C_担当).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_担当).mintFlag = M_Lng_ON Then
+            If gudt項目Data(C_担当).mintToTxtFlag = M_Lng_ON Then
                 If CLng(txt担当From.Text) = 0 And CLng(txt担当To.Text) = 99999 Then
                     gPara基本(C_担当).blnWhereFlag = False
                     gPara基本合計(C_担当).blnWhereFlag = False
@@ -324,8 +324,8 @@ Partial Public Class mFrmMT0902
         End If
 
         '顧客
-        If gudt項目Data(C_顧客).mintFlag = 1 Then
-            If gudt項目Data(C_顧客).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_顧客).mintFlag = M_Lng_ON Then
+            If gudt項目Data(C_顧客).mintToTxtFlag = M_Lng_ON Then
                 ' Unlike 商品, which shares this 13-digit bound, customers are written to all three
                 ' arrays, including the total array.
                 If CLng(txt顧客From.Text) = 0 And CLng(txt顧客To.Text) = 9999999999999 Then
@@ -357,8 +357,8 @@ Partial Public Class mFrmMT0902
         End If
 
         '客層
-        If gudt項目Data(C_客層).mintFlag = 1 Then
-            If gudt項目Data(C_客層).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_客層).mintFlag = M_Lng_ON Then
+            If gudt項目Data(C_客層).mintToTxtFlag = M_Lng_ON Then
                 If CLng(txt客層From.Text) = 0 And CLng(txt客層To.Text) = 999 Then
                     gPara基本(C_客層).blnWhereFlag = False
                     gPara基本合計(C_客層).blnWhereFlag = False
@@ -388,8 +388,8 @@ Partial Public Class mFrmMT0902
         End If
 
         '酒級
-        If gudt項目Data(C_酒級).mintFlag = 1 Then
-            If gudt項目Data(C_酒級).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_酒級).mintFlag = M_Lng_ON Then
+            If gudt項目Data(C_酒級).mintToTxtFlag = M_Lng_ON Then
                 If CLng(txt酒級From.Text) = 0 And CLng(txt酒級To.Text) = 99 Then
                     gPara基本(C_酒級).blnWhereFlag = False
                     gPara基本明細(C_酒級).blnWhereFlag = False
@@ -412,8 +412,8 @@ Partial Public Class mFrmMT0902
         End If
 
         'レジ番号
-        If gudt項目Data(C_レジ番号).mintFlag = 1 Then
-            If gudt項目Data(C_レジ番号).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_レジ番号).mintFlag = M_Lng_ON Then
+            If gudt項目Data(C_レジ番号).mintToTxtFlag = M_Lng_ON Then
                 ' The register number goes to gPara基本 and gPara基本合計 only. The detail array's entry
                 ' at this index is never written.
                 If CLng(txtレジ番号From.Text) = 0 And CLng(txtレジ番号To.Text) = 9999 Then
@@ -438,8 +438,8 @@ Partial Public Class mFrmMT0902
         End If
 
         '棚番号
-        If gudt項目Data(C_棚番号).mintFlag = 1 Then
-            If gudt項目Data(C_棚番号).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_棚番号).mintFlag = M_Lng_ON Then
+            If gudt項目Data(C_棚番号).mintToTxtFlag = M_Lng_ON Then
                 If CLng(txt棚番号From.Text) = 0 And CLng(txt棚番号To.Text) = 99999999 Then
                     gPara基本(C_棚番号).blnWhereFlag = False
                     gPara基本明細(C_棚番号).blnWhereFlag = False
@@ -462,8 +462,8 @@ Partial Public Class mFrmMT0902
         End If
 
         '端末番号
-        If gudt項目Data(C_端末番号).mintFlag = 1 Then
-            If gudt項目Data(C_端末番号).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_端末番号).mintFlag = M_Lng_ON Then
+            If gudt項目Data(C_端末番号).mintToTxtFlag = M_Lng_ON Then
                 If CLng(txt端末番号From.Text) = 0 And CLng(txt端末番号To.Text) = 9999 Then
                     gPara基本(C_端末番号).blnWhereFlag = False
                     gPara基本明細(C_端末番号).blnWhereFlag = False
@@ -486,8 +486,8 @@ Partial Public Class mFrmMT0902
         End If
 
         '区分
-        If gudt項目Data(C_区分).mintFlag = 1 Then
-            If gudt項目Data(C_区分).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_区分).mintFlag = M_Lng_ON Then
+            If gudt項目Data(C_区分).mintToTxtFlag = M_Lng_ON Then
                 ' From here through the dummy items, only gPara基本 is written. The total and detail
                 ' entries at these indexes keep their earlier values.
                 If CLng(txt区分From.Text) = 0 And CLng(txt区分To.Text) = 99 Then
@@ -505,8 +505,8 @@ Partial Public Class mFrmMT0902
         End If
 
         '振替区分
-        If gudt項目Data(C_振替区分).mintFlag = 1 Then
-            If gudt項目Data(C_振替区分).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_振替区分).mintFlag = M_Lng_ON Then
+            If gudt項目Data(C_振替区分).mintToTxtFlag = M_Lng_ON Then
                 If CLng(txt振替区分From.Text) = 0 And CLng(txt振替区分To.Text) = 99 Then
                     gPara基本(C_振替区分).blnWhereFlag = False
                 Else
@@ -522,8 +522,8 @@ Partial Public Class mFrmMT0902
         End If
 
         '伝票番号
-        If gudt項目Data(C_伝票番号).mintFlag = 1 Then
-            If gudt項目Data(C_伝票番号).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_伝票番号).mintFlag = M_Lng_ON Then
+            If gudt項目Data(C_伝票番号).mintToTxtFlag = M_Lng_ON Then
                 ' The slip number counts 0 to 99999999 as the full range, and only that exact pair
                 ' turns the filter off.
                 If CLng(txt伝票番号From.Text) = 0 And CLng(txt伝票番号To.Text) = 99999999 Then
@@ -541,8 +541,8 @@ Partial Public Class mFrmMT0902
         End If
 
         '特売
-        If gudt項目Data(C_特売).mintFlag = 1 Then
-            If gudt項目Data(C_特売).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_特売).mintFlag = M_Lng_ON Then
+            If gudt項目Data(C_特売).mintToTxtFlag = M_Lng_ON Then
                 ' 特売 takes 0 to 9 as its full range. Any narrower pair, such as 0 to 8, keeps the
                 ' filter on.
                 If CLng(txt特売From.Text) = 0 And CLng(txt特売To.Text) = 9 Then
@@ -560,8 +560,8 @@ Partial Public Class mFrmMT0902
         End If
 
         '委託
-        If gudt項目Data(C_委託).mintFlag = 1 Then
-            If gudt項目Data(C_委託).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_委託).mintFlag = M_Lng_ON Then
+            If gudt項目Data(C_委託).mintToTxtFlag = M_Lng_ON Then
                 ' 委託 has no full-range check, so an active item always filters, even when its
                 ' boxes hold the widest values. The same is true for 年月, the slip, arrival and
                 ' order dates, and the dummy items.
@@ -576,8 +576,8 @@ Partial Public Class mFrmMT0902
         End If
 
         '移動先店舗
-        If gudt項目Data(C_移動先店舗).mintFlag = 1 Then
-            If gudt項目Data(C_移動先店舗).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_移動先店舗).mintFlag = M_Lng_ON Then
+            If gudt項目Data(C_移動先店舗).mintToTxtFlag = M_Lng_ON Then
                 ' This uses the same 0 to 99999 full range as the store item, but it is written
                 ' only to gPara基本.
                 If CLng(txt移動先店舗From.Text) = 0 And CLng(txt移動先店舗To.Text) = 99999 Then
@@ -595,8 +595,8 @@ Partial Public Class mFrmMT0902
         End If
 
         '年月
-        If gudt項目Data(C_年月).mintFlag = 1 Then
-            If gudt項目Data(C_年月).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_年月).mintFlag = M_Lng_ON Then
+            If gudt項目Data(C_年月).mintToTxtFlag = M_Lng_ON Then
                 gPara基本(C_年月).blnWhereFlag = True
                 ' Year-month strips slashes the same way the date items do, and it always filters
                 ' when active.
@@ -610,8 +610,8 @@ Partial Public Class mFrmMT0902
         End If
 
         '伝票日付
-        If gudt項目Data(C_伝票日付).mintFlag = 1 Then
-            If gudt項目Data(C_伝票日付).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_伝票日付).mintFlag = M_Lng_ON Then
+            If gudt項目Data(C_伝票日付).mintToTxtFlag = M_Lng_ON Then
                 gPara基本(C_伝票日付).blnWhereFlag = True
                 gPara基本(C_伝票日付).lngFrom = Replace(txt伝票日付From.Text, "/", "")
                 gPara基本(C_伝票日付).lngTo = Replace(txt伝票日付To.Text, "/", "")
@@ -623,8 +623,8 @@ Partial Public Class mFrmMT0902
         End If
 
         '入荷日付
-        If gudt項目Data(C_入荷日付).mintFlag = 1 Then
-            If gudt項目Data(C_入荷日付).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_入荷日付).mintFlag = M_Lng_ON Then
+            If gudt項目Data(C_入荷日付).mintToTxtFlag = M_Lng_ON Then
                 gPara基本(C_入荷日付).blnWhereFlag = True
                 gPara基本(C_入荷日付).lngFrom = Replace(txt入荷日付From.Text, "/", "")
                 gPara基本(C_入荷日付).lngTo = Replace(txt入荷日付To.Text, "/", "")
@@ -636,8 +636,8 @@ Partial Public Class mFrmMT0902
         End If
 
         '発注日付
-        If gudt項目Data(C_発注日付).mintFlag = 1 Then
-            If gudt項目Data(C_発注日付).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_発注日付).mintFlag = M_Lng_ON Then
+            If gudt項目Data(C_発注日付).mintToTxtFlag = M_Lng_ON Then
                 gPara基本(C_発注日付).blnWhereFlag = True
                 gPara基本(C_発注日付).lngFrom = Replace(txt発注日付From.Text, "/", "")
                 gPara基本(C_発注日付).lngTo = Replace(txt発注日付To.Text, "/", "")
@@ -649,10 +649,10 @@ Partial Public Class mFrmMT0902
         End If
 
         'ダミー1
-        If gudt項目Data(C_ダミー1).mintFlag = 1 Then
+        If gudt項目Data(C_ダミー1).mintFlag = M_Lng_ON Then
             ' The dummy text is passed straight through without CLng, so no numeric conversion
             ' happens at this point for these items.
-            If gudt項目Data(C_ダミー1).mintToTxtFlag = 1 Then
+            If gudt項目Data(C_ダミー1).mintToTxtFlag = M_Lng_ON Then
                 gPara基本(C_ダミー1).blnWhereFlag = True
                 gPara基本(C_ダミー1).lngFrom = txtダミー1From.Text
                 gPara基本(C_ダミー1).lngTo = txtダミー1To.Text
@@ -664,8 +664,8 @@ Partial Public Class mFrmMT0902
         End If
 
         'ダミー2
-        If gudt項目Data(C_ダミー2).mintFlag = 1 Then
-            If gudt項目Data(C_ダミー2).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_ダミー2).mintFlag = M_Lng_ON Then
+            If gudt項目Data(C_ダミー2).mintToTxtFlag = M_Lng_ON Then
                 gPara基本(C_ダミー2).blnWhereFlag = True
                 gPara基本(C_ダミー2).lngFrom = txtダミー2From.Text
                 gPara基本(C_ダミー2).lngTo = txtダミー2To.Text
@@ -677,8 +677,8 @@ Partial Public Class mFrmMT0902
         End If
 
         'ダミー3
-        If gudt項目Data(C_ダミー3).mintFlag = 1 Then
-            If gudt項目Data(C_ダミー3).mintToTxtFlag = 1 Then
+        If gudt項目Data(C_ダミー3).mintFlag = M_Lng_ON Then
+            If gudt項目Data(C_ダミー3).mintToTxtFlag = M_Lng_ON Then
                 gPara基本(C_ダミー3).blnWhereFlag = True
                 gPara基本(C_ダミー3).lngFrom = txtダミー3From.Text
                 gPara基本(C_ダミー3).lngTo = txtダミー3To.Text
