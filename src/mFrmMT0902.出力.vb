@@ -108,8 +108,8 @@ Partial Public Class mFrmMT0902
             gpara取得M = .gpara取得M
             gpara取得T = .gpara取得T
             '
-            .gintBaraType = 0
-            .gintTABLE = 34
+            .gintBaraType = C_基本
+            .gintTABLE = C_売上_T
             .gblnGeT明細 = False
             .gblnGet合計 = True
             .gblnFrmDisp = True                                  'フレームを表示するか？
