@@ -1,9 +1,6 @@
 Partial Class mFrmMT0902
     Inherits System.Windows.Forms.Form
 
-    '-----------------------------------------------------------------------
-    '4th
-    '-----------------------------------------------------------------------
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponentPart4()
         '
