@@ -303,9 +303,9 @@ Partial Public Class mFrmMT0902
         Me.lbl時間.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lbl時間.Enabled = False
         Me.lbl時間.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl時間.Location = New System.Drawing.Point(C_顧客, 146)
+        Me.lbl時間.Location = New System.Drawing.Point(12, 146)
         Me.lbl時間.Name = "lbl時間"
-        Me.lbl時間.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lbl時間.Size = New System.Drawing.Size(150, 28)
         Me.lbl時間.TabIndex = 0
         Me.lbl時間.Text = "時間:"
         Me.lbl時間.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -317,9 +317,9 @@ Partial Public Class mFrmMT0902
         Me.lbl店舗.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lbl店舗.Enabled = False
         Me.lbl店舗.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl店舗.Location = New System.Drawing.Point(C_顧客, 187)
+        Me.lbl店舗.Location = New System.Drawing.Point(12, 187)
         Me.lbl店舗.Name = "lbl店舗"
-        Me.lbl店舗.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lbl店舗.Size = New System.Drawing.Size(150, 28)
         Me.lbl店舗.TabIndex = 0
         Me.lbl店舗.Text = "店舗:"
         Me.lbl店舗.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -331,9 +331,9 @@ Partial Public Class mFrmMT0902
         Me.lbl大分類.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lbl大分類.Enabled = False
         Me.lbl大分類.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl大分類.Location = New System.Drawing.Point(C_顧客, 234)
+        Me.lbl大分類.Location = New System.Drawing.Point(12, 234)
         Me.lbl大分類.Name = "lbl大分類"
-        Me.lbl大分類.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lbl大分類.Size = New System.Drawing.Size(150, 28)
         Me.lbl大分類.TabIndex = 0
         Me.lbl大分類.Text = "大分類:"
         Me.lbl大分類.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -345,9 +345,9 @@ Partial Public Class mFrmMT0902
         Me.lbl分類.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lbl分類.Enabled = False
         Me.lbl分類.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl分類.Location = New System.Drawing.Point(C_顧客, 279)
+        Me.lbl分類.Location = New System.Drawing.Point(12, 279)
         Me.lbl分類.Name = "lbl分類"
-        Me.lbl分類.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lbl分類.Size = New System.Drawing.Size(150, 28)
         Me.lbl分類.TabIndex = 0
         Me.lbl分類.Text = "分類:"
         Me.lbl分類.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -368,7 +368,7 @@ Partial Public Class mFrmMT0902
         Me.lblMemo1.ForeColor = System.Drawing.Color.Blue
         Me.lblMemo1.Location = New System.Drawing.Point(8, 592)
         Me.lblMemo1.Name = "lblMemo1"
-        Me.lblMemo1.Size = New System.Drawing.Size(996, C_年月)
+        Me.lblMemo1.Size = New System.Drawing.Size(996, 24)
         Me.lblMemo1.TabIndex = 0
         Me.lblMemo1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -386,7 +386,7 @@ Partial Public Class mFrmMT0902
         Me.lbl処理区分.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl処理区分.Location = New System.Drawing.Point(4, 60)
         Me.lbl処理区分.Name = "lbl処理区分"
-        Me.lbl処理区分.Size = New System.Drawing.Size(253, C_ダミー1)
+        Me.lbl処理区分.Size = New System.Drawing.Size(253, 28)
         Me.lbl処理区分.TabIndex = 0
         Me.lbl処理区分.TextAlign = System.Drawing.ContentAlignment.BottomLeft
         '
@@ -413,7 +413,7 @@ Partial Public Class mFrmMT0902
         Me.txt分類From.NnsOnlyChar = ""
         Me.txt分類From.NnsSelAll = True
         Me.txt分類From.Nnsﾏｲﾅｽ = False
-        Me.txt分類From.Size = New System.Drawing.Size(183, C_ダミー1)
+        Me.txt分類From.Size = New System.Drawing.Size(183, 28)
         Me.txt分類From.TabIndex = 6
         Me.txt分類From.Tag = "9"
         Me.txt分類From.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
@@ -442,7 +442,7 @@ Partial Public Class mFrmMT0902
         Me.txt大分類From.NnsOnlyChar = ""
         Me.txt大分類From.NnsSelAll = True
         Me.txt大分類From.Nnsﾏｲﾅｽ = False
-        Me.txt大分類From.Size = New System.Drawing.Size(183, C_ダミー1)
+        Me.txt大分類From.Size = New System.Drawing.Size(183, 28)
         Me.txt大分類From.TabIndex = 5
         Me.txt大分類From.Tag = "7"
         Me.txt大分類From.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
@@ -471,7 +471,7 @@ Partial Public Class mFrmMT0902
         Me.txt店舗From.NnsOnlyChar = ""
         Me.txt店舗From.NnsSelAll = True
         Me.txt店舗From.Nnsﾏｲﾅｽ = False
-        Me.txt店舗From.Size = New System.Drawing.Size(183, C_ダミー1)
+        Me.txt店舗From.Size = New System.Drawing.Size(183, 28)
         Me.txt店舗From.TabIndex = 4
         Me.txt店舗From.Tag = "5"
         Me.txt店舗From.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
@@ -501,7 +501,7 @@ Partial Public Class mFrmMT0902
         Me.txt時間From.NnsOnlyChar = ""
         Me.txt時間From.NnsSelAll = True
         Me.txt時間From.Nnsﾏｲﾅｽ = False
-        Me.txt時間From.Size = New System.Drawing.Size(183, C_ダミー1)
+        Me.txt時間From.Size = New System.Drawing.Size(183, 28)
         Me.txt時間From.TabIndex = 3
         Me.txt時間From.Tag = "3"
         Me.txt時間From.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -513,9 +513,9 @@ Partial Public Class mFrmMT0902
         Me.lbl部門.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lbl部門.Enabled = False
         Me.lbl部門.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl部門.Location = New System.Drawing.Point(C_顧客, 332)
+        Me.lbl部門.Location = New System.Drawing.Point(12, 332)
         Me.lbl部門.Name = "lbl部門"
-        Me.lbl部門.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lbl部門.Size = New System.Drawing.Size(150, 28)
         Me.lbl部門.TabIndex = 8
         Me.lbl部門.Text = "部門:"
         Me.lbl部門.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -544,7 +544,7 @@ Partial Public Class mFrmMT0902
         Me.txt部門From.NnsOnlyChar = ""
         Me.txt部門From.NnsSelAll = True
         Me.txt部門From.Nnsﾏｲﾅｽ = False
-        Me.txt部門From.Size = New System.Drawing.Size(183, C_ダミー1)
+        Me.txt部門From.Size = New System.Drawing.Size(183, 28)
         Me.txt部門From.TabIndex = 7
         Me.txt部門From.Tag = "11"
         Me.txt部門From.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
@@ -574,7 +574,7 @@ Partial Public Class mFrmMT0902
         Me.txt日付From.NnsOnlyChar = ""
         Me.txt日付From.NnsSelAll = True
         Me.txt日付From.Nnsﾏｲﾅｽ = False
-        Me.txt日付From.Size = New System.Drawing.Size(183, C_ダミー1)
+        Me.txt日付From.Size = New System.Drawing.Size(183, 28)
         Me.txt日付From.TabIndex = 2
         Me.txt日付From.Tag = "1"
         Me.txt日付From.Text = "12345678901234"
@@ -587,9 +587,9 @@ Partial Public Class mFrmMT0902
         Me.lbl日付.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lbl日付.Enabled = False
         Me.lbl日付.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl日付.Location = New System.Drawing.Point(C_顧客, 102)
+        Me.lbl日付.Location = New System.Drawing.Point(12, 102)
         Me.lbl日付.Name = "lbl日付"
-        Me.lbl日付.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lbl日付.Size = New System.Drawing.Size(150, 28)
         Me.lbl日付.TabIndex = 56
         Me.lbl日付.Text = "日付:"
         Me.lbl日付.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -601,9 +601,9 @@ Partial Public Class mFrmMT0902
         Me.lbl仕入.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lbl仕入.Enabled = False
         Me.lbl仕入.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl仕入.Location = New System.Drawing.Point(C_顧客, 370)
+        Me.lbl仕入.Location = New System.Drawing.Point(12, 370)
         Me.lbl仕入.Name = "lbl仕入"
-        Me.lbl仕入.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lbl仕入.Size = New System.Drawing.Size(150, 28)
         Me.lbl仕入.TabIndex = 59
         Me.lbl仕入.Text = "仕入:"
         Me.lbl仕入.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -615,9 +615,9 @@ Partial Public Class mFrmMT0902
         Me.lblメーカー.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lblメーカー.Enabled = False
         Me.lblメーカー.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lblメーカー.Location = New System.Drawing.Point(C_顧客, 420)
+        Me.lblメーカー.Location = New System.Drawing.Point(12, 420)
         Me.lblメーカー.Name = "lblメーカー"
-        Me.lblメーカー.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lblメーカー.Size = New System.Drawing.Size(150, 28)
         Me.lblメーカー.TabIndex = 60
         Me.lblメーカー.Text = "メーカー:"
         Me.lblメーカー.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -629,9 +629,9 @@ Partial Public Class mFrmMT0902
         Me.lblクラス.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lblクラス.Enabled = False
         Me.lblクラス.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lblクラス.Location = New System.Drawing.Point(C_顧客, 469)
+        Me.lblクラス.Location = New System.Drawing.Point(12, 469)
         Me.lblクラス.Name = "lblクラス"
-        Me.lblクラス.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lblクラス.Size = New System.Drawing.Size(150, 28)
         Me.lblクラス.TabIndex = 61
         Me.lblクラス.Text = "クラス:"
         Me.lblクラス.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -643,9 +643,9 @@ Partial Public Class mFrmMT0902
         Me.lbl商品.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lbl商品.Enabled = False
         Me.lbl商品.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl商品.Location = New System.Drawing.Point(C_顧客, 516)
+        Me.lbl商品.Location = New System.Drawing.Point(12, 516)
         Me.lbl商品.Name = "lbl商品"
-        Me.lbl商品.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lbl商品.Size = New System.Drawing.Size(150, 28)
         Me.lbl商品.TabIndex = 62
         Me.lbl商品.Text = "商品:"
         Me.lbl商品.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -659,7 +659,7 @@ Partial Public Class mFrmMT0902
         Me.lbl担当.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl担当.Location = New System.Drawing.Point(58, 576)
         Me.lbl担当.Name = "lbl担当"
-        Me.lbl担当.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lbl担当.Size = New System.Drawing.Size(150, 28)
         Me.lbl担当.TabIndex = 63
         Me.lbl担当.Text = "担当:"
         Me.lbl担当.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -673,7 +673,7 @@ Partial Public Class mFrmMT0902
         Me.lbl顧客.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl顧客.Location = New System.Drawing.Point(58, 576)
         Me.lbl顧客.Name = "lbl顧客"
-        Me.lbl顧客.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lbl顧客.Size = New System.Drawing.Size(150, 28)
         Me.lbl顧客.TabIndex = 64
         Me.lbl顧客.Text = "顧客:"
         Me.lbl顧客.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -687,7 +687,7 @@ Partial Public Class mFrmMT0902
         Me.lbl客層.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl客層.Location = New System.Drawing.Point(58, 576)
         Me.lbl客層.Name = "lbl客層"
-        Me.lbl客層.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lbl客層.Size = New System.Drawing.Size(150, 28)
         Me.lbl客層.TabIndex = 65
         Me.lbl客層.Text = "客層:"
         Me.lbl客層.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -701,7 +701,7 @@ Partial Public Class mFrmMT0902
         Me.lbl酒級.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl酒級.Location = New System.Drawing.Point(58, 576)
         Me.lbl酒級.Name = "lbl酒級"
-        Me.lbl酒級.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lbl酒級.Size = New System.Drawing.Size(150, 28)
         Me.lbl酒級.TabIndex = 66
         Me.lbl酒級.Text = "酒級:"
         Me.lbl酒級.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -715,7 +715,7 @@ Partial Public Class mFrmMT0902
         Me.lbl棚番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl棚番号.Location = New System.Drawing.Point(58, 576)
         Me.lbl棚番号.Name = "lbl棚番号"
-        Me.lbl棚番号.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lbl棚番号.Size = New System.Drawing.Size(150, 28)
         Me.lbl棚番号.TabIndex = 68
         Me.lbl棚番号.Text = "棚番号:"
         Me.lbl棚番号.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -729,7 +729,7 @@ Partial Public Class mFrmMT0902
         Me.lbl端末番号.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl端末番号.Location = New System.Drawing.Point(58, 576)
         Me.lbl端末番号.Name = "lbl端末番号"
-        Me.lbl端末番号.Size = New System.Drawing.Size(150, C_ダミー1)
+        Me.lbl端末番号.Size = New System.Drawing.Size(150, 28)
         Me.lbl端末番号.TabIndex = 69
         Me.lbl端末番号.Text = "端末番号:"
         Me.lbl端末番号.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -758,7 +758,7 @@ Partial Public Class mFrmMT0902
         Me.txt仕入From.NnsOnlyChar = ""
         Me.txt仕入From.NnsSelAll = True
         Me.txt仕入From.Nnsﾏｲﾅｽ = False
-        Me.txt仕入From.Size = New System.Drawing.Size(183, C_ダミー1)
+        Me.txt仕入From.Size = New System.Drawing.Size(183, 28)
         Me.txt仕入From.TabIndex = 70
         Me.txt仕入From.Tag = "13"
         Me.txt仕入From.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
@@ -787,7 +787,7 @@ Partial Public Class mFrmMT0902
         Me.txtメーカーFrom.NnsOnlyChar = ""
         Me.txtメーカーFrom.NnsSelAll = True
         Me.txtメーカーFrom.Nnsﾏｲﾅｽ = False
-        Me.txtメーカーFrom.Size = New System.Drawing.Size(183, C_ダミー1)
+        Me.txtメーカーFrom.Size = New System.Drawing.Size(183, 28)
         Me.txtメーカーFrom.TabIndex = 71
         Me.txtメーカーFrom.Tag = "15"
         Me.txtメーカーFrom.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
@@ -816,7 +816,7 @@ Partial Public Class mFrmMT0902
         Me.txtクラスFrom.NnsOnlyChar = ""
         Me.txtクラスFrom.NnsSelAll = True
         Me.txtクラスFrom.Nnsﾏｲﾅｽ = False
-        Me.txtクラスFrom.Size = New System.Drawing.Size(183, C_ダミー1)
+        Me.txtクラスFrom.Size = New System.Drawing.Size(183, 28)
         Me.txtクラスFrom.TabIndex = 72
         Me.txtクラスFrom.Tag = "17"
         Me.txtクラスFrom.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
@@ -845,7 +845,7 @@ Partial Public Class mFrmMT0902
         Me.txt商品From.NnsOnlyChar = ""
         Me.txt商品From.NnsSelAll = True
         Me.txt商品From.Nnsﾏｲﾅｽ = False
-        Me.txt商品From.Size = New System.Drawing.Size(183, C_ダミー1)
+        Me.txt商品From.Size = New System.Drawing.Size(183, 28)
         Me.txt商品From.TabIndex = 73
         Me.txt商品From.Tag = "19"
         Me.txt商品From.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
@@ -874,7 +874,7 @@ Partial Public Class mFrmMT0902
         Me.txt商品To.NnsOnlyChar = ""
         Me.txt商品To.NnsSelAll = True
         Me.txt商品To.Nnsﾏｲﾅｽ = False
-        Me.txt商品To.Size = New System.Drawing.Size(183, C_ダミー1)
+        Me.txt商品To.Size = New System.Drawing.Size(183, 28)
         Me.txt商品To.TabIndex = 83
         Me.txt商品To.Tag = "20"
         Me.txt商品To.TextAlign = System.Windows.Forms.HorizontalAlignment.Right

@@ -6,9 +6,9 @@ Partial Class mFrmMT0902
     'コード エディタを使って変更しないでください。
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponentPart6()
-        Me.rbn1_1.Location = New System.Drawing.Point(C_発注_T, C_入荷日付)
+        Me.rbn1_1.Location = New System.Drawing.Point(33, 26)
         Me.rbn1_1.Name = "rbn1_1"
-        Me.rbn1_1.Size = New System.Drawing.Size(172, C_伝票日付)
+        Me.rbn1_1.Size = New System.Drawing.Size(172, 25)
         Me.rbn1_1.TabIndex = 201
         Me.rbn1_1.TabStop = True
         Me.rbn1_1.Text = "RadioButton1"
@@ -35,9 +35,9 @@ Partial Class mFrmMT0902
         '
         Me.rbn4_2.AutoSize = True
         Me.rbn4_2.Enabled = False
-        Me.rbn4_2.Location = New System.Drawing.Point(531, C_入荷日付)
+        Me.rbn4_2.Location = New System.Drawing.Point(531, 26)
         Me.rbn4_2.Name = "rbn4_2"
-        Me.rbn4_2.Size = New System.Drawing.Size(172, C_伝票日付)
+        Me.rbn4_2.Size = New System.Drawing.Size(172, 25)
         Me.rbn4_2.TabIndex = 204
         Me.rbn4_2.TabStop = True
         Me.rbn4_2.Text = "RadioButton4"
@@ -48,9 +48,9 @@ Partial Class mFrmMT0902
         '
         Me.rbn3_2.AutoSize = True
         Me.rbn3_2.Enabled = False
-        Me.rbn3_2.Location = New System.Drawing.Point(365, C_入荷日付)
+        Me.rbn3_2.Location = New System.Drawing.Point(365, 26)
         Me.rbn3_2.Name = "rbn3_2"
-        Me.rbn3_2.Size = New System.Drawing.Size(172, C_伝票日付)
+        Me.rbn3_2.Size = New System.Drawing.Size(172, 25)
         Me.rbn3_2.TabIndex = 203
         Me.rbn3_2.TabStop = True
         Me.rbn3_2.Text = "RadioButton3"
@@ -61,9 +61,9 @@ Partial Class mFrmMT0902
         '
         Me.rbn2_2.AutoSize = True
         Me.rbn2_2.Enabled = False
-        Me.rbn2_2.Location = New System.Drawing.Point(199, C_入荷日付)
+        Me.rbn2_2.Location = New System.Drawing.Point(199, 26)
         Me.rbn2_2.Name = "rbn2_2"
-        Me.rbn2_2.Size = New System.Drawing.Size(172, C_伝票日付)
+        Me.rbn2_2.Size = New System.Drawing.Size(172, 25)
         Me.rbn2_2.TabIndex = 202
         Me.rbn2_2.TabStop = True
         Me.rbn2_2.Text = "RadioButton2"
@@ -74,9 +74,9 @@ Partial Class mFrmMT0902
         '
         Me.rbn1_2.AutoSize = True
         Me.rbn1_2.Enabled = False
-        Me.rbn1_2.Location = New System.Drawing.Point(C_発注_T, C_入荷日付)
+        Me.rbn1_2.Location = New System.Drawing.Point(33, 26)
         Me.rbn1_2.Name = "rbn1_2"
-        Me.rbn1_2.Size = New System.Drawing.Size(172, C_伝票日付)
+        Me.rbn1_2.Size = New System.Drawing.Size(172, 25)
         Me.rbn1_2.TabIndex = 201
         Me.rbn1_2.TabStop = True
         Me.rbn1_2.Text = "RadioButton1"
@@ -107,7 +107,7 @@ Partial Class mFrmMT0902
         Me.cbo移動先店舗From.IntegralHeight = False
         Me.cbo移動先店舗From.Location = New System.Drawing.Point(957, 222)
         Me.cbo移動先店舗From.Name = "cbo移動先店舗From"
-        Me.cbo移動先店舗From.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo移動先店舗From.Size = New System.Drawing.Size(20, 28)
         Me.cbo移動先店舗From.TabIndex = 282
         Me.cbo移動先店舗From.Visible = False
         '
@@ -119,7 +119,7 @@ Partial Class mFrmMT0902
         Me.cbo特売From.IntegralHeight = False
         Me.cbo特売From.Location = New System.Drawing.Point(982, 202)
         Me.cbo特売From.Name = "cbo特売From"
-        Me.cbo特売From.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo特売From.Size = New System.Drawing.Size(20, 28)
         Me.cbo特売From.TabIndex = 281
         Me.cbo特売From.Visible = False
         '
@@ -131,7 +131,7 @@ Partial Class mFrmMT0902
         Me.cboレジ番号From.IntegralHeight = False
         Me.cboレジ番号From.Location = New System.Drawing.Point(957, 202)
         Me.cboレジ番号From.Name = "cboレジ番号From"
-        Me.cboレジ番号From.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cboレジ番号From.Size = New System.Drawing.Size(20, 28)
         Me.cboレジ番号From.TabIndex = 280
         Me.cboレジ番号From.Visible = False
         '
@@ -143,7 +143,7 @@ Partial Class mFrmMT0902
         Me.cbo顧客From.IntegralHeight = False
         Me.cbo顧客From.Location = New System.Drawing.Point(984, 186)
         Me.cbo顧客From.Name = "cbo顧客From"
-        Me.cbo顧客From.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo顧客From.Size = New System.Drawing.Size(20, 28)
         Me.cbo顧客From.TabIndex = 279
         Me.cbo顧客From.Visible = False
         '
@@ -155,7 +155,7 @@ Partial Class mFrmMT0902
         Me.cbo担当From.IntegralHeight = False
         Me.cbo担当From.Location = New System.Drawing.Point(957, 187)
         Me.cbo担当From.Name = "cbo担当From"
-        Me.cbo担当From.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo担当From.Size = New System.Drawing.Size(20, 28)
         Me.cbo担当From.TabIndex = 278
         Me.cbo担当From.Visible = False
         '
@@ -167,7 +167,7 @@ Partial Class mFrmMT0902
         Me.cbo商品From.IntegralHeight = False
         Me.cbo商品From.Location = New System.Drawing.Point(982, 169)
         Me.cbo商品From.Name = "cbo商品From"
-        Me.cbo商品From.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo商品From.Size = New System.Drawing.Size(20, 28)
         Me.cbo商品From.TabIndex = 277
         Me.cbo商品From.Visible = False
         '
@@ -179,7 +179,7 @@ Partial Class mFrmMT0902
         Me.cboクラスFrom.IntegralHeight = False
         Me.cboクラスFrom.Location = New System.Drawing.Point(959, 169)
         Me.cboクラスFrom.Name = "cboクラスFrom"
-        Me.cboクラスFrom.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cboクラスFrom.Size = New System.Drawing.Size(20, 28)
         Me.cboクラスFrom.TabIndex = 276
         Me.cboクラスFrom.Visible = False
         '
@@ -191,7 +191,7 @@ Partial Class mFrmMT0902
         Me.cboメーカーFrom.IntegralHeight = False
         Me.cboメーカーFrom.Location = New System.Drawing.Point(982, 146)
         Me.cboメーカーFrom.Name = "cboメーカーFrom"
-        Me.cboメーカーFrom.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cboメーカーFrom.Size = New System.Drawing.Size(20, 28)
         Me.cboメーカーFrom.TabIndex = 275
         Me.cboメーカーFrom.Visible = False
         '
@@ -203,7 +203,7 @@ Partial Class mFrmMT0902
         Me.cbo仕入From.IntegralHeight = False
         Me.cbo仕入From.Location = New System.Drawing.Point(957, 146)
         Me.cbo仕入From.Name = "cbo仕入From"
-        Me.cbo仕入From.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo仕入From.Size = New System.Drawing.Size(20, 28)
         Me.cbo仕入From.TabIndex = 274
         Me.cbo仕入From.Visible = False
         '
@@ -215,7 +215,7 @@ Partial Class mFrmMT0902
         Me.cbo部門From.IntegralHeight = False
         Me.cbo部門From.Location = New System.Drawing.Point(982, 121)
         Me.cbo部門From.Name = "cbo部門From"
-        Me.cbo部門From.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo部門From.Size = New System.Drawing.Size(20, 28)
         Me.cbo部門From.TabIndex = 273
         Me.cbo部門From.Visible = False
         '
@@ -227,7 +227,7 @@ Partial Class mFrmMT0902
         Me.cbo分類From.IntegralHeight = False
         Me.cbo分類From.Location = New System.Drawing.Point(957, 121)
         Me.cbo分類From.Name = "cbo分類From"
-        Me.cbo分類From.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo分類From.Size = New System.Drawing.Size(20, 28)
         Me.cbo分類From.TabIndex = 272
         Me.cbo分類From.Visible = False
         '
@@ -239,7 +239,7 @@ Partial Class mFrmMT0902
         Me.cbo大分類From.IntegralHeight = False
         Me.cbo大分類From.Location = New System.Drawing.Point(982, 98)
         Me.cbo大分類From.Name = "cbo大分類From"
-        Me.cbo大分類From.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo大分類From.Size = New System.Drawing.Size(20, 28)
         Me.cbo大分類From.TabIndex = 271
         Me.cbo大分類From.Visible = False
         '
@@ -251,7 +251,7 @@ Partial Class mFrmMT0902
         Me.cbo店舗From.IntegralHeight = False
         Me.cbo店舗From.Location = New System.Drawing.Point(959, 98)
         Me.cbo店舗From.Name = "cbo店舗From"
-        Me.cbo店舗From.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo店舗From.Size = New System.Drawing.Size(20, 28)
         Me.cbo店舗From.TabIndex = 270
         Me.cbo店舗From.Visible = False
         '
@@ -263,7 +263,7 @@ Partial Class mFrmMT0902
         Me.cbo年月From.IntegralHeight = False
         Me.cbo年月From.Location = New System.Drawing.Point(908, 267)
         Me.cbo年月From.Name = "cbo年月From"
-        Me.cbo年月From.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo年月From.Size = New System.Drawing.Size(20, 28)
         Me.cbo年月From.TabIndex = 312
         Me.cbo年月From.Visible = False
         '
@@ -275,7 +275,7 @@ Partial Class mFrmMT0902
         Me.cboダミー3From.IntegralHeight = False
         Me.cboダミー3From.Location = New System.Drawing.Point(933, 247)
         Me.cboダミー3From.Name = "cboダミー3From"
-        Me.cboダミー3From.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cboダミー3From.Size = New System.Drawing.Size(20, 28)
         Me.cboダミー3From.TabIndex = 311
         Me.cboダミー3From.Visible = False
         '
@@ -287,7 +287,7 @@ Partial Class mFrmMT0902
         Me.cboダミー2From.IntegralHeight = False
         Me.cboダミー2From.Location = New System.Drawing.Point(911, 240)
         Me.cboダミー2From.Name = "cboダミー2From"
-        Me.cboダミー2From.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cboダミー2From.Size = New System.Drawing.Size(20, 28)
         Me.cboダミー2From.TabIndex = 310
         Me.cboダミー2From.Visible = False
         '
@@ -299,7 +299,7 @@ Partial Class mFrmMT0902
         Me.cboダミー1From.IntegralHeight = False
         Me.cboダミー1From.Location = New System.Drawing.Point(935, 229)
         Me.cboダミー1From.Name = "cboダミー1From"
-        Me.cboダミー1From.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cboダミー1From.Size = New System.Drawing.Size(20, 28)
         Me.cboダミー1From.TabIndex = 309
         Me.cboダミー1From.Visible = False
         '
@@ -311,7 +311,7 @@ Partial Class mFrmMT0902
         Me.cbo発注日付From.IntegralHeight = False
         Me.cbo発注日付From.Location = New System.Drawing.Point(910, 222)
         Me.cbo発注日付From.Name = "cbo発注日付From"
-        Me.cbo発注日付From.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo発注日付From.Size = New System.Drawing.Size(20, 28)
         Me.cbo発注日付From.TabIndex = 308
         Me.cbo発注日付From.Visible = False
         '
@@ -323,7 +323,7 @@ Partial Class mFrmMT0902
         Me.cbo入荷日付From.IntegralHeight = False
         Me.cbo入荷日付From.Location = New System.Drawing.Point(935, 204)
         Me.cbo入荷日付From.Name = "cbo入荷日付From"
-        Me.cbo入荷日付From.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo入荷日付From.Size = New System.Drawing.Size(20, 28)
         Me.cbo入荷日付From.TabIndex = 307
         Me.cbo入荷日付From.Visible = False
         '
@@ -335,7 +335,7 @@ Partial Class mFrmMT0902
         Me.cbo伝票日付From.IntegralHeight = False
         Me.cbo伝票日付From.Location = New System.Drawing.Point(911, 206)
         Me.cbo伝票日付From.Name = "cbo伝票日付From"
-        Me.cbo伝票日付From.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo伝票日付From.Size = New System.Drawing.Size(20, 28)
         Me.cbo伝票日付From.TabIndex = 306
         Me.cbo伝票日付From.Visible = False
         '
@@ -347,7 +347,7 @@ Partial Class mFrmMT0902
         Me.cbo委託From.IntegralHeight = False
         Me.cbo委託From.Location = New System.Drawing.Point(937, 186)
         Me.cbo委託From.Name = "cbo委託From"
-        Me.cbo委託From.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo委託From.Size = New System.Drawing.Size(20, 28)
         Me.cbo委託From.TabIndex = 305
         Me.cbo委託From.Visible = False
         '
@@ -359,7 +359,7 @@ Partial Class mFrmMT0902
         Me.cbo伝票番号From.IntegralHeight = False
         Me.cbo伝票番号From.Location = New System.Drawing.Point(910, 187)
         Me.cbo伝票番号From.Name = "cbo伝票番号From"
-        Me.cbo伝票番号From.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo伝票番号From.Size = New System.Drawing.Size(20, 28)
         Me.cbo伝票番号From.TabIndex = 304
         Me.cbo伝票番号From.Visible = False
         '
@@ -371,7 +371,7 @@ Partial Class mFrmMT0902
         Me.cbo振替区分From.IntegralHeight = False
         Me.cbo振替区分From.Location = New System.Drawing.Point(935, 169)
         Me.cbo振替区分From.Name = "cbo振替区分From"
-        Me.cbo振替区分From.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo振替区分From.Size = New System.Drawing.Size(20, 28)
         Me.cbo振替区分From.TabIndex = 303
         Me.cbo振替区分From.Visible = False
         '
@@ -383,7 +383,7 @@ Partial Class mFrmMT0902
         Me.cbo区分From.IntegralHeight = False
         Me.cbo区分From.Location = New System.Drawing.Point(912, 169)
         Me.cbo区分From.Name = "cbo区分From"
-        Me.cbo区分From.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo区分From.Size = New System.Drawing.Size(20, 28)
         Me.cbo区分From.TabIndex = 302
         Me.cbo区分From.Visible = False
         '
@@ -395,7 +395,7 @@ Partial Class mFrmMT0902
         Me.cbo端末番号From.IntegralHeight = False
         Me.cbo端末番号From.Location = New System.Drawing.Point(935, 146)
         Me.cbo端末番号From.Name = "cbo端末番号From"
-        Me.cbo端末番号From.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo端末番号From.Size = New System.Drawing.Size(20, 28)
         Me.cbo端末番号From.TabIndex = 301
         Me.cbo端末番号From.Visible = False
         '
@@ -407,7 +407,7 @@ Partial Class mFrmMT0902
         Me.cbo棚番号From.IntegralHeight = False
         Me.cbo棚番号From.Location = New System.Drawing.Point(910, 146)
         Me.cbo棚番号From.Name = "cbo棚番号From"
-        Me.cbo棚番号From.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo棚番号From.Size = New System.Drawing.Size(20, 28)
         Me.cbo棚番号From.TabIndex = 300
         Me.cbo棚番号From.Visible = False
         '
@@ -419,7 +419,7 @@ Partial Class mFrmMT0902
         Me.cbo酒級From.IntegralHeight = False
         Me.cbo酒級From.Location = New System.Drawing.Point(935, 121)
         Me.cbo酒級From.Name = "cbo酒級From"
-        Me.cbo酒級From.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo酒級From.Size = New System.Drawing.Size(20, 28)
         Me.cbo酒級From.TabIndex = 299
         Me.cbo酒級From.Visible = False
         '
@@ -431,7 +431,7 @@ Partial Class mFrmMT0902
         Me.cbo客層From.IntegralHeight = False
         Me.cbo客層From.Location = New System.Drawing.Point(910, 121)
         Me.cbo客層From.Name = "cbo客層From"
-        Me.cbo客層From.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo客層From.Size = New System.Drawing.Size(20, 28)
         Me.cbo客層From.TabIndex = 298
         Me.cbo客層From.Visible = False
         '
@@ -443,20 +443,20 @@ Partial Class mFrmMT0902
         Me.cbo時間From.IntegralHeight = False
         Me.cbo時間From.Location = New System.Drawing.Point(935, 97)
         Me.cbo時間From.Name = "cbo時間From"
-        Me.cbo時間From.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo時間From.Size = New System.Drawing.Size(20, 28)
         Me.cbo時間From.TabIndex = 297
         Me.cbo時間From.Visible = False
         '
         'cbo日付From
         '
-        Me.cbo日付From.DropDownWidth = C_振替区分
+        Me.cbo日付From.DropDownWidth = 19
         Me.cbo日付From.Enabled = False
         Me.cbo日付From.Font = New System.Drawing.Font("MS UI Gothic", 15.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cbo日付From.FormattingEnabled = True
         Me.cbo日付From.IntegralHeight = False
         Me.cbo日付From.Location = New System.Drawing.Point(910, 97)
         Me.cbo日付From.Name = "cbo日付From"
-        Me.cbo日付From.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo日付From.Size = New System.Drawing.Size(20, 28)
         Me.cbo日付From.TabIndex = 296
         Me.cbo日付From.Visible = False
         '
@@ -468,7 +468,7 @@ Partial Class mFrmMT0902
         Me.cbo年月To.IntegralHeight = False
         Me.cbo年月To.Location = New System.Drawing.Point(955, 552)
         Me.cbo年月To.Name = "cbo年月To"
-        Me.cbo年月To.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo年月To.Size = New System.Drawing.Size(20, 28)
         Me.cbo年月To.TabIndex = 329
         Me.cbo年月To.Visible = False
         '
@@ -480,7 +480,7 @@ Partial Class mFrmMT0902
         Me.cboダミー3To.IntegralHeight = False
         Me.cboダミー3To.Location = New System.Drawing.Point(980, 534)
         Me.cboダミー3To.Name = "cboダミー3To"
-        Me.cboダミー3To.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cboダミー3To.Size = New System.Drawing.Size(20, 28)
         Me.cboダミー3To.TabIndex = 328
         Me.cboダミー3To.Visible = False
         '
@@ -492,7 +492,7 @@ Partial Class mFrmMT0902
         Me.cboダミー2To.IntegralHeight = False
         Me.cboダミー2To.Location = New System.Drawing.Point(956, 529)
         Me.cboダミー2To.Name = "cboダミー2To"
-        Me.cboダミー2To.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cboダミー2To.Size = New System.Drawing.Size(20, 28)
         Me.cboダミー2To.TabIndex = 327
         Me.cboダミー2To.Visible = False
         '
@@ -504,7 +504,7 @@ Partial Class mFrmMT0902
         Me.cboダミー1To.IntegralHeight = False
         Me.cboダミー1To.Location = New System.Drawing.Point(982, 516)
         Me.cboダミー1To.Name = "cboダミー1To"
-        Me.cboダミー1To.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cboダミー1To.Size = New System.Drawing.Size(20, 28)
         Me.cboダミー1To.TabIndex = 326
         Me.cboダミー1To.Visible = False
         '
@@ -516,7 +516,7 @@ Partial Class mFrmMT0902
         Me.cbo発注日付To.IntegralHeight = False
         Me.cbo発注日付To.Location = New System.Drawing.Point(957, 509)
         Me.cbo発注日付To.Name = "cbo発注日付To"
-        Me.cbo発注日付To.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo発注日付To.Size = New System.Drawing.Size(20, 28)
         Me.cbo発注日付To.TabIndex = 325
         Me.cbo発注日付To.Visible = False
         '
@@ -528,7 +528,7 @@ Partial Class mFrmMT0902
         Me.cbo入荷日付To.IntegralHeight = False
         Me.cbo入荷日付To.Location = New System.Drawing.Point(982, 491)
         Me.cbo入荷日付To.Name = "cbo入荷日付To"
-        Me.cbo入荷日付To.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo入荷日付To.Size = New System.Drawing.Size(20, 28)
         Me.cbo入荷日付To.TabIndex = 324
         Me.cbo入荷日付To.Visible = False
         '
@@ -540,7 +540,7 @@ Partial Class mFrmMT0902
         Me.cbo伝票日付To.IntegralHeight = False
         Me.cbo伝票日付To.Location = New System.Drawing.Point(956, 491)
         Me.cbo伝票日付To.Name = "cbo伝票日付To"
-        Me.cbo伝票日付To.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo伝票日付To.Size = New System.Drawing.Size(20, 28)
         Me.cbo伝票日付To.TabIndex = 323
         Me.cbo伝票日付To.Visible = False
         '
@@ -552,7 +552,7 @@ Partial Class mFrmMT0902
         Me.cbo委託To.IntegralHeight = False
         Me.cbo委託To.Location = New System.Drawing.Point(984, 473)
         Me.cbo委託To.Name = "cbo委託To"
-        Me.cbo委託To.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo委託To.Size = New System.Drawing.Size(20, 28)
         Me.cbo委託To.TabIndex = 322
         Me.cbo委託To.Visible = False
         '
@@ -564,7 +564,7 @@ Partial Class mFrmMT0902
         Me.cbo伝票番号To.IntegralHeight = False
         Me.cbo伝票番号To.Location = New System.Drawing.Point(957, 474)
         Me.cbo伝票番号To.Name = "cbo伝票番号To"
-        Me.cbo伝票番号To.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo伝票番号To.Size = New System.Drawing.Size(20, 28)
         Me.cbo伝票番号To.TabIndex = 321
         Me.cbo伝票番号To.Visible = False
         '
@@ -576,7 +576,7 @@ Partial Class mFrmMT0902
         Me.cbo振替区分To.IntegralHeight = False
         Me.cbo振替区分To.Location = New System.Drawing.Point(982, 456)
         Me.cbo振替区分To.Name = "cbo振替区分To"
-        Me.cbo振替区分To.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo振替区分To.Size = New System.Drawing.Size(20, 28)
         Me.cbo振替区分To.TabIndex = 320
         Me.cbo振替区分To.Visible = False
         '
@@ -588,7 +588,7 @@ Partial Class mFrmMT0902
         Me.cbo区分To.IntegralHeight = False
         Me.cbo区分To.Location = New System.Drawing.Point(959, 456)
         Me.cbo区分To.Name = "cbo区分To"
-        Me.cbo区分To.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo区分To.Size = New System.Drawing.Size(20, 28)
         Me.cbo区分To.TabIndex = 319
         Me.cbo区分To.Visible = False
         '
@@ -600,7 +600,7 @@ Partial Class mFrmMT0902
         Me.cbo端末番号To.IntegralHeight = False
         Me.cbo端末番号To.Location = New System.Drawing.Point(982, 433)
         Me.cbo端末番号To.Name = "cbo端末番号To"
-        Me.cbo端末番号To.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo端末番号To.Size = New System.Drawing.Size(20, 28)
         Me.cbo端末番号To.TabIndex = 318
         Me.cbo端末番号To.Visible = False
         '
@@ -612,7 +612,7 @@ Partial Class mFrmMT0902
         Me.cbo棚番号To.IntegralHeight = False
         Me.cbo棚番号To.Location = New System.Drawing.Point(957, 433)
         Me.cbo棚番号To.Name = "cbo棚番号To"
-        Me.cbo棚番号To.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo棚番号To.Size = New System.Drawing.Size(20, 28)
         Me.cbo棚番号To.TabIndex = 317
         Me.cbo棚番号To.Visible = False
         '
@@ -624,7 +624,7 @@ Partial Class mFrmMT0902
         Me.cbo酒級To.IntegralHeight = False
         Me.cbo酒級To.Location = New System.Drawing.Point(982, 408)
         Me.cbo酒級To.Name = "cbo酒級To"
-        Me.cbo酒級To.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo酒級To.Size = New System.Drawing.Size(20, 28)
         Me.cbo酒級To.TabIndex = 316
         Me.cbo酒級To.Visible = False
         '
@@ -636,7 +636,7 @@ Partial Class mFrmMT0902
         Me.cbo客層To.IntegralHeight = False
         Me.cbo客層To.Location = New System.Drawing.Point(957, 408)
         Me.cbo客層To.Name = "cbo客層To"
-        Me.cbo客層To.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo客層To.Size = New System.Drawing.Size(20, 28)
         Me.cbo客層To.TabIndex = 315
         Me.cbo客層To.Visible = False
         '
@@ -648,7 +648,7 @@ Partial Class mFrmMT0902
         Me.cbo時間To.IntegralHeight = False
         Me.cbo時間To.Location = New System.Drawing.Point(982, 385)
         Me.cbo時間To.Name = "cbo時間To"
-        Me.cbo時間To.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo時間To.Size = New System.Drawing.Size(20, 28)
         Me.cbo時間To.TabIndex = 314
         Me.cbo時間To.Visible = False
         '
@@ -660,7 +660,7 @@ Partial Class mFrmMT0902
         Me.cbo日付To.IntegralHeight = False
         Me.cbo日付To.Location = New System.Drawing.Point(959, 385)
         Me.cbo日付To.Name = "cbo日付To"
-        Me.cbo日付To.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo日付To.Size = New System.Drawing.Size(20, 28)
         Me.cbo日付To.TabIndex = 313
         Me.cbo日付To.Visible = False
         '
@@ -672,7 +672,7 @@ Partial Class mFrmMT0902
         Me.cbo移動先店舗To.IntegralHeight = False
         Me.cbo移動先店舗To.Location = New System.Drawing.Point(910, 533)
         Me.cbo移動先店舗To.Name = "cbo移動先店舗To"
-        Me.cbo移動先店舗To.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo移動先店舗To.Size = New System.Drawing.Size(20, 28)
         Me.cbo移動先店舗To.TabIndex = 295
         Me.cbo移動先店舗To.Visible = False
         '
@@ -684,7 +684,7 @@ Partial Class mFrmMT0902
         Me.cbo特売To.IntegralHeight = False
         Me.cbo特売To.Location = New System.Drawing.Point(936, 508)
         Me.cbo特売To.Name = "cbo特売To"
-        Me.cbo特売To.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo特売To.Size = New System.Drawing.Size(20, 28)
         Me.cbo特売To.TabIndex = 294
         Me.cbo特売To.Visible = False
         '
@@ -696,7 +696,7 @@ Partial Class mFrmMT0902
         Me.cboレジ番号To.IntegralHeight = False
         Me.cboレジ番号To.Location = New System.Drawing.Point(910, 508)
         Me.cboレジ番号To.Name = "cboレジ番号To"
-        Me.cboレジ番号To.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cboレジ番号To.Size = New System.Drawing.Size(20, 28)
         Me.cboレジ番号To.TabIndex = 293
         Me.cboレジ番号To.Visible = False
         '
@@ -708,7 +708,7 @@ Partial Class mFrmMT0902
         Me.cbo顧客To.IntegralHeight = False
         Me.cbo顧客To.Location = New System.Drawing.Point(936, 482)
         Me.cbo顧客To.Name = "cbo顧客To"
-        Me.cbo顧客To.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo顧客To.Size = New System.Drawing.Size(20, 28)
         Me.cbo顧客To.TabIndex = 292
         Me.cbo顧客To.Visible = False
         '
@@ -720,7 +720,7 @@ Partial Class mFrmMT0902
         Me.cbo担当To.IntegralHeight = False
         Me.cbo担当To.Location = New System.Drawing.Point(910, 482)
         Me.cbo担当To.Name = "cbo担当To"
-        Me.cbo担当To.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo担当To.Size = New System.Drawing.Size(20, 28)
         Me.cbo担当To.TabIndex = 291
         Me.cbo担当To.Visible = False
         '
@@ -732,7 +732,7 @@ Partial Class mFrmMT0902
         Me.cbo商品To.IntegralHeight = False
         Me.cbo商品To.Location = New System.Drawing.Point(936, 459)
         Me.cbo商品To.Name = "cbo商品To"
-        Me.cbo商品To.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo商品To.Size = New System.Drawing.Size(20, 28)
         Me.cbo商品To.TabIndex = 290
         Me.cbo商品To.Visible = False
         '
@@ -744,7 +744,7 @@ Partial Class mFrmMT0902
         Me.cboクラスTo.IntegralHeight = False
         Me.cboクラスTo.Location = New System.Drawing.Point(911, 459)
         Me.cboクラスTo.Name = "cboクラスTo"
-        Me.cboクラスTo.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cboクラスTo.Size = New System.Drawing.Size(20, 28)
         Me.cboクラスTo.TabIndex = 289
         Me.cboクラスTo.Visible = False
         '
@@ -756,7 +756,7 @@ Partial Class mFrmMT0902
         Me.cboメーカーTo.IntegralHeight = False
         Me.cboメーカーTo.Location = New System.Drawing.Point(936, 438)
         Me.cboメーカーTo.Name = "cboメーカーTo"
-        Me.cboメーカーTo.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cboメーカーTo.Size = New System.Drawing.Size(20, 28)
         Me.cboメーカーTo.TabIndex = 288
         Me.cboメーカーTo.Visible = False
         '
@@ -768,7 +768,7 @@ Partial Class mFrmMT0902
         Me.cbo仕入To.IntegralHeight = False
         Me.cbo仕入To.Location = New System.Drawing.Point(910, 438)
         Me.cbo仕入To.Name = "cbo仕入To"
-        Me.cbo仕入To.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo仕入To.Size = New System.Drawing.Size(20, 28)
         Me.cbo仕入To.TabIndex = 287
         Me.cbo仕入To.Visible = False
         '
@@ -780,7 +780,7 @@ Partial Class mFrmMT0902
         Me.cbo部門To.IntegralHeight = False
         Me.cbo部門To.Location = New System.Drawing.Point(935, 419)
         Me.cbo部門To.Name = "cbo部門To"
-        Me.cbo部門To.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo部門To.Size = New System.Drawing.Size(20, 28)
         Me.cbo部門To.TabIndex = 286
         Me.cbo部門To.Visible = False
         '
@@ -792,7 +792,7 @@ Partial Class mFrmMT0902
         Me.cbo分類To.IntegralHeight = False
         Me.cbo分類To.Location = New System.Drawing.Point(911, 419)
         Me.cbo分類To.Name = "cbo分類To"
-        Me.cbo分類To.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo分類To.Size = New System.Drawing.Size(20, 28)
         Me.cbo分類To.TabIndex = 285
         Me.cbo分類To.Visible = False
         '
@@ -804,7 +804,7 @@ Partial Class mFrmMT0902
         Me.cbo大分類To.IntegralHeight = False
         Me.cbo大分類To.Location = New System.Drawing.Point(935, 394)
         Me.cbo大分類To.Name = "cbo大分類To"
-        Me.cbo大分類To.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo大分類To.Size = New System.Drawing.Size(20, 28)
         Me.cbo大分類To.TabIndex = 284
         Me.cbo大分類To.Visible = False
         '
@@ -816,7 +816,7 @@ Partial Class mFrmMT0902
         Me.cbo店舗To.IntegralHeight = False
         Me.cbo店舗To.Location = New System.Drawing.Point(911, 394)
         Me.cbo店舗To.Name = "cbo店舗To"
-        Me.cbo店舗To.Size = New System.Drawing.Size(20, C_ダミー1)
+        Me.cbo店舗To.Size = New System.Drawing.Size(20, 28)
         Me.cbo店舗To.TabIndex = 283
         Me.cbo店舗To.Visible = False
         '

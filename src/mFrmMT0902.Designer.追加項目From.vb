@@ -9,7 +9,7 @@ Partial Class mFrmMT0902
         Me.lbl棚番号NmFrom.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lbl棚番号NmFrom.Location = New System.Drawing.Point(203, 576)
         Me.lbl棚番号NmFrom.Name = "lbl棚番号NmFrom"
-        Me.lbl棚番号NmFrom.Size = New System.Drawing.Size(202, mFrmMT0902.C_ダミー1)
+        Me.lbl棚番号NmFrom.Size = New System.Drawing.Size(202, 28)
         Me.lbl棚番号NmFrom.TabIndex = 183
         Me.lbl棚番号NmFrom.Text = "test1"
         Me.lbl棚番号NmFrom.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -25,7 +25,7 @@ Partial Class mFrmMT0902
         Me.lblレジ番号NmFrom.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lblレジ番号NmFrom.Location = New System.Drawing.Point(203, 576)
         Me.lblレジ番号NmFrom.Name = "lblレジ番号NmFrom"
-        Me.lblレジ番号NmFrom.Size = New System.Drawing.Size(202, mFrmMT0902.C_ダミー1)
+        Me.lblレジ番号NmFrom.Size = New System.Drawing.Size(202, 28)
         Me.lblレジ番号NmFrom.TabIndex = 182
         Me.lblレジ番号NmFrom.Text = "test1"
         Me.lblレジ番号NmFrom.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -41,7 +41,7 @@ Partial Class mFrmMT0902
         Me.lbl酒級NmFrom.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lbl酒級NmFrom.Location = New System.Drawing.Point(203, 576)
         Me.lbl酒級NmFrom.Name = "lbl酒級NmFrom"
-        Me.lbl酒級NmFrom.Size = New System.Drawing.Size(202, mFrmMT0902.C_ダミー1)
+        Me.lbl酒級NmFrom.Size = New System.Drawing.Size(202, 28)
         Me.lbl酒級NmFrom.TabIndex = 181
         Me.lbl酒級NmFrom.Text = "test1"
         Me.lbl酒級NmFrom.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -57,7 +57,7 @@ Partial Class mFrmMT0902
         Me.lbl客層NmFrom.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lbl客層NmFrom.Location = New System.Drawing.Point(203, 576)
         Me.lbl客層NmFrom.Name = "lbl客層NmFrom"
-        Me.lbl客層NmFrom.Size = New System.Drawing.Size(202, mFrmMT0902.C_ダミー1)
+        Me.lbl客層NmFrom.Size = New System.Drawing.Size(202, 28)
         Me.lbl客層NmFrom.TabIndex = 180
         Me.lbl客層NmFrom.Text = "test1"
         Me.lbl客層NmFrom.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -73,7 +73,7 @@ Partial Class mFrmMT0902
         Me.lbl顧客NmFrom.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lbl顧客NmFrom.Location = New System.Drawing.Point(203, 576)
         Me.lbl顧客NmFrom.Name = "lbl顧客NmFrom"
-        Me.lbl顧客NmFrom.Size = New System.Drawing.Size(202, mFrmMT0902.C_ダミー1)
+        Me.lbl顧客NmFrom.Size = New System.Drawing.Size(202, 28)
         Me.lbl顧客NmFrom.TabIndex = 179
         Me.lbl顧客NmFrom.Text = "test1"
         Me.lbl顧客NmFrom.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -89,7 +89,7 @@ Partial Class mFrmMT0902
         Me.lbl担当NmFrom.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lbl担当NmFrom.Location = New System.Drawing.Point(203, 576)
         Me.lbl担当NmFrom.Name = "lbl担当NmFrom"
-        Me.lbl担当NmFrom.Size = New System.Drawing.Size(202, mFrmMT0902.C_ダミー1)
+        Me.lbl担当NmFrom.Size = New System.Drawing.Size(202, 28)
         Me.lbl担当NmFrom.TabIndex = 178
         Me.lbl担当NmFrom.Text = "test1"
         Me.lbl担当NmFrom.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -105,7 +105,7 @@ Partial Class mFrmMT0902
         Me.lbl伝票番号NmTo.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lbl伝票番号NmTo.Location = New System.Drawing.Point(738, 576)
         Me.lbl伝票番号NmTo.Name = "lbl伝票番号NmTo"
-        Me.lbl伝票番号NmTo.Size = New System.Drawing.Size(202, mFrmMT0902.C_ダミー1)
+        Me.lbl伝票番号NmTo.Size = New System.Drawing.Size(202, 28)
         Me.lbl伝票番号NmTo.TabIndex = 197
         Me.lbl伝票番号NmTo.Text = "test1"
         Me.lbl伝票番号NmTo.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -121,7 +121,7 @@ Partial Class mFrmMT0902
         Me.lbl振替区分NmTo.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lbl振替区分NmTo.Location = New System.Drawing.Point(738, 576)
         Me.lbl振替区分NmTo.Name = "lbl振替区分NmTo"
-        Me.lbl振替区分NmTo.Size = New System.Drawing.Size(202, mFrmMT0902.C_ダミー1)
+        Me.lbl振替区分NmTo.Size = New System.Drawing.Size(202, 28)
         Me.lbl振替区分NmTo.TabIndex = 196
         Me.lbl振替区分NmTo.Text = "test1"
         Me.lbl振替区分NmTo.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -137,7 +137,7 @@ Partial Class mFrmMT0902
         Me.lbl区分NmTo.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lbl区分NmTo.Location = New System.Drawing.Point(738, 576)
         Me.lbl区分NmTo.Name = "lbl区分NmTo"
-        Me.lbl区分NmTo.Size = New System.Drawing.Size(202, mFrmMT0902.C_ダミー1)
+        Me.lbl区分NmTo.Size = New System.Drawing.Size(202, 28)
         Me.lbl区分NmTo.TabIndex = 195
         Me.lbl区分NmTo.Text = "test1"
         Me.lbl区分NmTo.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -153,7 +153,7 @@ Partial Class mFrmMT0902
         Me.lbl端末番号NmTo.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lbl端末番号NmTo.Location = New System.Drawing.Point(738, 576)
         Me.lbl端末番号NmTo.Name = "lbl端末番号NmTo"
-        Me.lbl端末番号NmTo.Size = New System.Drawing.Size(202, mFrmMT0902.C_ダミー1)
+        Me.lbl端末番号NmTo.Size = New System.Drawing.Size(202, 28)
         Me.lbl端末番号NmTo.TabIndex = 194
         Me.lbl端末番号NmTo.Text = "test1"
         Me.lbl端末番号NmTo.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -169,7 +169,7 @@ Partial Class mFrmMT0902
         Me.lbl棚番号NmTo.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lbl棚番号NmTo.Location = New System.Drawing.Point(738, 576)
         Me.lbl棚番号NmTo.Name = "lbl棚番号NmTo"
-        Me.lbl棚番号NmTo.Size = New System.Drawing.Size(202, mFrmMT0902.C_ダミー1)
+        Me.lbl棚番号NmTo.Size = New System.Drawing.Size(202, 28)
         Me.lbl棚番号NmTo.TabIndex = 193
         Me.lbl棚番号NmTo.Text = "test1"
         Me.lbl棚番号NmTo.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -185,7 +185,7 @@ Partial Class mFrmMT0902
         Me.lblレジ番号NmTo.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lblレジ番号NmTo.Location = New System.Drawing.Point(738, 576)
         Me.lblレジ番号NmTo.Name = "lblレジ番号NmTo"
-        Me.lblレジ番号NmTo.Size = New System.Drawing.Size(202, mFrmMT0902.C_ダミー1)
+        Me.lblレジ番号NmTo.Size = New System.Drawing.Size(202, 28)
         Me.lblレジ番号NmTo.TabIndex = 192
         Me.lblレジ番号NmTo.Text = "test1"
         Me.lblレジ番号NmTo.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -201,7 +201,7 @@ Partial Class mFrmMT0902
         Me.lbl酒級NmTo.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lbl酒級NmTo.Location = New System.Drawing.Point(738, 576)
         Me.lbl酒級NmTo.Name = "lbl酒級NmTo"
-        Me.lbl酒級NmTo.Size = New System.Drawing.Size(202, mFrmMT0902.C_ダミー1)
+        Me.lbl酒級NmTo.Size = New System.Drawing.Size(202, 28)
         Me.lbl酒級NmTo.TabIndex = 191
         Me.lbl酒級NmTo.Text = "test1"
         Me.lbl酒級NmTo.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -217,7 +217,7 @@ Partial Class mFrmMT0902
         Me.lbl客層NmTo.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lbl客層NmTo.Location = New System.Drawing.Point(738, 576)
         Me.lbl客層NmTo.Name = "lbl客層NmTo"
-        Me.lbl客層NmTo.Size = New System.Drawing.Size(202, mFrmMT0902.C_ダミー1)
+        Me.lbl客層NmTo.Size = New System.Drawing.Size(202, 28)
         Me.lbl客層NmTo.TabIndex = 190
         Me.lbl客層NmTo.Text = "test1"
         Me.lbl客層NmTo.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -233,7 +233,7 @@ Partial Class mFrmMT0902
         Me.lbl顧客NmTo.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lbl顧客NmTo.Location = New System.Drawing.Point(738, 576)
         Me.lbl顧客NmTo.Name = "lbl顧客NmTo"
-        Me.lbl顧客NmTo.Size = New System.Drawing.Size(202, mFrmMT0902.C_ダミー1)
+        Me.lbl顧客NmTo.Size = New System.Drawing.Size(202, 28)
         Me.lbl顧客NmTo.TabIndex = 189
         Me.lbl顧客NmTo.Text = "test1"
         Me.lbl顧客NmTo.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -249,7 +249,7 @@ Partial Class mFrmMT0902
         Me.lbl担当NmTo.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lbl担当NmTo.Location = New System.Drawing.Point(738, 576)
         Me.lbl担当NmTo.Name = "lbl担当NmTo"
-        Me.lbl担当NmTo.Size = New System.Drawing.Size(202, mFrmMT0902.C_ダミー1)
+        Me.lbl担当NmTo.Size = New System.Drawing.Size(202, 28)
         Me.lbl担当NmTo.TabIndex = 188
         Me.lbl担当NmTo.Text = "test1"
         Me.lbl担当NmTo.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -262,7 +262,7 @@ Partial Class mFrmMT0902
         Me.lbl担当Note.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl担当Note.Location = New System.Drawing.Point(413, 576)
         Me.lbl担当Note.Name = "lbl担当Note"
-        Me.lbl担当Note.Size = New System.Drawing.Size(730, mFrmMT0902.C_レジ番号)
+        Me.lbl担当Note.Size = New System.Drawing.Size(730, 15)
         Me.lbl担当Note.TabIndex = 198
         Me.lbl担当Note.Text = "note"
         Me.lbl担当Note.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -275,7 +275,7 @@ Partial Class mFrmMT0902
         Me.lbl顧客Note.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl顧客Note.Location = New System.Drawing.Point(413, 576)
         Me.lbl顧客Note.Name = "lbl顧客Note"
-        Me.lbl顧客Note.Size = New System.Drawing.Size(730, mFrmMT0902.C_レジ番号)
+        Me.lbl顧客Note.Size = New System.Drawing.Size(730, 15)
         Me.lbl顧客Note.TabIndex = 199
         Me.lbl顧客Note.Text = "note"
         Me.lbl顧客Note.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -288,8 +288,8 @@ Partial Class mFrmMT0902
         Me.lbl客層Note.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl客層Note.Location = New System.Drawing.Point(413, 576)
         Me.lbl客層Note.Name = "lbl客層Note"
-        Me.lbl客層Note.Size = New System.Drawing.Size(730, mFrmMT0902.C_レジ番号)
-        Me.lbl客層Note.TabIndex = mFrmMT0902.C_ComboBoxWidth
+        Me.lbl客層Note.Size = New System.Drawing.Size(730, 15)
+        Me.lbl客層Note.TabIndex = 200
         Me.lbl客層Note.Text = "note"
         Me.lbl客層Note.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.lbl客層Note.Visible = False
@@ -301,7 +301,7 @@ Partial Class mFrmMT0902
         Me.lbl酒級Note.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl酒級Note.Location = New System.Drawing.Point(413, 576)
         Me.lbl酒級Note.Name = "lbl酒級Note"
-        Me.lbl酒級Note.Size = New System.Drawing.Size(730, mFrmMT0902.C_レジ番号)
+        Me.lbl酒級Note.Size = New System.Drawing.Size(730, 15)
         Me.lbl酒級Note.TabIndex = 201
         Me.lbl酒級Note.Text = "note"
         Me.lbl酒級Note.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -314,7 +314,7 @@ Partial Class mFrmMT0902
         Me.lblレジ番号Note.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblレジ番号Note.Location = New System.Drawing.Point(413, 576)
         Me.lblレジ番号Note.Name = "lblレジ番号Note"
-        Me.lblレジ番号Note.Size = New System.Drawing.Size(730, mFrmMT0902.C_レジ番号)
+        Me.lblレジ番号Note.Size = New System.Drawing.Size(730, 15)
         Me.lblレジ番号Note.TabIndex = 202
         Me.lblレジ番号Note.Text = "note"
         Me.lblレジ番号Note.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -327,7 +327,7 @@ Partial Class mFrmMT0902
         Me.lbl棚番号Note.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl棚番号Note.Location = New System.Drawing.Point(413, 576)
         Me.lbl棚番号Note.Name = "lbl棚番号Note"
-        Me.lbl棚番号Note.Size = New System.Drawing.Size(730, mFrmMT0902.C_レジ番号)
+        Me.lbl棚番号Note.Size = New System.Drawing.Size(730, 15)
         Me.lbl棚番号Note.TabIndex = 203
         Me.lbl棚番号Note.Text = "note"
         Me.lbl棚番号Note.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -340,7 +340,7 @@ Partial Class mFrmMT0902
         Me.lbl端末番号Note.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl端末番号Note.Location = New System.Drawing.Point(413, 576)
         Me.lbl端末番号Note.Name = "lbl端末番号Note"
-        Me.lbl端末番号Note.Size = New System.Drawing.Size(730, mFrmMT0902.C_レジ番号)
+        Me.lbl端末番号Note.Size = New System.Drawing.Size(730, 15)
         Me.lbl端末番号Note.TabIndex = 204
         Me.lbl端末番号Note.Text = "note"
         Me.lbl端末番号Note.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -353,7 +353,7 @@ Partial Class mFrmMT0902
         Me.lbl区分Note.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl区分Note.Location = New System.Drawing.Point(413, 576)
         Me.lbl区分Note.Name = "lbl区分Note"
-        Me.lbl区分Note.Size = New System.Drawing.Size(730, mFrmMT0902.C_レジ番号)
+        Me.lbl区分Note.Size = New System.Drawing.Size(730, 15)
         Me.lbl区分Note.TabIndex = 205
         Me.lbl区分Note.Text = "note"
         Me.lbl区分Note.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -366,7 +366,7 @@ Partial Class mFrmMT0902
         Me.lbl振替区分Note.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl振替区分Note.Location = New System.Drawing.Point(413, 576)
         Me.lbl振替区分Note.Name = "lbl振替区分Note"
-        Me.lbl振替区分Note.Size = New System.Drawing.Size(730, mFrmMT0902.C_レジ番号)
+        Me.lbl振替区分Note.Size = New System.Drawing.Size(730, 15)
         Me.lbl振替区分Note.TabIndex = 206
         Me.lbl振替区分Note.Text = "note"
         Me.lbl振替区分Note.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -379,7 +379,7 @@ Partial Class mFrmMT0902
         Me.lbl伝票番号Note.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl伝票番号Note.Location = New System.Drawing.Point(413, 576)
         Me.lbl伝票番号Note.Name = "lbl伝票番号Note"
-        Me.lbl伝票番号Note.Size = New System.Drawing.Size(730, mFrmMT0902.C_レジ番号)
+        Me.lbl伝票番号Note.Size = New System.Drawing.Size(730, 15)
         Me.lbl伝票番号Note.TabIndex = 207
         Me.lbl伝票番号Note.Text = "note"
         Me.lbl伝票番号Note.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -391,9 +391,9 @@ Partial Class mFrmMT0902
         Me.lbl特売.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lbl特売.Enabled = False
         Me.lbl特売.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl特売.Location = New System.Drawing.Point(C_顧客, 578)
+        Me.lbl特売.Location = New System.Drawing.Point(12, 578)
         Me.lbl特売.Name = "lbl特売"
-        Me.lbl特売.Size = New System.Drawing.Size(150, mFrmMT0902.C_ダミー1)
+        Me.lbl特売.Size = New System.Drawing.Size(150, 28)
         Me.lbl特売.TabIndex = 208
         Me.lbl特売.Text = "商品:"
         Me.lbl特売.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -405,9 +405,9 @@ Partial Class mFrmMT0902
         Me.lbl委託.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lbl委託.Enabled = False
         Me.lbl委託.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl委託.Location = New System.Drawing.Point(C_顧客, 578)
+        Me.lbl委託.Location = New System.Drawing.Point(12, 578)
         Me.lbl委託.Name = "lbl委託"
-        Me.lbl委託.Size = New System.Drawing.Size(150, mFrmMT0902.C_ダミー1)
+        Me.lbl委託.Size = New System.Drawing.Size(150, 28)
         Me.lbl委託.TabIndex = 209
         Me.lbl委託.Text = "商品:"
         Me.lbl委託.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -419,9 +419,9 @@ Partial Class mFrmMT0902
         Me.lbl移動先店舗.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lbl移動先店舗.Enabled = False
         Me.lbl移動先店舗.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl移動先店舗.Location = New System.Drawing.Point(C_発注日付, 578)
+        Me.lbl移動先店舗.Location = New System.Drawing.Point(27, 578)
         Me.lbl移動先店舗.Name = "lbl移動先店舗"
-        Me.lbl移動先店舗.Size = New System.Drawing.Size(150, mFrmMT0902.C_ダミー1)
+        Me.lbl移動先店舗.Size = New System.Drawing.Size(150, 28)
         Me.lbl移動先店舗.TabIndex = 210
         Me.lbl移動先店舗.Text = "商品:"
         Me.lbl移動先店舗.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -433,9 +433,9 @@ Partial Class mFrmMT0902
         Me.lbl年月.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lbl年月.Enabled = False
         Me.lbl年月.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl年月.Location = New System.Drawing.Point(C_発注日付, 578)
+        Me.lbl年月.Location = New System.Drawing.Point(27, 578)
         Me.lbl年月.Name = "lbl年月"
-        Me.lbl年月.Size = New System.Drawing.Size(150, mFrmMT0902.C_ダミー1)
+        Me.lbl年月.Size = New System.Drawing.Size(150, 28)
         Me.lbl年月.TabIndex = 211
         Me.lbl年月.Text = "商品:"
         Me.lbl年月.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -447,9 +447,9 @@ Partial Class mFrmMT0902
         Me.lbl伝票日付.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lbl伝票日付.Enabled = False
         Me.lbl伝票日付.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl伝票日付.Location = New System.Drawing.Point(C_発注日付, 578)
+        Me.lbl伝票日付.Location = New System.Drawing.Point(27, 578)
         Me.lbl伝票日付.Name = "lbl伝票日付"
-        Me.lbl伝票日付.Size = New System.Drawing.Size(150, mFrmMT0902.C_ダミー1)
+        Me.lbl伝票日付.Size = New System.Drawing.Size(150, 28)
         Me.lbl伝票日付.TabIndex = 212
         Me.lbl伝票日付.Text = "商品:"
         Me.lbl伝票日付.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -461,9 +461,9 @@ Partial Class mFrmMT0902
         Me.lbl入荷日付.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lbl入荷日付.Enabled = False
         Me.lbl入荷日付.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl入荷日付.Location = New System.Drawing.Point(C_発注日付, 578)
+        Me.lbl入荷日付.Location = New System.Drawing.Point(27, 578)
         Me.lbl入荷日付.Name = "lbl入荷日付"
-        Me.lbl入荷日付.Size = New System.Drawing.Size(150, mFrmMT0902.C_ダミー1)
+        Me.lbl入荷日付.Size = New System.Drawing.Size(150, 28)
         Me.lbl入荷日付.TabIndex = 212
         Me.lbl入荷日付.Text = "伝票日付:"
         Me.lbl入荷日付.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -475,9 +475,9 @@ Partial Class mFrmMT0902
         Me.lbl発注日付.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lbl発注日付.Enabled = False
         Me.lbl発注日付.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl発注日付.Location = New System.Drawing.Point(C_発注日付, 578)
+        Me.lbl発注日付.Location = New System.Drawing.Point(27, 578)
         Me.lbl発注日付.Name = "lbl発注日付"
-        Me.lbl発注日付.Size = New System.Drawing.Size(150, mFrmMT0902.C_ダミー1)
+        Me.lbl発注日付.Size = New System.Drawing.Size(150, 28)
         Me.lbl発注日付.TabIndex = 212
         Me.lbl発注日付.Text = "入荷日付:"
         Me.lbl発注日付.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -489,9 +489,9 @@ Partial Class mFrmMT0902
         Me.lblダミー1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lblダミー1.Enabled = False
         Me.lblダミー1.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lblダミー1.Location = New System.Drawing.Point(C_発注日付, 578)
+        Me.lblダミー1.Location = New System.Drawing.Point(27, 578)
         Me.lblダミー1.Name = "lblダミー1"
-        Me.lblダミー1.Size = New System.Drawing.Size(150, mFrmMT0902.C_ダミー1)
+        Me.lblダミー1.Size = New System.Drawing.Size(150, 28)
         Me.lblダミー1.TabIndex = 212
         Me.lblダミー1.Text = "発注日付:"
         Me.lblダミー1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -503,9 +503,9 @@ Partial Class mFrmMT0902
         Me.lblダミー2.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lblダミー2.Enabled = False
         Me.lblダミー2.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lblダミー2.Location = New System.Drawing.Point(C_発注日付, 578)
+        Me.lblダミー2.Location = New System.Drawing.Point(27, 578)
         Me.lblダミー2.Name = "lblダミー2"
-        Me.lblダミー2.Size = New System.Drawing.Size(150, mFrmMT0902.C_ダミー1)
+        Me.lblダミー2.Size = New System.Drawing.Size(150, 28)
         Me.lblダミー2.TabIndex = 212
         Me.lblダミー2.Text = "ダミー1:"
         Me.lblダミー2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -517,9 +517,9 @@ Partial Class mFrmMT0902
         Me.lblダミー3.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lblダミー3.Enabled = False
         Me.lblダミー3.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lblダミー3.Location = New System.Drawing.Point(C_発注日付, 578)
+        Me.lblダミー3.Location = New System.Drawing.Point(27, 578)
         Me.lblダミー3.Name = "lblダミー3"
-        Me.lblダミー3.Size = New System.Drawing.Size(150, mFrmMT0902.C_ダミー1)
+        Me.lblダミー3.Size = New System.Drawing.Size(150, 28)
         Me.lblダミー3.TabIndex = 212
         Me.lblダミー3.Text = "ダミー2:"
         Me.lblダミー3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -530,7 +530,7 @@ Partial Class mFrmMT0902
         Me.txt特売From.Enabled = False
         Me.txt特売From.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txt特売From.ImeMode = System.Windows.Forms.ImeMode.Off
-        Me.txt特売From.Location = New System.Drawing.Point(171, C_Left_F)
+        Me.txt特売From.Location = New System.Drawing.Point(171, 570)
         Me.txt特売From.MaxLength = 1
         Me.txt特売From.Name = "txt特売From"
         Me.txt特売From.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.半角英数字
@@ -548,7 +548,7 @@ Partial Class mFrmMT0902
         Me.txt特売From.NnsOnlyChar = ""
         Me.txt特売From.NnsSelAll = True
         Me.txt特売From.Nnsﾏｲﾅｽ = False
-        Me.txt特売From.Size = New System.Drawing.Size(183, mFrmMT0902.C_ダミー1)
+        Me.txt特売From.Size = New System.Drawing.Size(183, 28)
         Me.txt特売From.TabIndex = 213
         Me.txt特売From.Tag = "41"
         Me.txt特売From.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
@@ -577,7 +577,7 @@ Partial Class mFrmMT0902
         Me.txt委託From.NnsOnlyChar = "0,1"
         Me.txt委託From.NnsSelAll = True
         Me.txt委託From.Nnsﾏｲﾅｽ = False
-        Me.txt委託From.Size = New System.Drawing.Size(183, mFrmMT0902.C_ダミー1)
+        Me.txt委託From.Size = New System.Drawing.Size(183, 28)
         Me.txt委託From.TabIndex = 214
         Me.txt委託From.Tag = "43"
         Me.txt委託From.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
@@ -606,7 +606,7 @@ Partial Class mFrmMT0902
         Me.txt移動先店舗From.NnsOnlyChar = ""
         Me.txt移動先店舗From.NnsSelAll = True
         Me.txt移動先店舗From.Nnsﾏｲﾅｽ = False
-        Me.txt移動先店舗From.Size = New System.Drawing.Size(183, mFrmMT0902.C_ダミー1)
+        Me.txt移動先店舗From.Size = New System.Drawing.Size(183, 28)
         Me.txt移動先店舗From.TabIndex = 215
         Me.txt移動先店舗From.Tag = "45"
         Me.txt移動先店舗From.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
@@ -635,7 +635,7 @@ Partial Class mFrmMT0902
         Me.txt年月From.NnsOnlyChar = ""
         Me.txt年月From.NnsSelAll = True
         Me.txt年月From.Nnsﾏｲﾅｽ = False
-        Me.txt年月From.Size = New System.Drawing.Size(183, mFrmMT0902.C_ダミー1)
+        Me.txt年月From.Size = New System.Drawing.Size(183, 28)
         Me.txt年月From.TabIndex = 216
         Me.txt年月From.Tag = "47"
         Me.txt年月From.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
@@ -664,7 +664,7 @@ Partial Class mFrmMT0902
         Me.txt伝票日付From.NnsOnlyChar = ""
         Me.txt伝票日付From.NnsSelAll = True
         Me.txt伝票日付From.Nnsﾏｲﾅｽ = False
-        Me.txt伝票日付From.Size = New System.Drawing.Size(183, mFrmMT0902.C_ダミー1)
+        Me.txt伝票日付From.Size = New System.Drawing.Size(183, 28)
         Me.txt伝票日付From.TabIndex = 217
         Me.txt伝票日付From.Tag = "49"
         Me.txt伝票日付From.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -693,7 +693,7 @@ Partial Class mFrmMT0902
         Me.txt入荷日付From.NnsOnlyChar = ""
         Me.txt入荷日付From.NnsSelAll = True
         Me.txt入荷日付From.Nnsﾏｲﾅｽ = False
-        Me.txt入荷日付From.Size = New System.Drawing.Size(183, mFrmMT0902.C_ダミー1)
+        Me.txt入荷日付From.Size = New System.Drawing.Size(183, 28)
         Me.txt入荷日付From.TabIndex = 217
         Me.txt入荷日付From.Tag = "51"
         Me.txt入荷日付From.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -722,7 +722,7 @@ Partial Class mFrmMT0902
         Me.txt発注日付From.NnsOnlyChar = ""
         Me.txt発注日付From.NnsSelAll = True
         Me.txt発注日付From.Nnsﾏｲﾅｽ = False
-        Me.txt発注日付From.Size = New System.Drawing.Size(183, mFrmMT0902.C_ダミー1)
+        Me.txt発注日付From.Size = New System.Drawing.Size(183, 28)
         Me.txt発注日付From.TabIndex = 217
         Me.txt発注日付From.Tag = "53"
         Me.txt発注日付From.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -751,7 +751,7 @@ Partial Class mFrmMT0902
         Me.txtダミー1From.NnsOnlyChar = ""
         Me.txtダミー1From.NnsSelAll = True
         Me.txtダミー1From.Nnsﾏｲﾅｽ = False
-        Me.txtダミー1From.Size = New System.Drawing.Size(183, mFrmMT0902.C_ダミー1)
+        Me.txtダミー1From.Size = New System.Drawing.Size(183, 28)
         Me.txtダミー1From.TabIndex = 217
         Me.txtダミー1From.Tag = "55"
         Me.txtダミー1From.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
@@ -780,7 +780,7 @@ Partial Class mFrmMT0902
         Me.txtダミー2From.NnsOnlyChar = ""
         Me.txtダミー2From.NnsSelAll = True
         Me.txtダミー2From.Nnsﾏｲﾅｽ = False
-        Me.txtダミー2From.Size = New System.Drawing.Size(183, mFrmMT0902.C_ダミー1)
+        Me.txtダミー2From.Size = New System.Drawing.Size(183, 28)
         Me.txtダミー2From.TabIndex = 217
         Me.txtダミー2From.Tag = "57"
         Me.txtダミー2From.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
@@ -809,7 +809,7 @@ Partial Class mFrmMT0902
         Me.txtダミー3From.NnsOnlyChar = ""
         Me.txtダミー3From.NnsSelAll = True
         Me.txtダミー3From.Nnsﾏｲﾅｽ = False
-        Me.txtダミー3From.Size = New System.Drawing.Size(183, mFrmMT0902.C_ダミー1)
+        Me.txtダミー3From.Size = New System.Drawing.Size(183, 28)
         Me.txtダミー3From.TabIndex = 217
         Me.txtダミー3From.Tag = "59"
         Me.txtダミー3From.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
@@ -821,9 +821,9 @@ Partial Class mFrmMT0902
         Me.lbl特売から.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lbl特売から.Enabled = False
         Me.lbl特売から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lbl特売から.Location = New System.Drawing.Point(394, C_Left_F)
+        Me.lbl特売から.Location = New System.Drawing.Point(394, 570)
         Me.lbl特売から.Name = "lbl特売から"
-        Me.lbl特売から.Size = New System.Drawing.Size(mFrmMT0902.C_ダミー3, mFrmMT0902.C_ダミー1)
+        Me.lbl特売から.Size = New System.Drawing.Size(30, 28)
         Me.lbl特売から.TabIndex = 218
         Me.lbl特売から.Text = "～"
         Me.lbl特売から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -837,7 +837,7 @@ Partial Class mFrmMT0902
         Me.lbl年月から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl年月から.Location = New System.Drawing.Point(394, 572)
         Me.lbl年月から.Name = "lbl年月から"
-        Me.lbl年月から.Size = New System.Drawing.Size(mFrmMT0902.C_ダミー3, mFrmMT0902.C_ダミー1)
+        Me.lbl年月から.Size = New System.Drawing.Size(30, 28)
         Me.lbl年月から.TabIndex = 219
         Me.lbl年月から.Text = "～"
         Me.lbl年月から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -851,7 +851,7 @@ Partial Class mFrmMT0902
         Me.lbl委託から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl委託から.Location = New System.Drawing.Point(394, 569)
         Me.lbl委託から.Name = "lbl委託から"
-        Me.lbl委託から.Size = New System.Drawing.Size(mFrmMT0902.C_ダミー3, mFrmMT0902.C_ダミー1)
+        Me.lbl委託から.Size = New System.Drawing.Size(30, 28)
         Me.lbl委託から.TabIndex = 220
         Me.lbl委託から.Text = "～"
         Me.lbl委託から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -865,7 +865,7 @@ Partial Class mFrmMT0902
         Me.lbl移動先店舗から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl移動先店舗から.Location = New System.Drawing.Point(394, 569)
         Me.lbl移動先店舗から.Name = "lbl移動先店舗から"
-        Me.lbl移動先店舗から.Size = New System.Drawing.Size(mFrmMT0902.C_ダミー3, mFrmMT0902.C_ダミー1)
+        Me.lbl移動先店舗から.Size = New System.Drawing.Size(30, 28)
         Me.lbl移動先店舗から.TabIndex = 221
         Me.lbl移動先店舗から.Text = "～"
         Me.lbl移動先店舗から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
