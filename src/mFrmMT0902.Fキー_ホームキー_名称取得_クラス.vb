@@ -86,7 +86,7 @@ Partial Public Class mFrmMT0902
                 If mdecRec_Cnt > 0 Then                         'すでにデータが存在している
                     ' Refresh paints the message before the modal preview takes over. A second
                     ' message replaces it once the preview closes.
-                    If gobjCommDB.FncGET_MSG(C_年月, C_年月) = True Then
+                    If gobjCommDB.FncGET_MSG(24, 24) = True Then
                         Me.CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1
                     End If
                     Me.CntFP.cntsubFP_Disp(5)
@@ -96,7 +96,7 @@ Partial Public Class mFrmMT0902
                     Call mFrmRptPrint.ShowDialog()                  'プレビュー表示実行
                     mFrmRptPrint.Dispose()
 
-                    If gobjCommDB.FncGET_MSG(C_伝票日付, C_伝票日付) = True Then
+                    If gobjCommDB.FncGET_MSG(25, 25) = True Then
                         Me.CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1
                     End If
                     Me.CntFP.cntsubFP_Disp(5)
@@ -124,7 +124,7 @@ Partial Public Class mFrmMT0902
 
                 Call subSearch_Syori()                          'データ検索処理
                 If mdecRec_Cnt > 0 Then                         'すでにデータが存在している
-                    If gobjCommDB.FncGET_MSG(C_ダミー1, C_ダミー1) = True Then
+                    If gobjCommDB.FncGET_MSG(28, 28) = True Then
                         Me.CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1
                     End If
 
@@ -221,7 +221,7 @@ Partial Public Class mFrmMT0902
                 ' For these masters the list is narrowed to one store. It opens only when the
                 ' store item is in use and names exactly one store; otherwise intChk stays 0 and
                 ' no dialog is shown. CLng needs the store boxes to hold a number.
-                If intHome = 4 Or intHome = C_商品 Or intHome = C_区分 Or intHome = 20 Or intHome = C_ダミー1 Then
+                If intHome = 4 Or intHome = 10 Or intHome = 18 Or intHome = 20 Or intHome = 28 Then
                     If gudt項目Data(C_店舗).mintFlag = 1 Then
                         If gudt項目Data(C_店舗).mintToTxtFlag = 1 Then
                             If txt店舗From.Text = txt店舗To.Text Then

@@ -58,7 +58,7 @@ Partial Public Class mFrmMT0902
         With cboクラスFrom
             .SetBounds(C_ComboBoxX_From, gudt項目Data(C_クラス).mintPosY + C_CalendarY_Space,
                         C_ComboBoxWidth, C_ComboBoxHeight)
-            .MaxDropDownItems = C_商品
+            .MaxDropDownItems = 10
         End With
 
     End Sub
@@ -72,7 +72,7 @@ Partial Public Class mFrmMT0902
         With cboクラスTo
             .SetBounds(C_ComboBoxX_To, gudt項目Data(C_クラス).mintPosY + C_CalendarY_Space,
                        C_ComboBoxWidth, C_ComboBoxHeight)
-            .MaxDropDownItems = C_商品
+            .MaxDropDownItems = 10
         End With
     End Sub
 
@@ -924,7 +924,7 @@ NO_CHECK:
         With cboメーカーFrom
             .SetBounds(C_ComboBoxX_From, gudt項目Data(C_メーカー).mintPosY + C_CalendarY_Space,
                         C_ComboBoxWidth, C_ComboBoxHeight)
-            .MaxDropDownItems = C_商品
+            .MaxDropDownItems = 10
         End With
     End Sub
 

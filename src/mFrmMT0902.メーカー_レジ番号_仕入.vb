@@ -14,7 +14,7 @@ Partial Public Class mFrmMT0902
         ' While the list is open, the combo is widened to C_ComboBoxWidth at the To column. Its
         ' top is set 6 pixels below this item's row position.
         Call cboメーカーTo.SetBounds(C_ComboBoxX_To, gudt項目Data(C_メーカー).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
-        cboメーカーTo.MaxDropDownItems = C_商品
+        cboメーカーTo.MaxDropDownItems = 10
     End Sub
     ''' <summary>
     ''' メーカーFrom ドロップダウンクローズ時の処理
@@ -295,15 +295,15 @@ NO_CHECK:
     ''' </summary>
     Private Sub cboレジ番号From_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboレジ番号From.DropDown
         Call cboレジ番号From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_レジ番号).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
-        ' C_商品 sets how many items the open list shows at once.
-        cboレジ番号From.MaxDropDownItems = C_商品
+        ' MaxDropDownItems sets how many items the open list shows at once.
+        cboレジ番号From.MaxDropDownItems = 10
     End Sub
     ''' <summary>
     ''' DropDownイベント（共通コンボボックス処理）
     ''' </summary>
     Private Sub cboレジ番号To_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboレジ番号To.DropDown
         Call cboレジ番号To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_レジ番号).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
-        cboレジ番号To.MaxDropDownItems = C_商品
+        cboレジ番号To.MaxDropDownItems = 10
     End Sub
     ''' <summary>初期値に戻す()
     ''' DropDownClosedイベント
@@ -504,14 +504,14 @@ NO_CHECK:
     ''' </summary>
     Private Sub cbo仕入From_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo仕入From.DropDown
         Call cbo仕入From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_仕入).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
-        cbo仕入From.MaxDropDownItems = C_商品
+        cbo仕入From.MaxDropDownItems = 10
     End Sub
     ''' <summary>
     ''' DropDownイベント（共通コンボボックス処理）
     ''' </summary>
     Private Sub cbo仕入To_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo仕入To.DropDown
         Call cbo仕入To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_仕入).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
-        cbo仕入To.MaxDropDownItems = C_商品
+        cbo仕入To.MaxDropDownItems = 10
     End Sub
     ''' <summary>初期値に戻す()
     ''' DropDownClosedイベント

@@ -450,14 +450,14 @@ NO_CHECK:
     Private Sub cbo分類From_DropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbo分類From.DropDown
         '"分類NO"のドロップ項目のサイズを決める
         Me.cbo分類From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_分類).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
-        ' C_商品 is used here as the number of visible dropdown rows, 10.
-        Me.cbo分類From.MaxDropDownItems = C_商品
+        ' The open list shows 10 rows at once.
+        Me.cbo分類From.MaxDropDownItems = 10
     End Sub
 
     Private Sub cbo分類To_DropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbo分類To.DropDown
         '"分類NO"のドロップ項目のサイズを決める
         Me.cbo分類To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_分類).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
-        Me.cbo分類To.MaxDropDownItems = C_商品
+        Me.cbo分類To.MaxDropDownItems = 10
     End Sub
 
 

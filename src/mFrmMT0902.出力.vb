@@ -42,7 +42,7 @@ Partial Public Class mFrmMT0902
             Case 0                  '正常終了
                 '
                 With gobjCommDB
-                    If .FncGET_MSG(C_ダミー2, C_ダミー2) = True Then
+                    If .FncGET_MSG(29, 29) = True Then
                         CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
                 End With
@@ -51,7 +51,7 @@ Partial Public Class mFrmMT0902
             Case 1                  '書き出すデータがありません
                 '
                 With gobjCommDB
-                    If .FncGET_MSG(C_特売, C_特売) = True Then
+                    If .FncGET_MSG(21, 21) = True Then
                         CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
                 End With
@@ -60,7 +60,7 @@ Partial Public Class mFrmMT0902
             Case 2                  'キャンセル
                 '
                 With gobjCommDB
-                    If .FncGET_MSG(C_移動先店舗, C_移動先店舗) = True Then
+                    If .FncGET_MSG(23, 23) = True Then
                         CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
                 End With
@@ -149,9 +149,9 @@ Partial Public Class mFrmMT0902
         '
         For i = 0 To gDBTableT.Rows.Count - 1
             hit行 = gDBTableT.Rows(i)
-            ' Only rows whose KUBN equals C_ダミー3 (30) are kept. A DBNull or non-numeric KUBN
+            ' Only rows whose KUBN equals 30 are kept. A DBNull or non-numeric KUBN
             ' throws here instead of being skipped.
-            If CType(hit行("KUBN"), Integer) = C_ダミー3 Then
+            If CType(hit行("KUBN"), Integer) = 30 Then
                 outTbl_Tanto.ImportRow(hit行)
             End If
         Next
@@ -174,11 +174,11 @@ Partial Public Class mFrmMT0902
         Refresh()
         '
         If mdecRec_Cnt_T >= 0 Then
-            ' At zero rows, message 15 (C_レジ番号) is shown and focus returns to mTxtBox. mTxtBox
+            ' At zero rows, message 15 is shown and focus returns to mTxtBox. mTxtBox
             ' must already be set, or Focus throws.
             If mdecRec_Cnt_T = 0 Then
                 With gobjCommDB
-                    If .FncGET_MSG(C_レジ番号, C_レジ番号) = True Then
+                    If .FncGET_MSG(15, 15) = True Then
                         'データが存在しません。
                         MsgBox(.mstrMsg_1)
                     End If
@@ -331,8 +331,8 @@ Partial Public Class mFrmMT0902
         Dim intRtn As Integer
         '
         With gobjCommDB
-            ' Message 26 (C_入荷日付) is shown before the save dialog opens.
-            If .FncGET_MSG(C_入荷日付, C_入荷日付) = True Then
+            ' Message 26 is shown before the save dialog opens.
+            If .FncGET_MSG(26, 26) = True Then
                 CntFP.mcntFPstrMsg = .mstrMsg_1
             End If
         End With
@@ -365,7 +365,7 @@ Partial Public Class mFrmMT0902
                         With gobjCommDB
                             ' The success message and the stored last path follow only when every
                             ' line was written. A failed write leaves the previous path in place.
-                            If .FncGET_MSG(C_発注日付, C_発注日付) = True Then
+                            If .FncGET_MSG(27, 27) = True Then
                                 CntFP.mcntFPstrMsg = .mstrMsg_1
                             End If
                         End With
@@ -378,15 +378,15 @@ Partial Public Class mFrmMT0902
                 '
             Case 1 '書き出せるデータがない
                 With gobjCommDB
-                    If .FncGET_MSG(C_特売, C_特売) = True Then
+                    If .FncGET_MSG(21, 21) = True Then
                         CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
                 End With
                 CntFP.cntsubFP_Disp(5)
             Case 2 'キャンセルされた
                 With gobjCommDB
-                    ' Cancel shows message 22 (C_委託) here.
-                    If .FncGET_MSG(C_委託, C_委託) = True Then
+                    ' Cancel shows message 22 here.
+                    If .FncGET_MSG(22, 22) = True Then
                         CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
                 End With

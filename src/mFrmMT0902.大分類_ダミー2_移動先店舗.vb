@@ -176,11 +176,11 @@ ProcEnd:
         ' The picker is widened to full size only while its list is open. It sits 6 pixels below
         ' the item's row.
         cbo大分類From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_大分).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
-        cbo大分類From.MaxDropDownItems = C_商品
+        cbo大分類From.MaxDropDownItems = 10
     End Sub
     Private Sub cbo大分類To_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo大分類To.DropDown
         cbo大分類To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_大分).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
-        cbo大分類To.MaxDropDownItems = C_商品
+        cbo大分類To.MaxDropDownItems = 10
     End Sub
     Private Sub cbo大分類From_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo大分類From.DropDownClosed
         ' Shrinks back to a 20x20 button beside the text box once the list closes.
@@ -431,11 +431,11 @@ ProcEnd:
 
     Private Sub cbo移動先店舗From_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo移動先店舗From.DropDown
         cbo移動先店舗From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_移動先店舗).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
-        cbo移動先店舗From.MaxDropDownItems = C_商品
+        cbo移動先店舗From.MaxDropDownItems = 10
     End Sub
     Private Sub cbo移動先店舗To_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo移動先店舗To.DropDown
         cbo移動先店舗To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_移動先店舗).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
-        cbo移動先店舗To.MaxDropDownItems = C_商品
+        cbo移動先店舗To.MaxDropDownItems = 10
     End Sub
     Private Sub cbo移動先店舗From_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo移動先店舗From.DropDownClosed
         cbo移動先店舗From.SetBounds(C_ComboBoxX_From_Min, gudt項目Data(C_移動先店舗).mintPosY + C_CalendarY_Space, C_ComboBoxWidth_Min, C_ComboBoxHeight)

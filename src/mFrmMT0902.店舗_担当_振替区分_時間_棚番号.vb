@@ -124,13 +124,13 @@ Err_Renamed:
         ' closed it shrinks back to a 20-pixel button at 555 to 575, and the right edges differ by
         ' only 2.
         cbo店舗From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_店舗).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
-        cbo店舗From.MaxDropDownItems = C_商品
+        cbo店舗From.MaxDropDownItems = 10
     End Sub
 
     Private Sub cbo店舗To_DropDown(sender As Object, e As System.EventArgs) Handles cbo店舗To.DropDown
         ' The To combo spans 608 to 808 while open and 790 to 810 once closed.
         cbo店舗To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_店舗).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
-        cbo店舗To.MaxDropDownItems = C_商品
+        cbo店舗To.MaxDropDownItems = 10
     End Sub
 
     Private Sub cbo店舗From_DropDownClosed(sender As Object, e As System.EventArgs) Handles cbo店舗From.DropDownClosed
@@ -325,12 +325,12 @@ Err_Renamed:
 
     Private Sub cbo担当From_DropDown(sender As Object, e As System.EventArgs) Handles cbo担当From.DropDown
         cbo担当From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_担当).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
-        cbo担当From.MaxDropDownItems = C_商品
+        cbo担当From.MaxDropDownItems = 10
     End Sub
 
     Private Sub cbo担当To_DropDown(sender As Object, e As System.EventArgs) Handles cbo担当To.DropDown
         cbo担当To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_担当).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
-        cbo担当To.MaxDropDownItems = C_商品
+        cbo担当To.MaxDropDownItems = 10
     End Sub
 
     Private Sub cbo担当From_DropDownClosed(sender As Object, e As System.EventArgs) Handles cbo担当From.DropDownClosed

@@ -175,13 +175,13 @@ Partial Public Class mFrmMT0902
         'コンボの位置をずらす
         cbo特売From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_特売).mintPosY + _
                         C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
-        cbo特売From.MaxDropDownItems = C_商品
+        cbo特売From.MaxDropDownItems = 10
     End Sub
     Private Sub cbo特売To_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo特売To.DropDown
         'コンボの位置をずらす
         cbo特売To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_特売).mintPosY + _
                         C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
-        cbo特売To.MaxDropDownItems = C_商品
+        cbo特売To.MaxDropDownItems = 10
     End Sub
 
     '+----------------------------------------------------------------------

@@ -148,9 +148,9 @@ Partial Public Class mFrmMT0902
       CntFP.mcntFPcolBColor(F設定) = Color.LightGray
       CntFP.mcntFPcolFColor(F設定) = Color.Black
 
-      ' Only keys 1 to C_年月 are saved. subFkey_Function restores only this range, so a flag set
+      ' Only keys 1 to 24 are saved. subFkey_Function restores only this range, so a flag set
       ' above it is not put back.
-      For intI = 1 To C_年月
+      For intI = 1 To 24
          Fkey(intI) = CntFP.mcntFPintF_FUNC(intI)
       Next intI
 
@@ -178,7 +178,7 @@ Partial Public Class mFrmMT0902
 
       Dim intI As Integer
 
-      For intI = 1 To C_年月
+      For intI = 1 To 24
          ' This puts back the enabled state saved in Fkey at start-up, undoing any change made to
          ' the function-key row since then.
          CntFP.mcntFPintF_FUNC(intI) = Fkey(intI)
@@ -253,7 +253,7 @@ Partial Public Class mFrmMT0902
 
       Dim strData() As String
 
-      gudt項目Data(0).mintHome = C_酒級
+      gudt項目Data(0).mintHome = 14
 
       ' Split keeps the text before the first comma at index 0, which is never read, so fields
       ' start at index 1. A line with too few fields, or a non-numeric value where CInt or CLng is
@@ -386,27 +386,27 @@ Partial Public Class mFrmMT0902
       gudt帳票ヘッダー項目Data(i).mstrHeaderNm7 = strData(7)
       gudt帳票ヘッダー項目Data(i).mstrHeaderNm8 = strData(8)
       gudt帳票ヘッダー項目Data(i).mstrHeaderNm9 = strData(9)
-      gudt帳票ヘッダー項目Data(i).mstrHeaderNm10 = strData(C_商品)
-      gudt帳票ヘッダー項目Data(i).mstrHeaderNm11 = strData(C_担当)
-      gudt帳票ヘッダー項目Data(i).mstrHeaderNm12 = strData(C_顧客)
+      gudt帳票ヘッダー項目Data(i).mstrHeaderNm10 = strData(10)
+      gudt帳票ヘッダー項目Data(i).mstrHeaderNm11 = strData(11)
+      gudt帳票ヘッダー項目Data(i).mstrHeaderNm12 = strData(12)
       gudt帳票ヘッダー項目Data(i).mstrHeaderNm13 = strData(13)
-      gudt帳票ヘッダー項目Data(i).mstrHeaderNm14 = strData(C_酒級)
-      gudt帳票ヘッダー項目Data(i).mstrHeaderNm15 = strData(C_レジ番号)
+      gudt帳票ヘッダー項目Data(i).mstrHeaderNm14 = strData(14)
+      gudt帳票ヘッダー項目Data(i).mstrHeaderNm15 = strData(15)
       gudt帳票ヘッダー項目Data(i).mstrHeaderNm16 = strData(16)
       gudt帳票ヘッダー項目Data(i).mstrHeaderNm17 = strData(17)
-      gudt帳票ヘッダー項目Data(i).mstrHeaderNm18 = strData(C_区分)
-      gudt帳票ヘッダー項目Data(i).mstrHeaderNm19 = strData(C_振替区分)
+      gudt帳票ヘッダー項目Data(i).mstrHeaderNm18 = strData(18)
+      gudt帳票ヘッダー項目Data(i).mstrHeaderNm19 = strData(19)
       gudt帳票ヘッダー項目Data(i).mstrHeaderNm20 = strData(20)
-      gudt帳票ヘッダー項目Data(i).mstrHeaderNm21 = strData(C_特売)
-      gudt帳票ヘッダー項目Data(i).mstrHeaderNm22 = strData(C_委託)
-      gudt帳票ヘッダー項目Data(i).mstrHeaderNm23 = strData(C_移動先店舗)
-      gudt帳票ヘッダー項目Data(i).mstrHeaderNm24 = strData(C_年月)
-      gudt帳票ヘッダー項目Data(i).mstrHeaderNm25 = strData(C_伝票日付)
-      gudt帳票ヘッダー項目Data(i).mstrHeaderNm26 = strData(C_入荷日付)
-      gudt帳票ヘッダー項目Data(i).mstrHeaderNm27 = strData(C_発注日付)
-      gudt帳票ヘッダー項目Data(i).mstrHeaderNm28 = strData(C_ダミー1)
-      gudt帳票ヘッダー項目Data(i).mstrHeaderNm29 = strData(C_ダミー2)
-      gudt帳票ヘッダー項目Data(i).mstrHeaderNm30 = strData(C_ダミー3)
+      gudt帳票ヘッダー項目Data(i).mstrHeaderNm21 = strData(21)
+      gudt帳票ヘッダー項目Data(i).mstrHeaderNm22 = strData(22)
+      gudt帳票ヘッダー項目Data(i).mstrHeaderNm23 = strData(23)
+      gudt帳票ヘッダー項目Data(i).mstrHeaderNm24 = strData(24)
+      gudt帳票ヘッダー項目Data(i).mstrHeaderNm25 = strData(25)
+      gudt帳票ヘッダー項目Data(i).mstrHeaderNm26 = strData(26)
+      gudt帳票ヘッダー項目Data(i).mstrHeaderNm27 = strData(27)
+      gudt帳票ヘッダー項目Data(i).mstrHeaderNm28 = strData(28)
+      gudt帳票ヘッダー項目Data(i).mstrHeaderNm29 = strData(29)
+      gudt帳票ヘッダー項目Data(i).mstrHeaderNm30 = strData(30)
 
    End Sub
 
@@ -431,17 +431,17 @@ Partial Public Class mFrmMT0902
       gudtラジオボタン項目Data(intI).mstrRbnNm2 = strData(8)
 
       gudtラジオボタン項目Data(intI).mintRbnFlag3 = CInt(strData(9))
-      gudtラジオボタン項目Data(intI).mstrSumNm3 = strData(C_商品)
-      gudtラジオボタン項目Data(intI).mstrRbnNm3 = strData(C_担当)
+      gudtラジオボタン項目Data(intI).mstrSumNm3 = strData(10)
+      gudtラジオボタン項目Data(intI).mstrRbnNm3 = strData(11)
 
-      gudtラジオボタン項目Data(intI).mintRbnFlag4 = CInt(strData(C_顧客))
+      gudtラジオボタン項目Data(intI).mintRbnFlag4 = CInt(strData(12))
       gudtラジオボタン項目Data(intI).mstrSumNm4 = strData(13)
-      gudtラジオボタン項目Data(intI).mstrRbnNm4 = strData(C_酒級)
+      gudtラジオボタン項目Data(intI).mstrRbnNm4 = strData(14)
 
-      gudtラジオボタン項目Data(intI).mintLocationX = CInt(strData(C_レジ番号))
+      gudtラジオボタン項目Data(intI).mintLocationX = CInt(strData(15))
       gudtラジオボタン項目Data(intI).mintLocationY = CInt(strData(16))
       gudtラジオボタン項目Data(intI).mintSizeWidth = CInt(strData(17))
-      gudtラジオボタン項目Data(intI).mintSizeHeight = CInt(strData(C_区分))
+      gudtラジオボタン項目Data(intI).mintSizeHeight = CInt(strData(18))
 
    End Sub
 
@@ -461,17 +461,17 @@ Partial Public Class mFrmMT0902
       gudt項目Data(intI).mintTabStop = CInt(strData(7))
       gudt項目Data(intI).mintHome = CInt(strData(8))
       gudt項目Data(intI).mintOrder = CInt(strData(9))
-      gudt項目Data(intI).mintNoteFlag = CInt(strData(C_商品))
-      gudt項目Data(intI).mstrNoteContents = strData(C_担当)
-      gudt項目Data(intI).mintToTxtFlag = CInt(strData(C_顧客))
+      gudt項目Data(intI).mintNoteFlag = CInt(strData(10))
+      gudt項目Data(intI).mstrNoteContents = strData(11)
+      gudt項目Data(intI).mintToTxtFlag = CInt(strData(12))
       ' The initial From and To values use CLng, so they may exceed the Integer range that CInt
       ' allows.
       gudt項目Data(intI).mlngInitFrom = CLng(strData(13))
-      gudt項目Data(intI).mlngInitTo = CLng(strData(C_酒級))
-      gudt項目Data(intI).mintNnsMaxByte = CInt(strData(C_レジ番号))
+      gudt項目Data(intI).mlngInitTo = CLng(strData(14))
+      gudt項目Data(intI).mintNnsMaxByte = CInt(strData(15))
       gudt項目Data(intI).mintCopyFlag = CInt(strData(16))
       gudt項目Data(intI).mstrMemo1 = strData(17)
-      gudt項目Data(intI).mstrMemo2 = strData(C_区分)
+      gudt項目Data(intI).mstrMemo2 = strData(18)
 
    End Sub
 

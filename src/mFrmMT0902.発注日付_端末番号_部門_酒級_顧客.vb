@@ -365,12 +365,12 @@ NO_CHECK:
         ' While the list is open, the combo is moved left and widened to C_ComboBoxWidth so names
         ' can be read. It sits 6 pixels below the item's stored Y position.
         Me.cbo部門From.SetBounds(C_ComboBoxX_From, gudt項目Data(C_部門).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)        'Ver.7.00変更
-        Me.cbo部門From.MaxDropDownItems = C_商品
+        Me.cbo部門From.MaxDropDownItems = 10
     End Sub
     ' cbo部門To ドロップダウン
     Private Sub cbo部門To_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo部門To.DropDown
         Me.cbo部門To.SetBounds(C_ComboBoxX_To, gudt項目Data(C_部門).mintPosY + C_CalendarY_Space, C_ComboBoxWidth, C_ComboBoxHeight)
-        Me.cbo部門To.MaxDropDownItems = C_商品
+        Me.cbo部門To.MaxDropDownItems = 10
     End Sub
     ' cbo部門From ドロップダウンクローズド
     Private Sub cbo部門From_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo部門From.DropDownClosed
