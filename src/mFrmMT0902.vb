@@ -94,7 +94,6 @@ Partial Public Class mFrmMT0902
     Private Const C_ダミー2 As Integer = 29
     Private Const C_ダミー3 As Integer = 30
     ' 項目のテキストボックスのタグ（From = 項目×2－1、To = 項目×2）
-    Private Const C_種別 As Integer = 20
     Private Const C_日付_From As Integer = 1
     Private Const C_日付_To As Integer = 2
     Private Const C_時間_From As Integer = 3
@@ -115,8 +114,8 @@ Partial Public Class mFrmMT0902
     Private Const C_区分_To As Integer = 36
     Private Const C_振替区分_From As Integer = 37
     Private Const C_振替区分_To As Integer = 38
-    Private Const C_種別_From As Integer = 39
-    Private Const C_種別_To As Integer = 40
+    Private Const C_伝票番号_From As Integer = 39
+    Private Const C_伝票番号_To As Integer = 40
     Private Const C_特売_From As Integer = 41
     Private Const C_特売_To As Integer = 42
     Private Const C_委託_From As Integer = 43

@@ -705,8 +705,8 @@ Partial Public Class mFrmMT0902
                 lblMemo1.Text = gudt項目Data(C_区分).mstrMemo1
             Case C_振替区分_From, C_振替区分_To
                 lblMemo1.Text = gudt項目Data(C_振替区分).mstrMemo1
-            Case C_種別_From, C_種別_To
-                lblMemo1.Text = gudt項目Data(C_種別).mstrMemo1
+            Case C_伝票番号_From, C_伝票番号_To
+                lblMemo1.Text = gudt項目Data(C_伝票番号).mstrMemo1
             Case C_特売_From, C_特売_To
                 lblMemo1.Text = gudt項目Data(C_特売).mstrMemo1
             Case C_委託_From, C_委託_To
