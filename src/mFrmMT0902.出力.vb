@@ -93,7 +93,6 @@ Partial Public Class mFrmMT0902
         Dim i As Integer
         Dim strSORT As String
         Dim buf As DataView
-        Dim lin As Integer
         Dim rowBuf As DataRowView
         '
         mdecRec_Cnt = 0
