@@ -28,9 +28,9 @@ Partial Public Class mFrmMT0902
         Me.CntFP.mcntFPstrMsg = ""                          'メッセージを消す
         Me.CntFP.cntsubFP_Disp(5)
 
-        '入力ボックスが値の誤りでフォーカスを取り戻したままなら入力エラー
+        '入力ボックスが値の誤りでフォーカスを取り戻したまま、または空のまま（抜ける時の検査が動いていない）なら入力エラー
         If TypeOf Me.ActiveControl Is NnsTextBox.NnsTextBox Then
-            If CType(Me.ActiveControl, NnsTextBox.NnsTextBox).NnsErrValue = True Then mblnERR_On = True
+            If CType(Me.ActiveControl, NnsTextBox.NnsTextBox).NnsErrValue = True Or Me.ActiveControl.Text = "" Then mblnERR_On = True
         End If
 
         If e = F終了 Then '１が指定された時

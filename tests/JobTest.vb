@@ -294,13 +294,17 @@ Public Class JobTest
 
     <Fact>
     Public Sub 表示_F5で帳票_該当なしはメッセージ15()
-        Dim blnReport As Boolean
+        Dim blnReport As Boolean, strMsg As String = Nothing
         sub伝票日付_2026年()
         sub画面キー(Keys.F5)
         sub画面で(Of mFrmRptPrint)(Sub(f)
                                      blnReport = True
                                      f.Close()
                                  End Sub)
+        sub画面で(Of mFrmMT0902)(Sub(f) fnc部品(f, "txt顧客To").Focus())
+        sub画面で(Of mFrmMT0902)(Sub(f) fnc部品(f, "txt顧客To").Text = "")
+        sub画面キー(Keys.F5)                                      '空にして抜けないまま F5 → メッセージ 17
+        sub画面で(Of mFrmMT0902)(Sub(f) strMsg = f.CntFP.mcntFPstrMsg & "/" & f.ActiveControl.Name)
         sub入力("txt顧客From", "1099", "txt顧客To")
         sub入力("txt顧客To", "1099", "txt担当From")
         sub画面キー(Keys.F5)
@@ -308,6 +312,7 @@ Public Class JobTest
         sub画面キー(Keys.F1)
         sub実行()
         Assert.True(blnReport)
+        Assert.Equal("入力エラーがあります。訂正してください。/txt顧客To", strMsg)
         Assert.Equal({"該当するデータがありません。"}, mlstMsg.ToArray())
     End Sub
 
